@@ -1,0 +1,75 @@
+Namespace PC_Control
+Partial Public Class Formum
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Each field is declared WithEvents so a Handles clause can bind to it. Assigning a new
+    ''' control to a field moves those handlers from the old instance to the new one.
+    ''' </summary>
+    Friend WithEvents FirstMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SecondMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RowHeaderGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents AgendaDataSet As PC_Control.pccontrolDataSet
+    Friend WithEvents MainBindingSource As System.Windows.Forms.BindingSource
+    ''' <summary>
+    ''' Despite the name, this field has the agendaTableAdapter type. The field named
+    ''' AgendaTableAdapter has the conagendaTableAdapter type, so go by the type, not the name.
+    ''' </summary>
+    Friend WithEvents AgendaTableAdapter2 As PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
+    Friend WithEvents DatePicker As System.Windows.Forms.DateTimePicker
+    ''' <summary>
+    ''' A BindingNavigator moves only the BindingSource it is assigned to. Changing that assignment
+    ''' changes which records its buttons step through.
+    ''' </summary>
+    Friend WithEvents RecordNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents FirstToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ActionToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ThirdToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FourthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FirstToolSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents SecondToolSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FifthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SixthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ThirdToolSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SeventhToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EighthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents NinthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TenthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FourthToolSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EleventhToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TwelfthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ThirteenthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FifthToolSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FourteenthToolButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FirstTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DateTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FourthTextBox As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' A MaskedTextBox validates input against its Mask. Changing the mask changes what text the
+    ''' bound column receives.
+    ''' </summary>
+    Friend WithEvents FirstMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents MinuteMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents FifthTextBox As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' Each BindingSource keeps its own current position. Moving this one does not move
+    ''' MainBindingSource, and the reverse also holds.
+    ''' </summary>
+    Friend WithEvents SecondBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AttachmentTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirstButton As System.Windows.Forms.Button
+    Friend WithEvents FileOpenDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ThirdMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FourthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FifthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SixthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SeventhMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainPanel As System.Windows.Forms.Panel
+    Friend WithEvents SecondButton As System.Windows.Forms.Button
+    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+End Class
+End Namespace

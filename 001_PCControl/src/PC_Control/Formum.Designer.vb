@@ -1,0 +1,1329 @@
+Namespace PC_Control
+Partial Class Formum
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Formum))
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Me.StatusLabel2 = New System.Windows.Forms.Label
+        Me.DateLabel = New System.Windows.Forms.Label
+        Me.TimeLabel = New System.Windows.Forms.Label
+        Me.ModeComboBox = New System.Windows.Forms.ComboBox
+        Me.SecondBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.AgendaDataSet = New PC_Control.pccontrolDataSet
+        Me.ApplyButton = New System.Windows.Forms.Button
+        Me.EnableCheckBox = New System.Windows.Forms.CheckBox
+        Me.StatusLabel3 = New System.Windows.Forms.Label
+        Me.CancelButton = New System.Windows.Forms.Button
+        Me.SettingsGroupBox = New System.Windows.Forms.GroupBox
+        Me.FourthRadioButton = New System.Windows.Forms.RadioButton
+        Me.FirstRadioButton = New System.Windows.Forms.RadioButton
+        Me.SecondRadioButton = New System.Windows.Forms.RadioButton
+        Me.ThirdRadioButton = New System.Windows.Forms.RadioButton
+        Me.AutoStartCheckBox = New System.Windows.Forms.CheckBox
+        Me.MainMenu = New System.Windows.Forms.MenuStrip
+        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpAboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FourthMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ThirdMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReportMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExportMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RecogMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.WelcomeMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LogoutMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FifthMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FirstMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SixthMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SeventhMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrayIcon = New System.Windows.Forms.NotifyIcon(Me._components)
+        Me.TrayContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.TrayShowMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContactMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrayExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrayHideMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ProgressTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.LoadProgressBar = New System.Windows.Forms.ProgressBar
+        Me.InputTextBox = New System.Windows.Forms.TextBox
+        Me.ValueLabel = New System.Windows.Forms.Label
+        Me.AutoSaveTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.RefreshButton = New System.Windows.Forms.Button
+        Me.HelpToolTip = New System.Windows.Forms.ToolTip(Me._components)
+        Me.BrowseButton = New System.Windows.Forms.Button
+        Me.StartButton = New System.Windows.Forms.Button
+        Me.FirstButton = New System.Windows.Forms.Button
+        Me.InfoLabel = New System.Windows.Forms.Label
+        Me.ActionButton = New System.Windows.Forms.Button
+        Me.TitleLabel = New System.Windows.Forms.Label
+        Me.CloseButton = New System.Windows.Forms.Button
+        Me.RowHeaderGrid = New System.Windows.Forms.DataGridView
+        Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.TimeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.DescriptionColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.PlaceColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.DatePicker = New System.Windows.Forms.DateTimePicker
+        Me.RecordNavigator = New System.Windows.Forms.BindingNavigator(Me._components)
+        Me.FirstToolButton = New System.Windows.Forms.ToolStripButton
+        Me.MainBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.ToolLabel = New System.Windows.Forms.ToolStripLabel
+        Me.ActionToolButton = New System.Windows.Forms.ToolStripButton
+        Me.ThirdToolButton = New System.Windows.Forms.ToolStripButton
+        Me.FourthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.FirstToolSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.ToolTextBox = New System.Windows.Forms.ToolStripTextBox
+        Me.SecondToolSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.FifthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.SixthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.ThirdToolSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.SeventhToolButton = New System.Windows.Forms.ToolStripButton
+        Me.EighthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.NinthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.TenthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.FourthToolSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.EleventhToolButton = New System.Windows.Forms.ToolStripButton
+        Me.TwelfthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.ThirteenthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.FifthToolSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.FourteenthToolButton = New System.Windows.Forms.ToolStripButton
+        Me.FirstTextBox = New System.Windows.Forms.TextBox
+        Me.IdTextBox = New System.Windows.Forms.TextBox
+        Me.DateTextBox = New System.Windows.Forms.TextBox
+        Me.FourthTextBox = New System.Windows.Forms.TextBox
+        Me.FirstMaskedTextBox = New System.Windows.Forms.MaskedTextBox
+        Me.MinuteMaskedTextBox = New System.Windows.Forms.MaskedTextBox
+        Me.FifthTextBox = New System.Windows.Forms.TextBox
+        Me.AttachmentTextBox = New System.Windows.Forms.TextBox
+        Me.FileOpenDialog = New System.Windows.Forms.OpenFileDialog
+        Me.MainPanel = New System.Windows.Forms.Panel
+        Me.SecondButton = New System.Windows.Forms.Button
+        Me.ThirdButton = New System.Windows.Forms.Button
+        Me.StatusLabel = New System.Windows.Forms.Label
+        Me.NoteTextBox = New System.Windows.Forms.TextBox
+        Me.SearchTextBox = New System.Windows.Forms.TextBox
+        Me.ScheduleBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.NameTextBox = New System.Windows.Forms.TextBox
+        Me.ClockTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.RefreshTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.AlertTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.AgendaTableAdapter2 = New PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
+        Me.AgendaTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.conagendaTableAdapter
+        Me.TempoAdapter = New PC_Control.pccontrolDataSetTableAdapters.tempoTableAdapter
+        Me.TrayIcon2 = New System.Windows.Forms.NotifyIcon(Me._components)
+        Me.CheckTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.BackupTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.AltTrayIcon = New System.Windows.Forms.NotifyIcon(Me._components)
+        Dim Label1 As System.Windows.Forms.Label
+        Dim Label7 As System.Windows.Forms.Label = New System.Windows.Forms.Label
+        Label1 = New System.Windows.Forms.Label
+        CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AgendaDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SettingsGroupBox.SuspendLayout()
+        Me.MainMenu.SuspendLayout()
+        Me.TrayContextMenu.SuspendLayout()
+        CType(Me.RowHeaderGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RecordNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.RecordNavigator.SuspendLayout()
+        CType(Me.MainBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MainPanel.SuspendLayout()
+        CType(Me.ScheduleBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label7
+        '
+        Label7.AutoSize = True
+        Label7.Location = New System.Drawing.Point(405, 240)
+        Label7.Name = "Label7"
+        Label7.Size = New System.Drawing.Size(41, 13)
+        Label7.TabIndex = 75
+        Label7.Text = "Status:"
+        '
+        'Label1
+        '
+        Label1.AutoSize = True
+        Label1.Location = New System.Drawing.Point(247, 240)
+        Label1.Name = "Label1"
+        Label1.Size = New System.Drawing.Size(37, 13)
+        Label1.TabIndex = 76
+        Label1.Text = "Exec.:"
+        '
+        'StatusLabel2
+        '
+        Me.StatusLabel2.AutoSize = True
+        Me.StatusLabel2.Image = CType(resources.GetObject("StatusLabel2.Image"), System.Drawing.Image)
+        Me.StatusLabel2.Location = New System.Drawing.Point(234, 47)
+        Me.StatusLabel2.Name = "StatusLabel2"
+        Me.StatusLabel2.Size = New System.Drawing.Size(84, 13)
+        Me.StatusLabel2.TabIndex = 31
+        Me.StatusLabel2.Text = "Pcs da Rede"
+        '
+        'DateLabel
+        '
+        Me.DateLabel.AutoSize = True
+        Me.DateLabel.Image = CType(resources.GetObject("DateLabel.Image"), System.Drawing.Image)
+        Me.DateLabel.Location = New System.Drawing.Point(234, 75)
+        Me.DateLabel.Name = "DateLabel"
+        Me.DateLabel.Size = New System.Drawing.Size(120, 13)
+        Me.DateLabel.TabIndex = 32
+        Me.DateLabel.Text = "Pcs Selecionados"
+        '
+        'TimeLabel
+        '
+        Me.TimeLabel.AutoSize = True
+        Me.TimeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TimeLabel.Image = CType(resources.GetObject("TimeLabel.Image"), System.Drawing.Image)
+        Me.TimeLabel.Location = New System.Drawing.Point(414, 74)
+        Me.TimeLabel.Name = "TimeLabel"
+        Me.TimeLabel.Size = New System.Drawing.Size(34, 15)
+        Me.TimeLabel.TabIndex = 43
+        Me.TimeLabel.Text = "Aula"
+        '
+        'ModeComboBox
+        '
+        Me.ModeComboBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.ModeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "lab", True))
+        Me.ModeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ModeComboBox.FormattingEnabled = True
+        Me.ModeComboBox.Items.AddRange(New Object() {"Laboratório 1", "Laboratório 2", "Laboratório 3", "Laboratório 4", "Laboratório 5", "Laboratório 6", "Laboratório 7", "Laboratório 24", "Laboratório 25 (Sala 6)", "Laboratório 26", "Notebook Marta"})
+        Me.ModeComboBox.Location = New System.Drawing.Point(12, 44)
+        Me.ModeComboBox.Name = "ModeComboBox"
+        Me.ModeComboBox.Size = New System.Drawing.Size(200, 21)
+        Me.ModeComboBox.TabIndex = 1
+        '
+        'SecondBindingSource
+        '
+        Me.SecondBindingSource.DataMember = "agenda"
+        Me.SecondBindingSource.DataSource = Me.AgendaDataSet
+        '
+        'AgendaDataSet
+        '
+        Me.AgendaDataSet.DataSetName = "pccontrolDataSet"
+        Me.AgendaDataSet.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'ApplyButton
+        '
+        Me.ApplyButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ApplyButton.Location = New System.Drawing.Point(12, 231)
+        Me.ApplyButton.Name = "ApplyButton"
+        Me.ApplyButton.Size = New System.Drawing.Size(76, 26)
+        Me.ApplyButton.TabIndex = 6
+        Me.ApplyButton.Text = "Selec. Tudo"
+        Me.ApplyButton.UseVisualStyleBackColor = True
+        '
+        'EnableCheckBox
+        '
+        Me.EnableCheckBox.AutoSize = True
+        Me.EnableCheckBox.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.EnableCheckBox.Location = New System.Drawing.Point(11, 71)
+        Me.EnableCheckBox.Name = "EnableCheckBox"
+        Me.EnableCheckBox.Size = New System.Drawing.Size(109, 17)
+        Me.EnableCheckBox.TabIndex = 3
+        Me.EnableCheckBox.Text = "Monitor Travado"
+        Me.EnableCheckBox.UseVisualStyleBackColor = True
+        '
+        'StatusLabel3
+        '
+        Me.StatusLabel3.AutoSize = True
+        Me.StatusLabel3.Image = Global.Resources.Resources2.FileIconImage
+        Me.StatusLabel3.Location = New System.Drawing.Point(9, 28)
+        Me.StatusLabel3.Name = "StatusLabel3"
+        Me.StatusLabel3.Size = New System.Drawing.Size(102, 13)
+        Me.StatusLabel3.TabIndex = 3
+        Me.StatusLabel3.Text = "Laboratório/Aula"
+        '
+        'CancelButton
+        '
+        Me.CancelButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CancelButton.Enabled = False
+        Me.CancelButton.Location = New System.Drawing.Point(136, 231)
+        Me.CancelButton.Name = "CancelButton"
+        Me.CancelButton.Size = New System.Drawing.Size(76, 26)
+        Me.CancelButton.TabIndex = 7
+        Me.CancelButton.Text = "Desligar"
+        Me.CancelButton.UseVisualStyleBackColor = True
+        '
+        'SettingsGroupBox
+        '
+        Me.SettingsGroupBox.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.SettingsGroupBox.Controls.Add(Me.FourthRadioButton)
+        Me.SettingsGroupBox.Controls.Add(Me.FirstRadioButton)
+        Me.SettingsGroupBox.Controls.Add(Me.SecondRadioButton)
+        Me.SettingsGroupBox.Controls.Add(Me.ThirdRadioButton)
+        Me.SettingsGroupBox.Enabled = False
+        Me.SettingsGroupBox.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.SettingsGroupBox.Location = New System.Drawing.Point(12, 140)
+        Me.SettingsGroupBox.Name = "SettingsGroupBox"
+        Me.SettingsGroupBox.Size = New System.Drawing.Size(199, 69)
+        Me.SettingsGroupBox.TabIndex = 5
+        Me.SettingsGroupBox.TabStop = False
+        Me.SettingsGroupBox.Text = "Selecione a Ação"
+        '
+        'FourthRadioButton
+        '
+        Me.FourthRadioButton.AutoSize = True
+        Me.FourthRadioButton.BackgroundImage = CType(resources.GetObject("FourthRadioButton.BackgroundImage"), System.Drawing.Image)
+        Me.FourthRadioButton.ForeColor = System.Drawing.Color.Black
+        Me.FourthRadioButton.Location = New System.Drawing.Point(113, 42)
+        Me.FourthRadioButton.Name = "FourthRadioButton"
+        Me.FourthRadioButton.Size = New System.Drawing.Size(70, 17)
+        Me.FourthRadioButton.TabIndex = 11
+        Me.FourthRadioButton.Text = "Reiniciar"
+        Me.FourthRadioButton.UseVisualStyleBackColor = True
+        '
+        'FirstRadioButton
+        '
+        Me.FirstRadioButton.AutoSize = True
+        Me.FirstRadioButton.BackgroundImage = CType(resources.GetObject("FirstRadioButton.BackgroundImage"), System.Drawing.Image)
+        Me.FirstRadioButton.ForeColor = System.Drawing.Color.Black
+        Me.FirstRadioButton.Location = New System.Drawing.Point(113, 19)
+        Me.FirstRadioButton.Name = "FirstRadioButton"
+        Me.FirstRadioButton.Size = New System.Drawing.Size(70, 17)
+        Me.FirstRadioButton.TabIndex = 10
+        Me.FirstRadioButton.Text = "Bloquear"
+        Me.FirstRadioButton.UseVisualStyleBackColor = True
+        '
+        'SecondRadioButton
+        '
+        Me.SecondRadioButton.AutoSize = True
+        Me.SecondRadioButton.BackgroundImage = CType(resources.GetObject("SecondRadioButton.BackgroundImage"), System.Drawing.Image)
+        Me.SecondRadioButton.ForeColor = System.Drawing.Color.Black
+        Me.SecondRadioButton.Location = New System.Drawing.Point(6, 42)
+        Me.SecondRadioButton.Name = "SecondRadioButton"
+        Me.SecondRadioButton.Size = New System.Drawing.Size(65, 17)
+        Me.SecondRadioButton.TabIndex = 9
+        Me.SecondRadioButton.Text = "Desligar"
+        Me.SecondRadioButton.UseVisualStyleBackColor = True
+        '
+        'ThirdRadioButton
+        '
+        Me.ThirdRadioButton.AutoSize = True
+        Me.ThirdRadioButton.BackgroundImage = CType(resources.GetObject("ThirdRadioButton.BackgroundImage"), System.Drawing.Image)
+        Me.ThirdRadioButton.Checked = True
+        Me.ThirdRadioButton.ForeColor = System.Drawing.Color.Black
+        Me.ThirdRadioButton.Location = New System.Drawing.Point(6, 19)
+        Me.ThirdRadioButton.Name = "ThirdRadioButton"
+        Me.ThirdRadioButton.Size = New System.Drawing.Size(86, 17)
+        Me.ThirdRadioButton.TabIndex = 0
+        Me.ThirdRadioButton.TabStop = True
+        Me.ThirdRadioButton.Text = "Desbloquear"
+        Me.ThirdRadioButton.UseVisualStyleBackColor = True
+        '
+        'AutoStartCheckBox
+        '
+        Me.AutoStartCheckBox.AutoSize = True
+        Me.AutoStartCheckBox.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.AutoStartCheckBox.Enabled = False
+        Me.AutoStartCheckBox.Location = New System.Drawing.Point(12, 120)
+        Me.AutoStartCheckBox.Name = "AutoStartCheckBox"
+        Me.AutoStartCheckBox.Size = New System.Drawing.Size(180, 17)
+        Me.AutoStartCheckBox.TabIndex = 4
+        Me.AutoStartCheckBox.Text = "Usar Tempo de Inicialização"
+        Me.AutoStartCheckBox.UseVisualStyleBackColor = True
+        '
+        'MainMenu
+        '
+        Me.MainMenu.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.HelpMenuItem, Me.ViewMenuItem})
+        Me.MainMenu.Location = New System.Drawing.Point(0, 0)
+        Me.MainMenu.Name = "MainMenu"
+        Me.MainMenu.Size = New System.Drawing.Size(499, 24)
+        Me.MainMenu.TabIndex = 2
+        Me.MainMenu.Text = "MainMenu"
+        '
+        'FileMenuItem
+        '
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem, Me.AboutMenuItem, Me.ExitMenuItem, Me.MenuSeparator, Me.OptionsMenuItem})
+        Me.FileMenuItem.Name = "FileMenuItem"
+        Me.FileMenuItem.Size = New System.Drawing.Size(61, 20)
+        Me.FileMenuItem.Text = "Arquivo"
+        '
+        'CopyMenuItem
+        '
+        Me.CopyMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.CopyMenuItem.Image = CType(resources.GetObject("CopyMenuItem.Image"), System.Drawing.Image)
+        Me.CopyMenuItem.Name = "CopyMenuItem"
+        Me.CopyMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.CopyMenuItem.Text = "Selec. Tudo"
+        '
+        'PasteMenuItem
+        '
+        Me.PasteMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.PasteMenuItem.Enabled = False
+        Me.PasteMenuItem.Image = CType(resources.GetObject("PasteMenuItem.Image"), System.Drawing.Image)
+        Me.PasteMenuItem.Name = "PasteMenuItem"
+        Me.PasteMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.PasteMenuItem.Text = "Desligar"
+        '
+        'AboutMenuItem
+        '
+        Me.AboutMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.AboutMenuItem.Enabled = False
+        Me.AboutMenuItem.Image = CType(resources.GetObject("AboutMenuItem.Image"), System.Drawing.Image)
+        Me.AboutMenuItem.Name = "AboutMenuItem"
+        Me.AboutMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.AboutMenuItem.Text = "Reiniciar"
+        '
+        'ExitMenuItem
+        '
+        Me.ExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExitMenuItem.Image = CType(resources.GetObject("ExitMenuItem.Image"), System.Drawing.Image)
+        Me.ExitMenuItem.Name = "ExitMenuItem"
+        Me.ExitMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.ExitMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.ExitMenuItem.Text = "Abrir Agenda"
+        Me.ExitMenuItem.ToolTipText = "Clique para selecionar os laboratórios das aulas e para conectar com a impressora" & _
+            "."
+        '
+        'MenuSeparator
+        '
+        Me.MenuSeparator.BackColor = System.Drawing.Color.AliceBlue
+        Me.MenuSeparator.Name = "MenuSeparator"
+        Me.MenuSeparator.Size = New System.Drawing.Size(198, 6)
+        '
+        'OptionsMenuItem
+        '
+        Me.OptionsMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.OptionsMenuItem.ForeColor = System.Drawing.Color.Navy
+        Me.OptionsMenuItem.Image = CType(resources.GetObject("OptionsMenuItem.Image"), System.Drawing.Image)
+        Me.OptionsMenuItem.Name = "OptionsMenuItem"
+        Me.OptionsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.OptionsMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.OptionsMenuItem.Text = "Sair"
+        Me.OptionsMenuItem.ToolTipText = "Sair do Programa"
+        '
+        'HelpMenuItem
+        '
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsMenuItem, Me.HelpAboutMenuItem, Me.FourthMenuItem, Me.ThirdMenuItem, Me.ReportMenuItem, Me.ExportMenuItem, Me.WelcomeMenuItem, Me.LogoutMenuItem})
+        Me.HelpMenuItem.Name = "HelpMenuItem"
+        Me.HelpMenuItem.Size = New System.Drawing.Size(84, 20)
+        Me.HelpMenuItem.Text = "Ferramentas"
+        '
+        'ToolsMenuItem
+        '
+        Me.ToolsMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ToolsMenuItem.Image = CType(resources.GetObject("ToolsMenuItem.Image"), System.Drawing.Image)
+        Me.ToolsMenuItem.Name = "ToolsMenuItem"
+        Me.ToolsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.A), System.Windows.Forms.Keys)
+        Me.ToolsMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.ToolsMenuItem.Text = "Bloquear Seleção"
+        '
+        'HelpAboutMenuItem
+        '
+        Me.HelpAboutMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.HelpAboutMenuItem.Enabled = False
+        Me.HelpAboutMenuItem.Image = CType(resources.GetObject("HelpAboutMenuItem.Image"), System.Drawing.Image)
+        Me.HelpAboutMenuItem.Name = "HelpAboutMenuItem"
+        Me.HelpAboutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.B), System.Windows.Forms.Keys)
+        Me.HelpAboutMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.HelpAboutMenuItem.Text = "Desbloquear Seleção"
+        '
+        'FourthMenuItem
+        '
+        Me.FourthMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.FourthMenuItem.Image = CType(resources.GetObject("FourthMenuItem.Image"), System.Drawing.Image)
+        Me.FourthMenuItem.Name = "FourthMenuItem"
+        Me.FourthMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.FourthMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.FourthMenuItem.Text = "Novo Item (Agenda)"
+        '
+        'ThirdMenuItem
+        '
+        Me.ThirdMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ThirdMenuItem.Image = CType(resources.GetObject("ThirdMenuItem.Image"), System.Drawing.Image)
+        Me.ThirdMenuItem.Name = "ThirdMenuItem"
+        Me.ThirdMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.ThirdMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.ThirdMenuItem.Text = "Visualizar Agenda"
+        '
+        'ReportMenuItem
+        '
+        Me.ReportMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ReportMenuItem.Image = Global.Resources.Resources2.controls1
+        Me.ReportMenuItem.Name = "ReportMenuItem"
+        Me.ReportMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.ReportMenuItem.Text = "Controle de Áudio (Padrão)"
+        '
+        'ExportMenuItem
+        '
+        Me.ExportMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExportMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrintMenuItem, Me.RecogMenuItem})
+        Me.ExportMenuItem.Name = "ExportMenuItem"
+        Me.ExportMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.ExportMenuItem.Text = "Reconhecimento de Voz"
+        Me.ExportMenuItem.ToolTipText = "Controle os computadores por comandos de voz."
+        '
+        'PrintMenuItem
+        '
+        Me.PrintMenuItem.Name = "PrintMenuItem"
+        Me.PrintMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.PrintMenuItem.Text = "Controle de Áudio"
+        '
+        'RecogMenuItem
+        '
+        Me.RecogMenuItem.Name = "RecogMenuItem"
+        Me.RecogMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.RecogMenuItem.Text = "Configurar Reconhecimento"
+        '
+        'WelcomeMenuItem
+        '
+        Me.WelcomeMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.WelcomeMenuItem.Name = "WelcomeMenuItem"
+        Me.WelcomeMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.WelcomeMenuItem.Text = "Mensagem Inicial"
+        Me.WelcomeMenuItem.ToolTipText = "Mostra a mensagem de boas-vindas do programa."
+        '
+        'LogoutMenuItem
+        '
+        Me.LogoutMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.LogoutMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ImportMenuItem, Me.ExitMenuItem2})
+        Me.LogoutMenuItem.Name = "LogoutMenuItem"
+        Me.LogoutMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.LogoutMenuItem.Text = "Segurança/Reiniciar"
+        '
+        'ImportMenuItem
+        '
+        Me.ImportMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ImportMenuItem.Name = "ImportMenuItem"
+        Me.ImportMenuItem.Size = New System.Drawing.Size(128, 22)
+        Me.ImportMenuItem.Text = "Cód. Segurança"
+        '
+        'ExitMenuItem2
+        '
+        Me.ExitMenuItem2.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExitMenuItem2.Name = "ExitMenuItem2"
+        Me.ExitMenuItem2.Size = New System.Drawing.Size(128, 22)
+        Me.ExitMenuItem2.Text = "Segurança"
+        '
+        'ViewMenuItem
+        '
+        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FifthMenuItem, Me.FirstMenuItem, Me.SecondMenuItem, Me.SettingsMenuItem, Me.SixthMenuItem, Me.SeventhMenuItem})
+        Me.ViewMenuItem.Name = "ViewMenuItem"
+        Me.ViewMenuItem.Size = New System.Drawing.Size(60, 20)
+        Me.ViewMenuItem.Text = "Ajuda"
+        '
+        'FifthMenuItem
+        '
+        Me.FifthMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.FifthMenuItem.Image = CType(resources.GetObject("FifthMenuItem.Image"), System.Drawing.Image)
+        Me.FifthMenuItem.Name = "FifthMenuItem"
+        Me.FifthMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.FifthMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.FifthMenuItem.Text = "Ajuda"
+        '
+        'FirstMenuItem
+        '
+        Me.FirstMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.FirstMenuItem.Image = CType(resources.GetObject("FirstMenuItem.Image"), System.Drawing.Image)
+        Me.FirstMenuItem.Name = "FirstMenuItem"
+        Me.FirstMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
+        Me.FirstMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.FirstMenuItem.Text = "Envio de Sugestões"
+        '
+        'SecondMenuItem
+        '
+        Me.SecondMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.SecondMenuItem.Image = CType(resources.GetObject("SecondMenuItem.Image"), System.Drawing.Image)
+        Me.SecondMenuItem.Name = "SecondMenuItem"
+        Me.SecondMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.SecondMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.SecondMenuItem.Text = "Sobre"
+        '
+        'SettingsMenuItem
+        '
+        Me.SettingsMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.SettingsMenuItem.Image = CType(resources.GetObject("SettingsMenuItem.Image"), System.Drawing.Image)
+        Me.SettingsMenuItem.Name = "SettingsMenuItem"
+        Me.SettingsMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.SettingsMenuItem.Text = "Atualizações"
+        '
+        'SixthMenuItem
+        '
+        Me.SixthMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.SixthMenuItem.Name = "SixthMenuItem"
+        Me.SixthMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.SixthMenuItem.Text = "Contatos"
+        '
+        'SeventhMenuItem
+        '
+        Me.SeventhMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.SeventhMenuItem.Name = "SeventhMenuItem"
+        Me.SeventhMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.SeventhMenuItem.Text = "Onde Stoper"
+        '
+        'TrayIcon
+        '
+        Me.TrayIcon.BalloonTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.TrayIcon.BalloonTipText = "Clique para Acessar os Menus"
+        Me.TrayIcon.BalloonTipTitle = "Pc Control"
+        Me.TrayIcon.ContextMenuStrip = Me.TrayContextMenu
+        Me.TrayIcon.Icon = CType(resources.GetObject("TrayIcon.Icon"), System.Drawing.Icon)
+        Me.TrayIcon.Text = "PC Control"
+        Me.TrayIcon.Visible = True
+        '
+        'TrayContextMenu
+        '
+        Me.TrayContextMenu.AccessibleDescription = Global.Resources.MainFormStrings.cbum_Items10
+        Me.TrayContextMenu.AccessibleName = Global.Resources.MainFormStrings.cbum_Items10
+        Me.TrayContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrayShowMenuItem, Me.ContactMenuItem, Me.HelpMenuItem2, Me.TrayExitMenuItem, Me.TrayHideMenuItem, Me.OpenMenuItem})
+        Me.TrayContextMenu.Name = "TrayContextMenu"
+        Me.TrayContextMenu.Size = New System.Drawing.Size(266, 136)
+        Me.TrayContextMenu.Text = "TrayIcon"
+        '
+        'TrayShowMenuItem
+        '
+        Me.TrayShowMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.TrayShowMenuItem.BackgroundImage = CType(resources.GetObject("TrayShowMenuItem.BackgroundImage"), System.Drawing.Image)
+        Me.TrayShowMenuItem.Image = Global.Resources.Resources2.b_mover_direita
+        Me.TrayShowMenuItem.Name = "TrayShowMenuItem"
+        Me.TrayShowMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.TrayShowMenuItem.Text = "Abrir Agenda"
+        '
+        'ContactMenuItem
+        '
+        Me.ContactMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ContactMenuItem.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.ContactMenuItem.Name = "ContactMenuItem"
+        Me.ContactMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.ContactMenuItem.Text = "Controle de Áudio"
+        '
+        'HelpMenuItem2
+        '
+        Me.HelpMenuItem2.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.HelpMenuItem2.Image = CType(resources.GetObject("HelpMenuItem2.Image"), System.Drawing.Image)
+        Me.HelpMenuItem2.Name = "HelpMenuItem2"
+        Me.HelpMenuItem2.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.HelpMenuItem2.Size = New System.Drawing.Size(265, 22)
+        Me.HelpMenuItem2.Text = "Ajuda"
+        '
+        'TrayExitMenuItem
+        '
+        Me.TrayExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.TrayExitMenuItem.BackgroundImage = CType(resources.GetObject("TrayExitMenuItem.BackgroundImage"), System.Drawing.Image)
+        Me.TrayExitMenuItem.Image = CType(resources.GetObject("TrayExitMenuItem.Image"), System.Drawing.Image)
+        Me.TrayExitMenuItem.Name = "TrayExitMenuItem"
+        Me.TrayExitMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.TrayExitMenuItem.Text = "Sobre"
+        '
+        'TrayHideMenuItem
+        '
+        Me.TrayHideMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.TrayHideMenuItem.BackgroundImage = CType(resources.GetObject("TrayHideMenuItem.BackgroundImage"), System.Drawing.Image)
+        Me.TrayHideMenuItem.Image = CType(resources.GetObject("TrayHideMenuItem.Image"), System.Drawing.Image)
+        Me.TrayHideMenuItem.Name = "TrayHideMenuItem"
+        Me.TrayHideMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.TrayHideMenuItem.Text = "Sair"
+        '
+        'OpenMenuItem
+        '
+        Me.OpenMenuItem.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.OpenMenuItem.Name = "OpenMenuItem"
+        Me.OpenMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
+        Me.OpenMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.OpenMenuItem.Text = "Timer"
+        Me.OpenMenuItem.Visible = False
+        '
+        'LoadProgressBar
+        '
+        Me.LoadProgressBar.Location = New System.Drawing.Point(12, 215)
+        Me.LoadProgressBar.Name = "LoadProgressBar"
+        Me.LoadProgressBar.Size = New System.Drawing.Size(200, 10)
+        Me.LoadProgressBar.TabIndex = 11
+        Me.LoadProgressBar.Visible = False
+        '
+        'InputTextBox
+        '
+        Me.InputTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.InputTextBox.Location = New System.Drawing.Point(145, 94)
+        Me.InputTextBox.MaxLength = 6
+        Me.InputTextBox.Name = "InputTextBox"
+        Me.InputTextBox.Size = New System.Drawing.Size(66, 20)
+        Me.InputTextBox.TabIndex = 0
+        Me.InputTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'ValueLabel
+        '
+        Me.ValueLabel.AutoSize = True
+        Me.ValueLabel.Image = CType(resources.GetObject("ValueLabel.Image"), System.Drawing.Image)
+        Me.ValueLabel.Location = New System.Drawing.Point(9, 97)
+        Me.ValueLabel.Name = "ValueLabel"
+        Me.ValueLabel.Size = New System.Drawing.Size(130, 13)
+        Me.ValueLabel.TabIndex = 13
+        Me.ValueLabel.Text = "Senha de Segurança"
+        '
+        'RefreshButton
+        '
+        Me.RefreshButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.RefreshButton.Location = New System.Drawing.Point(11, 263)
+        Me.RefreshButton.Name = "RefreshButton"
+        Me.RefreshButton.Size = New System.Drawing.Size(201, 26)
+        Me.RefreshButton.TabIndex = 8
+        Me.RefreshButton.Text = "Salvar Alterações"
+        Me.HelpToolTip.SetToolTip(Me.RefreshButton, "Clique para salvar suas alterações")
+        Me.RefreshButton.UseVisualStyleBackColor = True
+        '
+        'BrowseButton
+        '
+        Me.BrowseButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BrowseButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BrowseButton.Location = New System.Drawing.Point(217, 120)
+        Me.BrowseButton.Name = "BrowseButton"
+        Me.BrowseButton.Size = New System.Drawing.Size(14, 24)
+        Me.BrowseButton.TabIndex = 5
+        Me.BrowseButton.Text = "+"
+        Me.HelpToolTip.SetToolTip(Me.BrowseButton, "Mostrar Novas Opções")
+        Me.BrowseButton.UseVisualStyleBackColor = True
+        '
+        'StartButton
+        '
+        Me.StartButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.StartButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.StartButton.Location = New System.Drawing.Point(217, 120)
+        Me.StartButton.Name = "StartButton"
+        Me.StartButton.Size = New System.Drawing.Size(14, 24)
+        Me.StartButton.TabIndex = 19
+        Me.StartButton.Text = "-"
+        Me.HelpToolTip.SetToolTip(Me.StartButton, "Ocultar Novas Opções")
+        Me.StartButton.UseVisualStyleBackColor = True
+        Me.StartButton.Visible = False
+        '
+        'FirstButton
+        '
+        Me.FirstButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.FirstButton.Enabled = False
+        Me.FirstButton.Image = Global.Resources.Resources2.b_alterar
+        Me.FirstButton.Location = New System.Drawing.Point(189, 296)
+        Me.FirstButton.Name = "FirstButton"
+        Me.FirstButton.Size = New System.Drawing.Size(23, 20)
+        Me.FirstButton.TabIndex = 46
+        Me.HelpToolTip.SetToolTip(Me.FirstButton, "Clique no ícone para salvar o que foi alterado e disponibilizá-lo aos computadores" & _
+                " clientes.")
+        Me.FirstButton.UseVisualStyleBackColor = True
+        '
+        'InfoLabel
+        '
+        Me.InfoLabel.AutoSize = True
+        Me.InfoLabel.Image = CType(resources.GetObject("InfoLabel.Image"), System.Drawing.Image)
+        Me.InfoLabel.Location = New System.Drawing.Point(234, 28)
+        Me.InfoLabel.Name = "InfoLabel"
+        Me.InfoLabel.Size = New System.Drawing.Size(103, 13)
+        Me.InfoLabel.TabIndex = 10
+        Me.InfoLabel.Text = "Programação"
+        '
+        'ActionButton
+        '
+        Me.ActionButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ActionButton.Enabled = False
+        Me.ActionButton.Location = New System.Drawing.Point(237, 97)
+        Me.ActionButton.Name = "ActionButton"
+        Me.ActionButton.Size = New System.Drawing.Size(105, 26)
+        Me.ActionButton.TabIndex = 14
+        Me.ActionButton.Text = "Adicionar Aula"
+        Me.ActionButton.UseVisualStyleBackColor = True
+        '
+        'TitleLabel
+        '
+        Me.TitleLabel.AutoSize = True
+        Me.TitleLabel.Image = CType(resources.GetObject("TitleLabel.Image"), System.Drawing.Image)
+        Me.TitleLabel.Location = New System.Drawing.Point(234, 133)
+        Me.TitleLabel.Name = "TitleLabel"
+        Me.TitleLabel.Size = New System.Drawing.Size(102, 13)
+        Me.TitleLabel.TabIndex = 26
+        Me.TitleLabel.Text = "Lista dos Pcs"
+        '
+        'CloseButton
+        '
+        Me.CloseButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.CloseButton.Location = New System.Drawing.Point(348, 97)
+        Me.CloseButton.Name = "CloseButton"
+        Me.CloseButton.Size = New System.Drawing.Size(141, 26)
+        Me.CloseButton.TabIndex = 15
+        Me.CloseButton.Text = "Editar Detalhes"
+        Me.CloseButton.UseVisualStyleBackColor = True
+        '
+        'RowHeaderGrid
+        '
+        Me.RowHeaderGrid.AllowUserToAddRows = False
+        Me.RowHeaderGrid.AllowUserToDeleteRows = False
+        Me.RowHeaderGrid.AllowUserToResizeColumns = False
+        Me.RowHeaderGrid.AllowUserToResizeRows = False
+        Me.RowHeaderGrid.AutoGenerateColumns = False
+        Me.RowHeaderGrid.BackgroundColor = System.Drawing.Color.AliceBlue
+        Me.RowHeaderGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.RowHeaderGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateColumn, Me.TimeColumn, Me.DescriptionColumn, Me.PlaceColumn})
+        Me.RowHeaderGrid.DataSource = Me.SecondBindingSource
+        Me.RowHeaderGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.RowHeaderGrid.Location = New System.Drawing.Point(237, 149)
+        Me.RowHeaderGrid.MultiSelect = False
+        Me.RowHeaderGrid.Name = "RowHeaderGrid"
+        Me.RowHeaderGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.RowHeaderGrid.Size = New System.Drawing.Size(255, 167)
+        Me.RowHeaderGrid.TabIndex = 16
+        '
+        'DateColumn
+        '
+        Me.DateColumn.DataPropertyName = "lab"
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle4.BackColor = System.Drawing.Color.AliceBlue
+        DataGridViewCellStyle4.NullValue = Nothing
+        Me.DateColumn.DefaultCellStyle = DataGridViewCellStyle4
+        Me.DateColumn.HeaderText = "Laboratório"
+        Me.DateColumn.MaxInputLength = 30
+        Me.DateColumn.Name = "DateColumn"
+        Me.DateColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DateColumn.Width = 68
+        '
+        'TimeColumn
+        '
+        Me.TimeColumn.DataPropertyName = "title"
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.AliceBlue
+        Me.TimeColumn.DefaultCellStyle = DataGridViewCellStyle1
+        Me.TimeColumn.HeaderText = "Título"
+        Me.TimeColumn.MaxInputLength = 18
+        Me.TimeColumn.Name = "title"
+        Me.TimeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.TimeColumn.Width = 64
+        '
+        'DescriptionColumn
+        '
+        Me.DescriptionColumn.DataPropertyName = "dia"
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.AliceBlue
+        Me.DescriptionColumn.DefaultCellStyle = DataGridViewCellStyle2
+        Me.DescriptionColumn.HeaderText = "Dia"
+        Me.DescriptionColumn.MaxInputLength = 2
+        Me.DescriptionColumn.Name = "dia"
+        Me.DescriptionColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DescriptionColumn.Width = 32
+        '
+        'PlaceColumn
+        '
+        Me.PlaceColumn.DataPropertyName = "hora"
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.AliceBlue
+        Me.PlaceColumn.DefaultCellStyle = DataGridViewCellStyle3
+        Me.PlaceColumn.HeaderText = "Hora"
+        Me.PlaceColumn.MaxInputLength = 2
+        Me.PlaceColumn.Name = "PlaceColumn"
+        Me.PlaceColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.PlaceColumn.Width = 31
+        '
+        'DatePicker
+        '
+        Me.DatePicker.CalendarMonthBackground = System.Drawing.Color.AliceBlue
+        Me.DatePicker.Checked = False
+        Me.DatePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.SecondBindingSource, "title", True))
+        Me.DatePicker.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.DatePicker.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.DatePicker.Location = New System.Drawing.Point(341, 46)
+        Me.DatePicker.Name = "DatePicker"
+        Me.DatePicker.ShowCheckBox = True
+        Me.DatePicker.Size = New System.Drawing.Size(148, 20)
+        Me.DatePicker.TabIndex = 11
+        Me.DatePicker.Value = New Date(2010, 4, 6, 0, 0, 0, 0)
+        '
+        'RecordNavigator
+        '
+        Me.RecordNavigator.AddNewItem = Me.FirstToolButton
+        Me.RecordNavigator.BindingSource = Me.MainBindingSource
+        Me.RecordNavigator.CountItem = Me.ToolLabel
+        Me.RecordNavigator.DeleteItem = Me.ActionToolButton
+        Me.RecordNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ThirdToolButton, Me.FourthToolButton, Me.FirstToolSeparator, Me.ToolTextBox, Me.ToolLabel, Me.SecondToolSeparator, Me.FifthToolButton, Me.SixthToolButton, Me.ThirdToolSeparator, Me.FirstToolButton, Me.ActionToolButton, Me.SeventhToolButton, Me.EighthToolButton, Me.NinthToolButton, Me.TenthToolButton, Me.FourthToolSeparator, Me.EleventhToolButton, Me.TwelfthToolButton, Me.ThirteenthToolButton, Me.FifthToolSeparator, Me.FourteenthToolButton})
+        Me.RecordNavigator.Location = New System.Drawing.Point(0, 24)
+        Me.RecordNavigator.MoveFirstItem = Me.ThirdToolButton
+        Me.RecordNavigator.MoveLastItem = Me.SixthToolButton
+        Me.RecordNavigator.MoveNextItem = Me.FifthToolButton
+        Me.RecordNavigator.MovePreviousItem = Me.FourthToolButton
+        Me.RecordNavigator.Name = "RecordNavigator"
+        Me.RecordNavigator.PositionItem = Me.ToolTextBox
+        Me.RecordNavigator.Size = New System.Drawing.Size(499, 25)
+        Me.RecordNavigator.TabIndex = 36
+        Me.RecordNavigator.Text = "BindingNavigator"
+        Me.RecordNavigator.Visible = False
+        '
+        'FirstToolButton
+        '
+        Me.FirstToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.FirstToolButton.Image = CType(resources.GetObject("FirstToolButton.Image"), System.Drawing.Image)
+        Me.FirstToolButton.Name = "FirstToolButton"
+        Me.FirstToolButton.RightToLeftAutoMirrorImage = True
+        Me.FirstToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.FirstToolButton.Text = "Add new"
+        '
+        'MainBindingSource
+        '
+        Me.MainBindingSource.DataMember = "agendaconagenda"
+        Me.MainBindingSource.DataSource = Me.AgendaDataSet
+        '
+        'ToolLabel
+        '
+        Me.ToolLabel.Name = "ToolLabel"
+        Me.ToolLabel.Size = New System.Drawing.Size(35, 22)
+        Me.ToolLabel.Text = "of {0}"
+        Me.ToolLabel.ToolTipText = "Número total de itens"
+        '
+        'ActionToolButton
+        '
+        Me.ActionToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ActionToolButton.Image = CType(resources.GetObject("ActionToolButton.Image"), System.Drawing.Image)
+        Me.ActionToolButton.Name = "ActionToolButton"
+        Me.ActionToolButton.RightToLeftAutoMirrorImage = True
+        Me.ActionToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.ActionToolButton.Text = "Delete"
+        '
+        'ThirdToolButton
+        '
+        Me.ThirdToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ThirdToolButton.Image = CType(resources.GetObject("ThirdToolButton.Image"), System.Drawing.Image)
+        Me.ThirdToolButton.Name = "ThirdToolButton"
+        Me.ThirdToolButton.RightToLeftAutoMirrorImage = True
+        Me.ThirdToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.ThirdToolButton.Text = "Move first"
+        '
+        'FourthToolButton
+        '
+        Me.FourthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.FourthToolButton.Image = CType(resources.GetObject("FourthToolButton.Image"), System.Drawing.Image)
+        Me.FourthToolButton.Name = "FourthToolButton"
+        Me.FourthToolButton.RightToLeftAutoMirrorImage = True
+        Me.FourthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.FourthToolButton.Text = "Move previous"
+        '
+        'FirstToolSeparator
+        '
+        Me.FirstToolSeparator.Name = "FirstToolSeparator"
+        Me.FirstToolSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolTextBox
+        '
+        Me.ToolTextBox.AccessibleName = "Position"
+        Me.ToolTextBox.AutoSize = False
+        Me.ToolTextBox.Name = "ToolTextBox"
+        Me.ToolTextBox.Size = New System.Drawing.Size(50, 23)
+        Me.ToolTextBox.Text = "0"
+        Me.ToolTextBox.ToolTipText = "Posição atual"
+        '
+        'SecondToolSeparator
+        '
+        Me.SecondToolSeparator.Name = "SecondToolSeparator"
+        Me.SecondToolSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'FifthToolButton
+        '
+        Me.FifthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.FifthToolButton.Image = CType(resources.GetObject("FifthToolButton.Image"), System.Drawing.Image)
+        Me.FifthToolButton.Name = "FifthToolButton"
+        Me.FifthToolButton.RightToLeftAutoMirrorImage = True
+        Me.FifthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.FifthToolButton.Text = "Move next"
+        '
+        'SixthToolButton
+        '
+        Me.SixthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SixthToolButton.Image = CType(resources.GetObject("SixthToolButton.Image"), System.Drawing.Image)
+        Me.SixthToolButton.Name = "SixthToolButton"
+        Me.SixthToolButton.RightToLeftAutoMirrorImage = True
+        Me.SixthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.SixthToolButton.Text = "Move last"
+        '
+        'ThirdToolSeparator
+        '
+        Me.ThirdToolSeparator.Name = "ThirdToolSeparator"
+        Me.ThirdToolSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'SeventhToolButton
+        '
+        Me.SeventhToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SeventhToolButton.Image = CType(resources.GetObject("SeventhToolButton.Image"), System.Drawing.Image)
+        Me.SeventhToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SeventhToolButton.Name = "SeventhToolButton"
+        Me.SeventhToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.SeventhToolButton.Text = "Save Data"
+        '
+        'EighthToolButton
+        '
+        Me.EighthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.EighthToolButton.Image = CType(resources.GetObject("EighthToolButton.Image"), System.Drawing.Image)
+        Me.EighthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.EighthToolButton.Name = "EighthToolButton"
+        Me.EighthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.EighthToolButton.Text = "Download Data"
+        '
+        'NinthToolButton
+        '
+        Me.NinthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.NinthToolButton.Image = CType(resources.GetObject("NinthToolButton.Image"), System.Drawing.Image)
+        Me.NinthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.NinthToolButton.Name = "NinthToolButton"
+        Me.NinthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.NinthToolButton.Text = "Validate"
+        '
+        'TenthToolButton
+        '
+        Me.TenthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.TenthToolButton.Image = CType(resources.GetObject("TenthToolButton.Image"), System.Drawing.Image)
+        Me.TenthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.TenthToolButton.Name = "TenthToolButton"
+        Me.TenthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.TenthToolButton.Text = "Configure"
+        '
+        'FourthToolSeparator
+        '
+        Me.FourthToolSeparator.Name = "FourthToolSeparator"
+        Me.FourthToolSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'EleventhToolButton
+        '
+        Me.EleventhToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.EleventhToolButton.Image = CType(resources.GetObject("EleventhToolButton.Image"), System.Drawing.Image)
+        Me.EleventhToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.EleventhToolButton.Name = "EleventhToolButton"
+        Me.EleventhToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.EleventhToolButton.Text = "Go Offline"
+        '
+        'TwelfthToolButton
+        '
+        Me.TwelfthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.TwelfthToolButton.Image = CType(resources.GetObject("TwelfthToolButton.Image"), System.Drawing.Image)
+        Me.TwelfthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.TwelfthToolButton.Name = "TwelfthToolButton"
+        Me.TwelfthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.TwelfthToolButton.Text = "Check Data"
+        '
+        'ThirteenthToolButton
+        '
+        Me.ThirteenthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ThirteenthToolButton.Image = CType(resources.GetObject("ThirteenthToolButton.Image"), System.Drawing.Image)
+        Me.ThirteenthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ThirteenthToolButton.Name = "ThirteenthToolButton"
+        Me.ThirteenthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.ThirteenthToolButton.Text = "Consolidate"
+        '
+        'FifthToolSeparator
+        '
+        Me.FifthToolSeparator.Name = "FifthToolSeparator"
+        Me.FifthToolSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'FourteenthToolButton
+        '
+        Me.FourteenthToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.FourteenthToolButton.Image = CType(resources.GetObject("FourteenthToolButton.Image"), System.Drawing.Image)
+        Me.FourteenthToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.FourteenthToolButton.Name = "FourteenthToolButton"
+        Me.FourteenthToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.FourteenthToolButton.Text = "Help"
+        '
+        'FirstTextBox
+        '
+        Me.FirstTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "bloquear", True))
+        Me.FirstTextBox.Enabled = False
+        Me.FirstTextBox.Location = New System.Drawing.Point(245, 265)
+        Me.FirstTextBox.MaxLength = 3
+        Me.FirstTextBox.Name = "FirstTextBox"
+        Me.FirstTextBox.Size = New System.Drawing.Size(50, 20)
+        Me.FirstTextBox.TabIndex = 37
+        Me.FirstTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'IdTextBox
+        '
+        Me.IdTextBox.Enabled = False
+        Me.IdTextBox.Location = New System.Drawing.Point(301, 267)
+        Me.IdTextBox.Multiline = True
+        Me.IdTextBox.Name = "IdTextBox"
+        Me.IdTextBox.Size = New System.Drawing.Size(34, 18)
+        Me.IdTextBox.TabIndex = 39
+        '
+        'DateTextBox
+        '
+        Me.DateTextBox.Enabled = False
+        Me.DateTextBox.Location = New System.Drawing.Point(341, 267)
+        Me.DateTextBox.Multiline = True
+        Me.DateTextBox.Name = "DateTextBox"
+        Me.DateTextBox.Size = New System.Drawing.Size(66, 18)
+        Me.DateTextBox.TabIndex = 40
+        '
+        'FourthTextBox
+        '
+        Me.FourthTextBox.Enabled = False
+        Me.FourthTextBox.Location = New System.Drawing.Point(415, 267)
+        Me.FourthTextBox.Multiline = True
+        Me.FourthTextBox.Name = "FourthTextBox"
+        Me.FourthTextBox.Size = New System.Drawing.Size(30, 18)
+        Me.FourthTextBox.TabIndex = 41
+        '
+        'FirstMaskedTextBox
+        '
+        Me.FirstMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.FirstMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "dia", True))
+        Me.FirstMaskedTextBox.Location = New System.Drawing.Point(370, 72)
+        Me.FirstMaskedTextBox.Mask = "00:00"
+        Me.FirstMaskedTextBox.Name = "FirstMaskedTextBox"
+        Me.FirstMaskedTextBox.Size = New System.Drawing.Size(38, 20)
+        Me.FirstMaskedTextBox.TabIndex = 12
+        Me.FirstMaskedTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'MinuteMaskedTextBox
+        '
+        Me.MinuteMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.MinuteMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "hora", True))
+        Me.MinuteMaskedTextBox.Location = New System.Drawing.Point(454, 72)
+        Me.MinuteMaskedTextBox.Mask = "00:00"
+        Me.MinuteMaskedTextBox.Name = "MinuteMaskedTextBox"
+        Me.MinuteMaskedTextBox.Size = New System.Drawing.Size(35, 20)
+        Me.MinuteMaskedTextBox.TabIndex = 13
+        Me.MinuteMaskedTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'FifthTextBox
+        '
+        Me.FifthTextBox.Enabled = False
+        Me.FifthTextBox.Location = New System.Drawing.Point(451, 267)
+        Me.FifthTextBox.Multiline = True
+        Me.FifthTextBox.Name = "FifthTextBox"
+        Me.FifthTextBox.Size = New System.Drawing.Size(30, 18)
+        Me.FifthTextBox.TabIndex = 44
+        '
+        'AttachmentTextBox
+        '
+        Me.AttachmentTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.AttachmentTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "color", True))
+        Me.AttachmentTextBox.Enabled = False
+        Me.AttachmentTextBox.Location = New System.Drawing.Point(11, 297)
+        Me.AttachmentTextBox.MaxLength = 200
+        Me.AttachmentTextBox.Name = "AttachmentTextBox"
+        Me.AttachmentTextBox.Size = New System.Drawing.Size(172, 20)
+        Me.AttachmentTextBox.TabIndex = 9
+        '
+        'FileOpenDialog
+        '
+        Me.FileOpenDialog.FileName = "arquivo.xml"
+        '
+        'MainPanel
+        '
+        Me.MainPanel.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me.MainPanel.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.MainPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.MainPanel.Controls.Add(Me.SecondButton)
+        Me.MainPanel.Controls.Add(Me.ThirdButton)
+        Me.MainPanel.Controls.Add(Me.StatusLabel)
+        Me.MainPanel.Controls.Add(Me.NoteTextBox)
+        Me.MainPanel.Location = New System.Drawing.Point(81, 23)
+        Me.MainPanel.Name = "MainPanel"
+        Me.MainPanel.Size = New System.Drawing.Size(150, 79)
+        Me.MainPanel.TabIndex = 75
+        Me.MainPanel.Visible = False
+        '
+        'SecondButton
+        '
+        Me.SecondButton.BackColor = System.Drawing.Color.SkyBlue
+        Me.SecondButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.SecondButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.SecondButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Cyan
+        Me.SecondButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.SecondButton.Location = New System.Drawing.Point(93, 47)
+        Me.SecondButton.Name = "SecondButton"
+        Me.SecondButton.Size = New System.Drawing.Size(50, 22)
+        Me.SecondButton.TabIndex = 12
+        Me.SecondButton.Text = "&Cancelar"
+        Me.SecondButton.UseVisualStyleBackColor = False
+        '
+        'ThirdButton
+        '
+        Me.ThirdButton.BackColor = System.Drawing.Color.SkyBlue
+        Me.ThirdButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ThirdButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Cyan
+        Me.ThirdButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.ThirdButton.Location = New System.Drawing.Point(56, 47)
+        Me.ThirdButton.Name = "ThirdButton"
+        Me.ThirdButton.Size = New System.Drawing.Size(31, 22)
+        Me.ThirdButton.TabIndex = 11
+        Me.ThirdButton.Text = "&OK"
+        Me.ThirdButton.UseVisualStyleBackColor = False
+        '
+        'StatusLabel
+        '
+        Me.StatusLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold)
+        Me.StatusLabel.Image = Global.Resources.Resources2.FileIconImage
+        Me.StatusLabel.Location = New System.Drawing.Point(3, 4)
+        Me.StatusLabel.Name = "StatusLabel"
+        Me.StatusLabel.Size = New System.Drawing.Size(140, 14)
+        Me.StatusLabel.TabIndex = 10
+        Me.StatusLabel.Text = "Senha de Segurança"
+        '
+        'NoteTextBox
+        '
+        Me.NoteTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.NoteTextBox.Location = New System.Drawing.Point(6, 21)
+        Me.NoteTextBox.MaxLength = 100
+        Me.NoteTextBox.Name = "NoteTextBox"
+        Me.NoteTextBox.Size = New System.Drawing.Size(137, 20)
+        Me.NoteTextBox.TabIndex = 0
+        Me.NoteTextBox.UseSystemPasswordChar = True
+        '
+        'SearchTextBox
+        '
+        Me.SearchTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ScheduleBindingSource, "data", True))
+        Me.SearchTextBox.Location = New System.Drawing.Point(452, 237)
+        Me.SearchTextBox.Name = "SearchTextBox"
+        Me.SearchTextBox.Size = New System.Drawing.Size(29, 20)
+        Me.SearchTextBox.TabIndex = 76
+        '
+        'ScheduleBindingSource
+        '
+        Me.ScheduleBindingSource.DataMember = "conagenda"
+        Me.ScheduleBindingSource.DataSource = Me.AgendaDataSet
+        '
+        'NameTextBox
+        '
+        Me.NameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "lab", True))
+        Me.NameTextBox.Location = New System.Drawing.Point(290, 237)
+        Me.NameTextBox.Name = "NameTextBox"
+        Me.NameTextBox.Size = New System.Drawing.Size(100, 20)
+        Me.NameTextBox.TabIndex = 77
+        '
+        'ClockTimer
+        '
+        Me.ClockTimer.Interval = 60000
+        '
+        'RefreshTimer
+        '
+        Me.RefreshTimer.Enabled = True
+        Me.RefreshTimer.Interval = 30000
+        '
+        'AlertTimer
+        '
+        Me.AlertTimer.Interval = 60000
+        '
+        'AgendaTableAdapter2
+        '
+        Me.AgendaTableAdapter2.ClearBeforeFill = True
+        '
+        'AgendaTableAdapter
+        '
+        Me.AgendaTableAdapter.ClearBeforeFill = True
+        '
+        'TempoAdapter
+        '
+        Me.TempoAdapter.ClearBeforeFill = True
+        '
+        'TrayIcon2
+        '
+        Me.TrayIcon2.BalloonTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.TrayIcon2.BalloonTipText = "Você deve sair do programa pelo Icone, pois ele deve continuar funcionando, impede" & _
+            "ndo o bloqueio, travamento ou desligamento do computador."
+        Me.TrayIcon2.BalloonTipTitle = "Pc Control"
+        Me.TrayIcon2.Icon = CType(resources.GetObject("TrayIcon2.Icon"), System.Drawing.Icon)
+        Me.TrayIcon2.Text = "PC Control"
+        '
+        'CheckTimer
+        '
+        Me.CheckTimer.Interval = 6000
+        '
+        'BackupTimer
+        '
+        Me.BackupTimer.Interval = 1000
+        '
+        'AltTrayIcon
+        '
+        Me.AltTrayIcon.BalloonTipIcon = System.Windows.Forms.ToolTipIcon.Info
+        Me.AltTrayIcon.BalloonTipText = "Clique no ícone, depois clique em Adicionar Aula. Os horários pré-carregados já s" & _
+            "erve como exemplo, mudando apenas o horário você já pode salvar."
+        Me.AltTrayIcon.BalloonTipTitle = "Pc Control"
+        Me.AltTrayIcon.Icon = CType(resources.GetObject("AltTrayIcon.Icon"), System.Drawing.Icon)
+        Me.AltTrayIcon.Text = "PC Control"
+        '
+        'Formum
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.ClientSize = New System.Drawing.Size(499, 326)
+        Me.Controls.Add(Me.DatePicker)
+        Me.Controls.Add(Me.RowHeaderGrid)
+        Me.Controls.Add(Me.AttachmentTextBox)
+        Me.Controls.Add(Me.FirstButton)
+        Me.Controls.Add(Me.FifthTextBox)
+        Me.Controls.Add(Me.FourthTextBox)
+        Me.Controls.Add(Me.DateTextBox)
+        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me.IdTextBox)
+        Me.Controls.Add(Me.RecordNavigator)
+        Me.Controls.Add(Me.FirstTextBox)
+        Me.Controls.Add(Me.ValueLabel)
+        Me.Controls.Add(Me.InfoLabel)
+        Me.Controls.Add(Me.DateLabel)
+        Me.Controls.Add(Me.TimeLabel)
+        Me.Controls.Add(Me.MinuteMaskedTextBox)
+        Me.Controls.Add(Me.StatusLabel2)
+        Me.Controls.Add(Me.TitleLabel)
+        Me.Controls.Add(Me.FirstMaskedTextBox)
+        Me.Controls.Add(Me.CloseButton)
+        Me.Controls.Add(Me.ActionButton)
+        Me.Controls.Add(Me.BrowseButton)
+        Me.Controls.Add(Me.StartButton)
+        Me.Controls.Add(Me.InputTextBox)
+        Me.Controls.Add(Me.LoadProgressBar)
+        Me.Controls.Add(Me.RefreshButton)
+        Me.Controls.Add(Me.AutoStartCheckBox)
+        Me.Controls.Add(Me.SettingsGroupBox)
+        Me.Controls.Add(Me.StatusLabel3)
+        Me.Controls.Add(Me.CancelButton)
+        Me.Controls.Add(Me.EnableCheckBox)
+        Me.Controls.Add(Me.ModeComboBox)
+        Me.Controls.Add(Me.ApplyButton)
+        Me.Controls.Add(Me.MainMenu)
+        Me.Controls.Add(Label7)
+        Me.Controls.Add(Me.SearchTextBox)
+        Me.Controls.Add(Label1)
+        Me.Controls.Add(Me.NameTextBox)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MainMenu
+        Me.MaximizeBox = False
+        Me.MaximumSize = New System.Drawing.Size(505, 355)
+        Me.MinimumSize = New System.Drawing.Size(240, 355)
+        Me.Name = "Form1"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Pc Control"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
+        CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AgendaDataSet, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.SettingsGroupBox.ResumeLayout(False)
+        Me.SettingsGroupBox.PerformLayout()
+        Me.MainMenu.ResumeLayout(False)
+        Me.MainMenu.PerformLayout()
+        Me.TrayContextMenu.ResumeLayout(False)
+        CType(Me.RowHeaderGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RecordNavigator, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.RecordNavigator.ResumeLayout(False)
+        Me.RecordNavigator.PerformLayout()
+        CType(Me.MainBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MainPanel.ResumeLayout(False)
+        Me.MainPanel.PerformLayout()
+        CType(Me.ScheduleBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class
+End Namespace

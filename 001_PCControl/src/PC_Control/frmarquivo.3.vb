@@ -1,0 +1,93 @@
+Namespace PC_Control
+Partial Public Class frmarquivo
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ControlData As PC_Control.pccontrolDataSet
+    Friend WithEvents ResultBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SearchAdapter As PC_Control.pccontrolDataSetTableAdapters.pesquisaTableAdapter
+    Friend WithEvents CodeMaskedBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents EndDateText As System.Windows.Forms.MaskedTextBox
+
+    ''' <summary>
+    ''' Unchecking EndDatePicker2 clears both text fields and disables EndDatePicker, so its filter
+    ''' can't stay set on its own. Checking re-enables it but leaves its tick as it was.
+    ''' </summary>
+    Private Sub OnStartDateMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EndDatePicker2.MouseUp
+
+        If EndDatePicker2.Checked = False Then
+            EndDatePicker.Checked = False
+            EndDatePicker.ShowCheckBox = False
+            EndDatePicker.Enabled = False
+            CodeMaskedBox.Text = ""
+            EndDateText.Text = ""
+
+
+        ElseIf EndDatePicker2.Checked = True Then
+            EndDatePicker.ShowCheckBox = True
+            EndDatePicker.Enabled = True
+            ' This copies the picker's formatted display text rather than its DateTime value, so
+            ' the stored text follows the picker's format.
+            CodeMaskedBox.Text = EndDatePicker2.Text
+        End If
+
+        ' EndEdit has to come before Update. It moves the pending edit from the bound controls
+        ' into the current row; otherwise the save misses the text just set.
+        ResultBindingSource.EndEdit()
+        SearchAdapter.Update(ControlData.pesquisa)
+
+    End Sub
+
+    Private Sub OnStartDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EndDatePicker2.ValueChanged
+
+        If EndDatePicker2.Checked = False Then
+            CodeMaskedBox.Text = ""
+            EndDateText.Text = ""
+            EndDatePicker.ShowCheckBox = False
+            EndDatePicker.Enabled = False
+        ElseIf EndDatePicker2.Checked = True Then
+            CodeMaskedBox.Text = EndDatePicker2.Text
+            EndDatePicker.ShowCheckBox = True
+            EndDatePicker.Enabled = True
+        End If
+
+        ResultBindingSource.EndEdit()
+        SearchAdapter.Update(ControlData.pesquisa)
+
+    End Sub
+
+    ''' <summary>
+    ''' Only EndDateText changes here; EndDatePicker2 is never touched.
+    ''' </summary>
+    Private Sub OnEndDateMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EndDatePicker.MouseUp
+
+
+        If EndDatePicker.Checked = False Then
+            EndDateText.Text = ""
+
+        ElseIf EndDatePicker.Checked = True Then
+            EndDatePicker.Enabled = True
+            EndDateText.Text = EndDatePicker.Text
+
+        End If
+
+        ResultBindingSource.EndEdit()
+        SearchAdapter.Update(ControlData.pesquisa)
+
+    End Sub
+
+    Private Sub OnEndDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EndDatePicker.ValueChanged
+
+        If EndDatePicker.Checked = False Then
+            EndDateText.Text = ""
+        ElseIf EndDatePicker.Checked = True Then
+            EndDateText.Text = EndDatePicker.Text
+        End If
+
+        ResultBindingSource.EndEdit()
+        SearchAdapter.Update(ControlData.pesquisa)
+
+    End Sub
+
+
+End Class
+End Namespace

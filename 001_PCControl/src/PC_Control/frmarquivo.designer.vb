@@ -1,0 +1,1165 @@
+Namespace PC_Control
+Partial Class frmarquivo
+    Inherits System.Windows.Forms.Form
+
+    'OBSERVAÇÃO: o procedimento a seguir é exigido pelo Windows Form Designer
+    'Pode ser modificado usando o Windows Form Designer.  
+    'Não o modifique usando o editor de códigos.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmarquivo))
+        Dim Label8 As System.Windows.Forms.Label
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim Label4 As System.Windows.Forms.Label
+        Dim Label5 As System.Windows.Forms.Label
+        Dim Label6 As System.Windows.Forms.Label
+        Dim Label7 As System.Windows.Forms.Label
+        Dim Label9 As System.Windows.Forms.Label
+        Dim Label10 As System.Windows.Forms.Label
+        Dim Label11 As System.Windows.Forms.Label
+        Dim Label12 As System.Windows.Forms.Label
+        Dim Label13 As System.Windows.Forms.Label
+        Dim Label14 As System.Windows.Forms.Label
+        Dim Label17 As System.Windows.Forms.Label
+        Dim Label18 As System.Windows.Forms.Label
+        Me.ResultsGrid = New System.Windows.Forms.DataGridView
+        Me.NameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.CodeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.TimeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.StatusColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ScreenBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.ControlData = New PC_Control.pccontrolDataSet
+        Me.NavigatorBar = New System.Windows.Forms.BindingNavigator(Me._components)
+        Me.CountLabel = New System.Windows.Forms.ToolStripLabel
+        Me.AddButton = New System.Windows.Forms.ToolStripButton
+        Me.DeleteButton = New System.Windows.Forms.ToolStripButton
+        Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.SearchTextBox = New System.Windows.Forms.ToolStripTextBox
+        Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.SaveButton = New System.Windows.Forms.ToolStripButton
+        Me.CancelButton = New System.Windows.Forms.ToolStripButton
+        Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.DeleteButton2 = New System.Windows.Forms.ToolStripButton
+        Me.ExportButton = New System.Windows.Forms.ToolStripButton
+        Me.FourthSeparator = New System.Windows.Forms.ToolStripSeparator
+        Me.ToolbarCountLabel = New System.Windows.Forms.ToolStripLabel
+        Me.ToolbarFilterBox = New System.Windows.Forms.ToolStripTextBox
+        Me.HeightLabel = New System.Windows.Forms.ToolStripLabel
+        Me.ToolbarSearchBox = New System.Windows.Forms.ToolStripTextBox
+        Me.PrintButton = New System.Windows.Forms.ToolStripButton
+        Me.TitleTextBox = New System.Windows.Forms.TextBox
+        Me.PrimaryBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.MenuBar = New System.Windows.Forms.MenuStrip
+        Me.FileMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.DeleteMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.CloseMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.EndDatePicker = New System.Windows.Forms.DateTimePicker
+        Me.OptionsGroupBox = New System.Windows.Forms.GroupBox
+        Me.EndDatePicker2 = New System.Windows.Forms.DateTimePicker
+        Me.SearchButton = New System.Windows.Forms.Button
+        Me.ExitButton = New System.Windows.Forms.Button
+        Me.CameraRadio = New System.Windows.Forms.RadioButton
+        Me.FirstOptionRadio = New System.Windows.Forms.RadioButton
+        Me.AllRadio = New System.Windows.Forms.RadioButton
+        Me.ScreenNameTextBox = New System.Windows.Forms.TextBox
+        Me.CameraNameTextBox = New System.Windows.Forms.TextBox
+        Me.CameraBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.SearchQueryTextBox = New System.Windows.Forms.TextBox
+        Me.ResultBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.KeywordTextBox = New System.Windows.Forms.TextBox
+        Me.SearchResultsSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.CodeMaskedBox = New System.Windows.Forms.MaskedTextBox
+        Me.EndDateText = New System.Windows.Forms.MaskedTextBox
+        Me.DetailTextBox = New System.Windows.Forms.TextBox
+        Me.ImagesBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.AccountSearchTextBox = New System.Windows.Forms.TextBox
+        Me.PageBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.ClientTextBox = New System.Windows.Forms.TextBox
+        Me.AccountSearchBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.CameraTextBox = New System.Windows.Forms.TextBox
+        Me.ClientBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.CameraSearchTextBox = New System.Windows.Forms.TextBox
+        Me.CameraBindingSource2 = New System.Windows.Forms.BindingSource(Me._components)
+        Me.EmptyPictureBox = New System.Windows.Forms.PictureBox
+        Me.LogoPictureBox = New System.Windows.Forms.PictureBox
+        Me.PreviewPictureBox = New System.Windows.Forms.PictureBox
+        Me.ThumbnailPictureBox = New System.Windows.Forms.PictureBox
+        Me.SecondaryPictureBox = New System.Windows.Forms.PictureBox
+        Me.PrimaryPictureBox = New System.Windows.Forms.PictureBox
+        Me.ThirdPreviewBox = New System.Windows.Forms.PictureBox
+        Me.SecondPreviewBox = New System.Windows.Forms.PictureBox
+        Me.FirstPreviewBox = New System.Windows.Forms.PictureBox
+        Me.LogoPictureBox2 = New System.Windows.Forms.PictureBox
+        Me.BannerPictureBox = New System.Windows.Forms.PictureBox
+        Me.ReportDocument = New System.Drawing.Printing.PrintDocument
+        Me.ReportPreviewDialog = New System.Windows.Forms.PrintPreviewDialog
+        Me.ImageTextBox = New System.Windows.Forms.TextBox
+        Me.ReportBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.HelpTooltip = New System.Windows.Forms.ToolTip(Me._components)
+        Me.ConImagensAdapter = New PC_Control.pccontrolDataSetTableAdapters.conimagensTableAdapter
+        Me.ConImgDataAdapter = New PC_Control.pccontrolDataSetTableAdapters.conimgdataTableAdapter
+        Me.ConScreenAdapter = New PC_Control.pccontrolDataSetTableAdapters.contelaTableAdapter
+        Me.CameraAdapter = New PC_Control.pccontrolDataSetTableAdapters.concamaraTableAdapter
+        Me.SearchAdapter = New PC_Control.pccontrolDataSetTableAdapters.pesquisaTableAdapter
+        Me.ConSearchAdapter = New PC_Control.pccontrolDataSetTableAdapters.conpesquisaTableAdapter
+        Me.AccountTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.conteladataTableAdapter
+        Me.AccountSearchTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.contelapesqTableAdapter
+        Me.CameraTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.concamdataTableAdapter
+        Me.CameraSearchTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.concampesqTableAdapter
+        Me.ImageTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.imagensTableAdapter
+        Label8 = New System.Windows.Forms.Label
+        Label4 = New System.Windows.Forms.Label
+        Label5 = New System.Windows.Forms.Label
+        Label6 = New System.Windows.Forms.Label
+        Label7 = New System.Windows.Forms.Label
+        Label9 = New System.Windows.Forms.Label
+        Label10 = New System.Windows.Forms.Label
+        Label11 = New System.Windows.Forms.Label
+        Label12 = New System.Windows.Forms.Label
+        Label13 = New System.Windows.Forms.Label
+        Label14 = New System.Windows.Forms.Label
+        Label17 = New System.Windows.Forms.Label
+        Label18 = New System.Windows.Forms.Label
+        CType(Me.ResultsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ScreenBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ControlData, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NavigatorBar, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.NavigatorBar.SuspendLayout()
+        CType(Me.PrimaryBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuBar.SuspendLayout()
+        Me.OptionsGroupBox.SuspendLayout()
+        CType(Me.CameraBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ResultBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SearchResultsSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ImagesBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PageBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AccountSearchBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ClientBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CameraBindingSource2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.EmptyPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PreviewPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ThumbnailPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SecondaryPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PrimaryPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ThirdPreviewBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SecondPreviewBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.FirstPreviewBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LogoPictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BannerPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ReportBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label8
+        '
+        Label8.AutoSize = True
+        Label8.Location = New System.Drawing.Point(18, 197)
+        Label8.Name = "Label8"
+        Label8.Size = New System.Drawing.Size(75, 13)
+        Label8.TabIndex = 2
+        Label8.Text = "Nome Tela :"
+        '
+        'Label4
+        '
+        Label4.AutoSize = True
+        Label4.ForeColor = System.Drawing.SystemColors.ControlText
+        Label4.Image = Global.Resources.Resources2.FileIconImage
+        Label4.Location = New System.Drawing.Point(186, 13)
+        Label4.Name = "Label4"
+        Label4.Size = New System.Drawing.Size(79, 13)
+        Label4.TabIndex = 8
+        Label4.Text = "Calendário 2 :"
+        '
+        'Label5
+        '
+        Label5.AutoSize = True
+        Label5.ForeColor = System.Drawing.SystemColors.ControlText
+        Label5.Image = Global.Resources.Resources2.FileIconImage
+        Label5.Location = New System.Drawing.Point(305, 13)
+        Label5.Name = "Label5"
+        Label5.Size = New System.Drawing.Size(64, 13)
+        Label5.TabIndex = 9
+        Label5.Text = "Busca Rápida :"
+        '
+        'Label6
+        '
+        Label6.AutoSize = True
+        Label6.Location = New System.Drawing.Point(150, 197)
+        Label6.Name = "Label6"
+        Label6.Size = New System.Drawing.Size(53, 13)
+        Label6.TabIndex = 9
+        Label6.Text = "Endereco:"
+        '
+        'Label7
+        '
+        Label7.AutoSize = True
+        Label7.Location = New System.Drawing.Point(272, 197)
+        Label7.Name = "Label7"
+        Label7.Size = New System.Drawing.Size(71, 13)
+        Label7.TabIndex = 10
+        Label7.Text = "Tempo (Seg):"
+        '
+        'Label9
+        '
+        Label9.AutoSize = True
+        Label9.Location = New System.Drawing.Point(404, 197)
+        Label9.Name = "Label9"
+        Label9.Size = New System.Drawing.Size(41, 13)
+        Label9.TabIndex = 13
+        Label9.Text = "Tipo :"
+        '
+        'Label10
+        '
+        Label10.AutoSize = True
+        Label10.Location = New System.Drawing.Point(150, 223)
+        Label10.Name = "Label10"
+        Label10.Size = New System.Drawing.Size(56, 13)
+        Label10.TabIndex = 17
+        Label10.Text = "Endereço :"
+        '
+        'Label11
+        '
+        Label11.AutoSize = True
+        Label11.Location = New System.Drawing.Point(55, 223)
+        Label11.Name = "Label11"
+        Label11.Size = New System.Drawing.Size(34, 13)
+        Label11.TabIndex = 19
+        Label11.Text = "Hora :"
+        '
+        'Label12
+        '
+        Label12.AutoSize = True
+        Label12.Location = New System.Drawing.Point(18, 257)
+        Label12.Name = "Label12"
+        Label12.Size = New System.Drawing.Size(71, 13)
+        Label12.TabIndex = 24
+        Label12.Text = "Nome Câmera:"
+        '
+        'Label13
+        '
+        Label13.AutoSize = True
+        Label13.Location = New System.Drawing.Point(150, 257)
+        Label13.Name = "Label13"
+        Label13.Size = New System.Drawing.Size(73, 13)
+        Label13.TabIndex = 25
+        Label13.Text = "Endereco IP(1):"
+        '
+        'Label14
+        '
+        Label14.AutoSize = True
+        Label14.Location = New System.Drawing.Point(284, 257)
+        Label14.Name = "Label14"
+        Label14.Size = New System.Drawing.Size(74, 13)
+        Label14.TabIndex = 27
+        Label14.Text = "Endereco IP(2):"
+        '
+        'Label17
+        '
+        Label17.AutoSize = True
+        Label17.Location = New System.Drawing.Point(18, 286)
+        Label17.Name = "Label17"
+        Label17.Size = New System.Drawing.Size(76, 13)
+        Label17.TabIndex = 29
+        Label17.Text = "Modulo/Canal:"
+        '
+        'Label18
+        '
+        Label18.AutoSize = True
+        Label18.Location = New System.Drawing.Point(161, 286)
+        Label18.Name = "Label18"
+        Label18.Size = New System.Drawing.Size(34, 13)
+        Label18.TabIndex = 37
+        Label18.Text = "Hora :"
+        '
+        'ResultsGrid
+        '
+        Me.ResultsGrid.AllowUserToAddRows = False
+        Me.ResultsGrid.AllowUserToDeleteRows = False
+        Me.ResultsGrid.AllowUserToResizeColumns = False
+        Me.ResultsGrid.AllowUserToResizeRows = False
+        Me.ResultsGrid.AutoGenerateColumns = False
+        Me.ResultsGrid.BackgroundColor = System.Drawing.Color.AliceBlue
+        Me.ResultsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.ResultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.NameColumn, Me.CodeColumn, Me.DateColumn, Me.TimeColumn, Me.StatusColumn})
+        Me.ResultsGrid.DataSource = Me.ScreenBindingSource
+        Me.ResultsGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.ResultsGrid.Location = New System.Drawing.Point(12, 52)
+        Me.ResultsGrid.MultiSelect = False
+        Me.ResultsGrid.Name = "DataGridView1"
+        Me.ResultsGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.ResultsGrid.Size = New System.Drawing.Size(504, 288)
+        Me.ResultsGrid.TabIndex = 0
+        '
+        'NameColumn
+        '
+        Me.NameColumn.DataPropertyName = "Data"
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.AliceBlue
+        Me.NameColumn.DefaultCellStyle = DataGridViewCellStyle1
+        Me.NameColumn.HeaderText = "Data"
+        Me.NameColumn.Name = "Data"
+        Me.NameColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.NameColumn.Width = 125
+        '
+        'CodeColumn
+        '
+        Me.CodeColumn.DataPropertyName = "Local"
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.AliceBlue
+        Me.CodeColumn.DefaultCellStyle = DataGridViewCellStyle2
+        Me.CodeColumn.HeaderText = "Local"
+        Me.CodeColumn.Name = "Local"
+        Me.CodeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.CodeColumn.Width = 153
+        '
+        'DateColumn
+        '
+        Me.DateColumn.DataPropertyName = "Hora"
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.AliceBlue
+        Me.DateColumn.DefaultCellStyle = DataGridViewCellStyle3
+        Me.DateColumn.HeaderText = "Hora"
+        Me.DateColumn.Name = "Hora"
+        Me.DateColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DateColumn.Width = 70
+        '
+        'TimeColumn
+        '
+        Me.TimeColumn.DataPropertyName = "Status"
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle4.BackColor = System.Drawing.Color.AliceBlue
+        DataGridViewCellStyle4.Format = "N0"
+        DataGridViewCellStyle4.NullValue = Nothing
+        Me.TimeColumn.DefaultCellStyle = DataGridViewCellStyle4
+        Me.TimeColumn.HeaderText = "Stat."
+        Me.TimeColumn.Name = "Status"
+        Me.TimeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.TimeColumn.Width = 45
+        '
+        'StatusColumn
+        '
+        Me.StatusColumn.DataPropertyName = "Arquivo"
+        DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle5.BackColor = System.Drawing.Color.AliceBlue
+        Me.StatusColumn.DefaultCellStyle = DataGridViewCellStyle5
+        Me.StatusColumn.HeaderText = "Arq."
+        Me.StatusColumn.Name = "Arquivo"
+        Me.StatusColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.StatusColumn.Width = 50
+        '
+        'ScreenBindingSource
+        '
+        Me.ScreenBindingSource.DataMember = "Pesquisa"
+        Me.ScreenBindingSource.DataSource = Me.ControlData
+        '
+        'ControlData
+        '
+        Me.ControlData.DataSetName = "pccontrolDataSet"
+        Me.ControlData.SchemaSerializationMode = System.Data.SchemaSerializationMode.IncludeSchema
+        '
+        'NavigatorBar
+        '
+        Me.NavigatorBar.AddNewItem = Nothing
+        Me.NavigatorBar.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.NavigatorBar.CountItem = Me.CountLabel
+        Me.NavigatorBar.DeleteItem = Nothing
+        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddButton, Me.DeleteButton, Me.FirstSeparator, Me.SearchTextBox, Me.CountLabel, Me.SecondSeparator, Me.SaveButton, Me.CancelButton, Me.ThirdSeparator, Me.DeleteButton2, Me.ExportButton, Me.FourthSeparator, Me.ToolbarCountLabel, Me.ToolbarFilterBox, Me.HeightLabel, Me.ToolbarSearchBox, Me.PrintButton})
+        Me.NavigatorBar.Location = New System.Drawing.Point(0, 24)
+        Me.NavigatorBar.MoveFirstItem = Me.AddButton
+        Me.NavigatorBar.MoveLastItem = Me.CancelButton
+        Me.NavigatorBar.MoveNextItem = Me.SaveButton
+        Me.NavigatorBar.MovePreviousItem = Me.DeleteButton
+        Me.NavigatorBar.Name = "BindingNavigator1"
+        Me.NavigatorBar.PositionItem = Me.SearchTextBox
+        Me.NavigatorBar.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
+        Me.NavigatorBar.Size = New System.Drawing.Size(947, 25)
+        Me.NavigatorBar.TabIndex = 1
+        Me.NavigatorBar.Text = "BindingNavigator1"
+        '
+        'CountLabel
+        '
+        Me.CountLabel.Name = "BindingNavigatorCountItem"
+        Me.CountLabel.Size = New System.Drawing.Size(35, 22)
+        Me.CountLabel.Text = "de {0}"
+        Me.CountLabel.ToolTipText = "Número total de itens"
+        '
+        'AddButton
+        '
+        Me.AddButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.AddButton.Image = CType(resources.GetObject("BindingNavigatorMoveFirstItem.Image"), System.Drawing.Image)
+        Me.AddButton.Name = "BindingNavigatorMoveFirstItem"
+        Me.AddButton.RightToLeftAutoMirrorImage = True
+        Me.AddButton.Size = New System.Drawing.Size(23, 22)
+        Me.AddButton.Text = "Mover para o primeiro"
+        '
+        'DeleteButton
+        '
+        Me.DeleteButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.DeleteButton.Image = CType(resources.GetObject("BindingNavigatorMovePreviousItem.Image"), System.Drawing.Image)
+        Me.DeleteButton.Name = "BindingNavigatorMovePreviousItem"
+        Me.DeleteButton.RightToLeftAutoMirrorImage = True
+        Me.DeleteButton.Size = New System.Drawing.Size(23, 22)
+        Me.DeleteButton.Text = "Mover para o anterior"
+        '
+        'FirstSeparator
+        '
+        Me.FirstSeparator.Name = "BindingNavigatorSeparator"
+        Me.FirstSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'SearchTextBox
+        '
+        Me.SearchTextBox.AccessibleName = "Posição"
+        Me.SearchTextBox.AutoSize = False
+        Me.SearchTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.SearchTextBox.Name = "BindingNavigatorPositionItem"
+        Me.SearchTextBox.Size = New System.Drawing.Size(50, 23)
+        Me.SearchTextBox.Text = "0"
+        Me.SearchTextBox.ToolTipText = "Posição atual"
+        '
+        'SecondSeparator
+        '
+        Me.SecondSeparator.Name = "BindingNavigatorSeparator1"
+        Me.SecondSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'SaveButton
+        '
+        Me.SaveButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SaveButton.Image = CType(resources.GetObject("BindingNavigatorMoveNextItem.Image"), System.Drawing.Image)
+        Me.SaveButton.Name = "BindingNavigatorMoveNextItem"
+        Me.SaveButton.RightToLeftAutoMirrorImage = True
+        Me.SaveButton.Size = New System.Drawing.Size(23, 22)
+        Me.SaveButton.Text = "Mover para o próximo"
+        '
+        'CancelButton
+        '
+        Me.CancelButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.CancelButton.Image = CType(resources.GetObject("BindingNavigatorMoveLastItem.Image"), System.Drawing.Image)
+        Me.CancelButton.Name = "BindingNavigatorMoveLastItem"
+        Me.CancelButton.RightToLeftAutoMirrorImage = True
+        Me.CancelButton.Size = New System.Drawing.Size(23, 22)
+        Me.CancelButton.Text = "Mover para o último"
+        '
+        'ThirdSeparator
+        '
+        Me.ThirdSeparator.Name = "BindingNavigatorSeparator2"
+        Me.ThirdSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'DeleteButton2
+        '
+        Me.DeleteButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.DeleteButton2.Image = CType(resources.GetObject("FecharToolStripButton.Image"), System.Drawing.Image)
+        Me.DeleteButton2.Name = "FecharToolStripButton"
+        Me.DeleteButton2.RightToLeftAutoMirrorImage = True
+        Me.DeleteButton2.Size = New System.Drawing.Size(23, 22)
+        Me.DeleteButton2.Text = "Sair"
+        Me.DeleteButton2.ToolTipText = "Fechar a Janela"
+        '
+        'ExportButton
+        '
+        Me.ExportButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ExportButton.Image = CType(resources.GetObject("imprimirToolStripButtonBindingNavigator.Image"), System.Drawing.Image)
+        Me.ExportButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ExportButton.Name = "imprimirToolStripButtonBindingNavigator"
+        Me.ExportButton.Size = New System.Drawing.Size(23, 22)
+        Me.ExportButton.Text = "Imprimir"
+        Me.ExportButton.ToolTipText = "Imprimir"
+        '
+        'FourthSeparator
+        '
+        Me.FourthSeparator.Name = "FourthSeparator"
+        Me.FourthSeparator.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolbarCountLabel
+        '
+        Me.ToolbarCountLabel.Name = "ToolStripLabel1"
+        Me.ToolbarCountLabel.Size = New System.Drawing.Size(50, 22)
+        Me.ToolbarCountLabel.Text = "Calend 1:"
+        '
+        'ToolbarFilterBox
+        '
+        Me.ToolbarFilterBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.ToolbarFilterBox.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.ToolbarFilterBox.MaxLength = 4
+        Me.ToolbarFilterBox.Name = "ToolStripTextBox1"
+        Me.ToolbarFilterBox.Size = New System.Drawing.Size(30, 25)
+        Me.ToolbarFilterBox.Text = "0"
+        '
+        'HeightLabel
+        '
+        Me.HeightLabel.Name = "ToolStripLabel2"
+        Me.HeightLabel.Size = New System.Drawing.Size(42, 22)
+        Me.HeightLabel.Text = "Busca:"
+        '
+        'ToolbarSearchBox
+        '
+        Me.ToolbarSearchBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.ToolbarSearchBox.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.ToolbarSearchBox.MaxLength = 4
+        Me.ToolbarSearchBox.Name = "ToolStripTextBox2"
+        Me.ToolbarSearchBox.Size = New System.Drawing.Size(30, 25)
+        Me.ToolbarSearchBox.Text = "0"
+        '
+        'PrintButton
+        '
+        Me.PrintButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.PrintButton.Image = CType(resources.GetObject("BindingNavigatorSeparator3.Image"), System.Drawing.Image)
+        Me.PrintButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.PrintButton.Name = "BindingNavigatorSeparator3"
+        Me.PrintButton.Size = New System.Drawing.Size(23, 22)
+        Me.PrintButton.Text = "Pesquisar"
+        Me.PrintButton.ToolTipText = "Buscar"
+        '
+        'TitleTextBox
+        '
+        Me.TitleTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.PrimaryBindingSource, "Hora", True))
+        Me.TitleTextBox.Location = New System.Drawing.Point(99, 194)
+        Me.TitleTextBox.Name = "TextBox9"
+        Me.TitleTextBox.Size = New System.Drawing.Size(45, 20)
+        Me.TitleTextBox.TabIndex = 3
+        '
+        'PrimaryBindingSource
+        '
+        Me.PrimaryBindingSource.DataMember = "conpesquisa"
+        Me.PrimaryBindingSource.DataSource = Me.ControlData
+        '
+        'MenuBar
+        '
+        Me.MenuBar.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.MenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.HelpMenuItem, Me.HelpMenuItem2})
+        Me.MenuBar.Location = New System.Drawing.Point(0, 0)
+        Me.MenuBar.Name = "MenuStrip1"
+        Me.MenuBar.Size = New System.Drawing.Size(947, 24)
+        Me.MenuBar.TabIndex = 2
+        Me.MenuBar.Text = "MenuStrip1"
+        '
+        'FileMenu
+        '
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewMenuItem, Me.DeleteMenu, Me.CloseMenu})
+        Me.FileMenu.Name = "ArquivoToolStripMenuItem"
+        Me.FileMenu.Size = New System.Drawing.Size(61, 20)
+        Me.FileMenu.Text = "Arquivo"
+        '
+        'ViewMenuItem
+        '
+        Me.ViewMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ViewMenuItem.Image = CType(resources.GetObject("ImprimirToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.ViewMenuItem.Name = "ImprimirToolStripMenuItem"
+        Me.ViewMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.ViewMenuItem.Size = New System.Drawing.Size(230, 22)
+        Me.ViewMenuItem.Text = "Imprimir"
+        '
+        'DeleteMenu
+        '
+        Me.DeleteMenu.BackColor = System.Drawing.Color.AliceBlue
+        Me.DeleteMenu.Image = CType(resources.GetObject("ExcluirToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.DeleteMenu.Name = "ExcluirToolStripMenuItem"
+        Me.DeleteMenu.ShortcutKeys = System.Windows.Forms.Keys.Delete
+        Me.DeleteMenu.Size = New System.Drawing.Size(230, 22)
+        Me.DeleteMenu.Text = "Excluir"
+        '
+        'CloseMenu
+        '
+        Me.CloseMenu.BackColor = System.Drawing.Color.AliceBlue
+        Me.CloseMenu.Image = CType(resources.GetObject("SairToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.CloseMenu.Name = "SairToolStripMenuItem"
+        Me.CloseMenu.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.F), System.Windows.Forms.Keys)
+        Me.CloseMenu.Size = New System.Drawing.Size(230, 22)
+        Me.CloseMenu.Text = "Sair"
+        '
+        'HelpMenuItem
+        '
+        Me.HelpMenuItem.BackColor = System.Drawing.SystemColors.Control
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem, Me.EditMenuItem, Me.FileMenuItem})
+        Me.HelpMenuItem.Name = "PesquisaToolStripMenuItem"
+        Me.HelpMenuItem.Size = New System.Drawing.Size(84, 20)
+        Me.HelpMenuItem.Text = "Ferramentas"
+        '
+        'ExitMenuItem
+        '
+        Me.ExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExitMenuItem.Image = CType(resources.GetObject("PesquisarToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.ExitMenuItem.Name = "PesquisarToolStripMenuItem"
+        Me.ExitMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F12
+        Me.ExitMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.ExitMenuItem.Text = "Pesquisar"
+        '
+        'EditMenuItem
+        '
+        Me.EditMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.EditMenuItem.Image = CType(resources.GetObject("AjudaToolStripMenuItem1.Image"), System.Drawing.Image)
+        Me.EditMenuItem.Name = "AjudaToolStripMenuItem1"
+        Me.EditMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.EditMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.EditMenuItem.Text = "Imprimir"
+        '
+        'FileMenuItem
+        '
+        Me.FileMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.FileMenuItem.Image = CType(resources.GetObject("AjudaToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.FileMenuItem.Name = "AjudaToolStripMenuItem"
+        Me.FileMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.FileMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.FileMenuItem.Text = "Visualização"
+        '
+        'HelpMenuItem2
+        '
+        Me.HelpMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem2})
+        Me.HelpMenuItem2.Name = "HelpMenuItem2"
+        Me.HelpMenuItem2.Size = New System.Drawing.Size(60, 20)
+        Me.HelpMenuItem2.Text = "Ajuda"
+        '
+        'ExitMenuItem2
+        '
+        Me.ExitMenuItem2.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExitMenuItem2.Image = CType(resources.GetObject("ExitMenuItem2.Image"), System.Drawing.Image)
+        Me.ExitMenuItem2.Name = "ExitMenuItem2"
+        Me.ExitMenuItem2.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.ExitMenuItem2.Size = New System.Drawing.Size(124, 22)
+        Me.ExitMenuItem2.Text = "Ajuda"
+        '
+        'EndDatePicker
+        '
+        Me.EndDatePicker.CalendarMonthBackground = System.Drawing.Color.AliceBlue
+        Me.EndDatePicker.Checked = False
+        Me.EndDatePicker.Enabled = False
+        Me.EndDatePicker.Format = System.Windows.Forms.DateTimePickerFormat.[Short]
+        Me.EndDatePicker.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.EndDatePicker.Location = New System.Drawing.Point(308, 29)
+        Me.EndDatePicker.Name = "DateTimePicker1"
+        Me.EndDatePicker.Size = New System.Drawing.Size(116, 20)
+        Me.EndDatePicker.TabIndex = 22
+        Me.EndDatePicker.Value = New Date(2010, 4, 6, 0, 0, 0, 0)
+        '
+        'OptionsGroupBox
+        '
+        Me.OptionsGroupBox.BackgroundImage = CType(resources.GetObject("GroupBox1.BackgroundImage"), System.Drawing.Image)
+        Me.OptionsGroupBox.Controls.Add(Label5)
+        Me.OptionsGroupBox.Controls.Add(Label4)
+        Me.OptionsGroupBox.Controls.Add(Me.EndDatePicker2)
+        Me.OptionsGroupBox.Controls.Add(Me.SearchButton)
+        Me.OptionsGroupBox.Controls.Add(Me.ExitButton)
+        Me.OptionsGroupBox.Controls.Add(Me.EndDatePicker)
+        Me.OptionsGroupBox.Controls.Add(Me.CameraRadio)
+        Me.OptionsGroupBox.Controls.Add(Me.FirstOptionRadio)
+        Me.OptionsGroupBox.Controls.Add(Me.AllRadio)
+        Me.OptionsGroupBox.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.OptionsGroupBox.Location = New System.Drawing.Point(12, 346)
+        Me.OptionsGroupBox.Name = "GroupBox1"
+        Me.OptionsGroupBox.Size = New System.Drawing.Size(504, 66)
+        Me.OptionsGroupBox.TabIndex = 9
+        Me.OptionsGroupBox.TabStop = False
+        Me.OptionsGroupBox.Text = "Pesquisar"
+        '
+        'EndDatePicker2
+        '
+        Me.EndDatePicker2.CalendarMonthBackground = System.Drawing.Color.AliceBlue
+        Me.EndDatePicker2.Checked = False
+        Me.EndDatePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.EndDatePicker2.Location = New System.Drawing.Point(186, 29)
+        Me.EndDatePicker2.Name = "RT2"
+        Me.EndDatePicker2.ShowCheckBox = True
+        Me.EndDatePicker2.Size = New System.Drawing.Size(116, 20)
+        Me.EndDatePicker2.TabIndex = 21
+        Me.EndDatePicker2.Value = New Date(2010, 4, 19, 0, 0, 0, 0)
+        '
+        'SearchButton
+        '
+        Me.SearchButton.BackColor = System.Drawing.Color.AliceBlue
+        Me.SearchButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.SearchButton.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.SearchButton.Location = New System.Drawing.Point(430, 13)
+        Me.SearchButton.Name = "Button2"
+        Me.SearchButton.Size = New System.Drawing.Size(68, 22)
+        Me.SearchButton.TabIndex = 10
+        Me.SearchButton.Text = "Pesquisar"
+        Me.SearchButton.UseVisualStyleBackColor = False
+        '
+        'ExitButton
+        '
+        Me.ExitButton.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExitButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ExitButton.ForeColor = System.Drawing.Color.Red
+        Me.ExitButton.Location = New System.Drawing.Point(430, 37)
+        Me.ExitButton.Name = "Button3"
+        Me.ExitButton.Size = New System.Drawing.Size(68, 23)
+        Me.ExitButton.TabIndex = 11
+        Me.ExitButton.Text = "Todos"
+        Me.ExitButton.UseVisualStyleBackColor = False
+        '
+        'CameraRadio
+        '
+        Me.CameraRadio.AutoSize = True
+        Me.CameraRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.CameraRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.CameraRadio.Location = New System.Drawing.Point(122, 29)
+        Me.CameraRadio.Name = "rbna"
+        Me.CameraRadio.Size = New System.Drawing.Size(61, 17)
+        Me.CameraRadio.TabIndex = 2
+        Me.CameraRadio.Text = "Offline"
+        Me.CameraRadio.UseVisualStyleBackColor = True
+        '
+        'FirstOptionRadio
+        '
+        Me.FirstOptionRadio.AutoSize = True
+        Me.FirstOptionRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.FirstOptionRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.FirstOptionRadio.Location = New System.Drawing.Point(67, 29)
+        Me.FirstOptionRadio.Name = "rbvalid"
+        Me.FirstOptionRadio.Size = New System.Drawing.Size(46, 17)
+        Me.FirstOptionRadio.TabIndex = 1
+        Me.FirstOptionRadio.Text = "Ativo"
+        Me.FirstOptionRadio.UseVisualStyleBackColor = True
+        '
+        'AllRadio
+        '
+        Me.AllRadio.AutoSize = True
+        Me.AllRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.AllRadio.Checked = True
+        Me.AllRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.AllRadio.Location = New System.Drawing.Point(6, 29)
+        Me.AllRadio.Name = "rbtodos"
+        Me.AllRadio.Size = New System.Drawing.Size(55, 17)
+        Me.AllRadio.TabIndex = 0
+        Me.AllRadio.TabStop = True
+        Me.AllRadio.Text = "Todos"
+        Me.AllRadio.UseVisualStyleBackColor = True
+        '
+        'ScreenNameTextBox
+        '
+        Me.ScreenNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ScreenBindingSource, "Hora", True))
+        Me.ScreenNameTextBox.Location = New System.Drawing.Point(209, 194)
+        Me.ScreenNameTextBox.Name = "TextBox2"
+        Me.ScreenNameTextBox.Size = New System.Drawing.Size(48, 20)
+        Me.ScreenNameTextBox.TabIndex = 10
+        '
+        'CameraNameTextBox
+        '
+        Me.CameraNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.CameraBindingSource, "Hora", True))
+        Me.CameraNameTextBox.Location = New System.Drawing.Point(349, 194)
+        Me.CameraNameTextBox.Name = "TextBox4"
+        Me.CameraNameTextBox.Size = New System.Drawing.Size(46, 20)
+        Me.CameraNameTextBox.TabIndex = 11
+        '
+        'CameraBindingSource
+        '
+        Me.CameraBindingSource.DataMember = "Cameras"
+        Me.CameraBindingSource.DataSource = Me.ControlData
+        '
+        'SearchQueryTextBox
+        '
+        Me.SearchQueryTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Campo3", True))
+        Me.SearchQueryTextBox.Location = New System.Drawing.Point(451, 194)
+        Me.SearchQueryTextBox.Name = "TextBox8"
+        Me.SearchQueryTextBox.Size = New System.Drawing.Size(49, 20)
+        Me.SearchQueryTextBox.TabIndex = 14
+        '
+        'ResultBindingSource
+        '
+        Me.ResultBindingSource.DataMember = "tela"
+        Me.ResultBindingSource.DataSource = Me.ControlData
+        '
+        'KeywordTextBox
+        '
+        Me.KeywordTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SearchResultsSource, "Hora", True))
+        Me.KeywordTextBox.Location = New System.Drawing.Point(209, 220)
+        Me.KeywordTextBox.Name = "TextBox7"
+        Me.KeywordTextBox.Size = New System.Drawing.Size(48, 20)
+        Me.KeywordTextBox.TabIndex = 18
+        '
+        'SearchResultsSource
+        '
+        Me.SearchResultsSource.DataMember = "Enderecos"
+        Me.SearchResultsSource.DataSource = Me.ControlData
+        '
+        'CodeMaskedBox
+        '
+        Me.CodeMaskedBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Data", True))
+        Me.CodeMaskedBox.Location = New System.Drawing.Point(275, 223)
+        Me.CodeMaskedBox.Mask = "00/00/00"
+        Me.CodeMaskedBox.Name = "TextBox11"
+        Me.CodeMaskedBox.Size = New System.Drawing.Size(76, 20)
+        Me.CodeMaskedBox.TabIndex = 21
+        Me.CodeMaskedBox.ValidatingType = GetType(Date)
+        '
+        'EndDateText
+        '
+        Me.EndDateText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Hora", True))
+        Me.EndDateText.Location = New System.Drawing.Point(369, 223)
+        Me.EndDateText.Mask = "00/00/00"
+        Me.EndDateText.Name = "TextBox12"
+        Me.EndDateText.Size = New System.Drawing.Size(76, 20)
+        Me.EndDateText.TabIndex = 22
+        Me.EndDateText.ValidatingType = GetType(Date)
+        '
+        'DetailTextBox
+        '
+        Me.DetailTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ImagesBindingSource, "Hora", True))
+        Me.DetailTextBox.Location = New System.Drawing.Point(95, 220)
+        Me.DetailTextBox.Name = "TextBox16"
+        Me.DetailTextBox.Size = New System.Drawing.Size(49, 20)
+        Me.DetailTextBox.TabIndex = 24
+        '
+        'ImagesBindingSource
+        '
+        Me.ImagesBindingSource.DataMember = "Imagens"
+        Me.ImagesBindingSource.DataSource = Me.ControlData
+        '
+        'AccountSearchTextBox
+        '
+        Me.AccountSearchTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.PageBindingSource, "Hora", True))
+        Me.AccountSearchTextBox.Location = New System.Drawing.Point(92, 254)
+        Me.AccountSearchTextBox.Name = "TextBox19"
+        Me.AccountSearchTextBox.Size = New System.Drawing.Size(52, 20)
+        Me.AccountSearchTextBox.TabIndex = 25
+        '
+        'PageBindingSource
+        '
+        Me.PageBindingSource.DataMember = "conteladata"
+        Me.PageBindingSource.DataSource = Me.ControlData
+        '
+        'ClientTextBox
+        '
+        Me.ClientTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AccountSearchBindingSource, "Hora", True))
+        Me.ClientTextBox.Location = New System.Drawing.Point(229, 254)
+        Me.ClientTextBox.Name = "TextBox21"
+        Me.ClientTextBox.Size = New System.Drawing.Size(49, 20)
+        Me.ClientTextBox.TabIndex = 26
+        '
+        'AccountSearchBindingSource
+        '
+        Me.AccountSearchBindingSource.DataMember = "contelapesq"
+        Me.AccountSearchBindingSource.DataSource = Me.ControlData
+        '
+        'CameraTextBox
+        '
+        Me.CameraTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ClientBindingSource, "Hora", True))
+        Me.CameraTextBox.Location = New System.Drawing.Point(364, 254)
+        Me.CameraTextBox.Name = "TextBox23"
+        Me.CameraTextBox.Size = New System.Drawing.Size(52, 20)
+        Me.CameraTextBox.TabIndex = 28
+        '
+        'ClientBindingSource
+        '
+        Me.ClientBindingSource.DataMember = "concamdata"
+        Me.ClientBindingSource.DataSource = Me.ControlData
+        '
+        'CameraSearchTextBox
+        '
+        Me.CameraSearchTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.CameraBindingSource2, "Hora", True))
+        Me.CameraSearchTextBox.Location = New System.Drawing.Point(99, 283)
+        Me.CameraSearchTextBox.Name = "CameraSearchTextBox"
+        Me.CameraSearchTextBox.Size = New System.Drawing.Size(45, 20)
+        Me.CameraSearchTextBox.TabIndex = 30
+        '
+        'CameraBindingSource2
+        '
+        Me.CameraBindingSource2.DataMember = "concampesq"
+        Me.CameraBindingSource2.DataSource = Me.ControlData
+        '
+        'EmptyPictureBox
+        '
+        Me.EmptyPictureBox.Image = CType(resources.GetObject("PictureBox19.Image"), System.Drawing.Image)
+        Me.EmptyPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.EmptyPictureBox.Name = "PictureBox19"
+        Me.EmptyPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.EmptyPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.EmptyPictureBox.TabIndex = 35
+        Me.EmptyPictureBox.TabStop = False
+        Me.EmptyPictureBox.Visible = False
+        '
+        'LogoPictureBox
+        '
+        Me.LogoPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.LogoPictureBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.CameraBindingSource2, "Arquivo", True))
+        Me.LogoPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.LogoPictureBox.Name = "PictureBox18"
+        Me.LogoPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.LogoPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.LogoPictureBox.TabIndex = 34
+        Me.LogoPictureBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.LogoPictureBox, "Clique com o botão direito para exibir menu")
+        Me.LogoPictureBox.Visible = False
+        '
+        'PreviewPictureBox
+        '
+        Me.PreviewPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PreviewPictureBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.ClientBindingSource, "Arquivo", True))
+        Me.PreviewPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.PreviewPictureBox.Name = "PictureBox4"
+        Me.PreviewPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.PreviewPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PreviewPictureBox.TabIndex = 33
+        Me.PreviewPictureBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.PreviewPictureBox, "Clique com o botão direito para exibir menu")
+        Me.PreviewPictureBox.Visible = False
+        '
+        'ThumbnailPictureBox
+        '
+        Me.ThumbnailPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ThumbnailPictureBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.AccountSearchBindingSource, "Arquivo", True))
+        Me.ThumbnailPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.ThumbnailPictureBox.Name = "PictureBox11"
+        Me.ThumbnailPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.ThumbnailPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ThumbnailPictureBox.TabIndex = 32
+        Me.ThumbnailPictureBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.ThumbnailPictureBox, "Clique com o botão direito para exibir menu")
+        Me.ThumbnailPictureBox.Visible = False
+        '
+        'SecondaryPictureBox
+        '
+        Me.SecondaryPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.SecondaryPictureBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.PageBindingSource, "Arquivo", True))
+        Me.SecondaryPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.SecondaryPictureBox.Name = "PictureBox13"
+        Me.SecondaryPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.SecondaryPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.SecondaryPictureBox.TabIndex = 31
+        Me.SecondaryPictureBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.SecondaryPictureBox, "Clique com o botão direito para exibir menu")
+        Me.SecondaryPictureBox.Visible = False
+        '
+        'PrimaryPictureBox
+        '
+        Me.PrimaryPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PrimaryPictureBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.SearchResultsSource, "Arquivo", True))
+        Me.PrimaryPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.PrimaryPictureBox.Name = "PictureBox17"
+        Me.PrimaryPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.PrimaryPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PrimaryPictureBox.TabIndex = 23
+        Me.PrimaryPictureBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.PrimaryPictureBox, "Clique com o botão direito para exibir menu")
+        Me.PrimaryPictureBox.Visible = False
+        '
+        'ThirdPreviewBox
+        '
+        Me.ThirdPreviewBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ThirdPreviewBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.ImagesBindingSource, "Arquivo", True))
+        Me.ThirdPreviewBox.Location = New System.Drawing.Point(522, 52)
+        Me.ThirdPreviewBox.Name = "PictureBox7"
+        Me.ThirdPreviewBox.Size = New System.Drawing.Size(416, 360)
+        Me.ThirdPreviewBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.ThirdPreviewBox.TabIndex = 19
+        Me.ThirdPreviewBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.ThirdPreviewBox, "Clique com o botão direito para exibir menu")
+        Me.ThirdPreviewBox.Visible = False
+        '
+        'SecondPreviewBox
+        '
+        Me.SecondPreviewBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.SecondPreviewBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.CameraBindingSource, "Arquivo", True))
+        Me.SecondPreviewBox.Location = New System.Drawing.Point(522, 52)
+        Me.SecondPreviewBox.Name = "PictureBox12"
+        Me.SecondPreviewBox.Size = New System.Drawing.Size(416, 360)
+        Me.SecondPreviewBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.SecondPreviewBox.TabIndex = 13
+        Me.SecondPreviewBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.SecondPreviewBox, "Clique com o botão direito para exibir menu")
+        Me.SecondPreviewBox.Visible = False
+        '
+        'FirstPreviewBox
+        '
+        Me.FirstPreviewBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FirstPreviewBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.ScreenBindingSource, "Arquivo", True))
+        Me.FirstPreviewBox.Location = New System.Drawing.Point(522, 52)
+        Me.FirstPreviewBox.Name = "PictureBox9"
+        Me.FirstPreviewBox.Size = New System.Drawing.Size(416, 360)
+        Me.FirstPreviewBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.FirstPreviewBox.TabIndex = 12
+        Me.FirstPreviewBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.FirstPreviewBox, "Clique com o botão direito para exibir menu")
+        Me.FirstPreviewBox.Visible = False
+        '
+        'LogoPictureBox2
+        '
+        Me.LogoPictureBox2.Cursor = System.Windows.Forms.Cursors.Default
+        Me.LogoPictureBox2.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.PrimaryBindingSource, "Arquivo", True))
+        Me.LogoPictureBox2.Location = New System.Drawing.Point(522, 52)
+        Me.LogoPictureBox2.Name = "PictureBox16"
+        Me.LogoPictureBox2.Size = New System.Drawing.Size(416, 360)
+        Me.LogoPictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.LogoPictureBox2.TabIndex = 5
+        Me.LogoPictureBox2.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.LogoPictureBox2, "Clique com o botão direito para exibir menu")
+        '
+        'BannerPictureBox
+        '
+        Me.BannerPictureBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.BannerPictureBox.Location = New System.Drawing.Point(522, 52)
+        Me.BannerPictureBox.Name = "PictureBox10"
+        Me.BannerPictureBox.Size = New System.Drawing.Size(416, 360)
+        Me.BannerPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.BannerPictureBox.TabIndex = 36
+        Me.BannerPictureBox.TabStop = False
+        Me.HelpTooltip.SetToolTip(Me.BannerPictureBox, "Clique com o botão direito para exibir menu")
+        Me.BannerPictureBox.Visible = False
+        '
+        'ReportPreviewDialog
+        '
+        Me.ReportPreviewDialog.AutoScrollMargin = New System.Drawing.Size(0, 0)
+        Me.ReportPreviewDialog.AutoScrollMinSize = New System.Drawing.Size(0, 0)
+        Me.ReportPreviewDialog.ClientSize = New System.Drawing.Size(400, 300)
+        Me.ReportPreviewDialog.Enabled = True
+        Me.ReportPreviewDialog.Icon = CType(resources.GetObject("ppreview.Icon"), System.Drawing.Icon)
+        Me.ReportPreviewDialog.Name = "ppreview"
+        Me.ReportPreviewDialog.Visible = False
+        '
+        'ImageTextBox
+        '
+        Me.ImageTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ReportBindingSource, "Hora", True))
+        Me.ImageTextBox.Location = New System.Drawing.Point(201, 283)
+        Me.ImageTextBox.Name = "TextBox5"
+        Me.ImageTextBox.Size = New System.Drawing.Size(56, 20)
+        Me.ImageTextBox.TabIndex = 38
+        '
+        'ReportBindingSource
+        '
+        Me.ReportBindingSource.DataMember = "devicesinfo"
+        Me.ReportBindingSource.DataSource = Me.ControlData
+        '
+        'ConImagensAdapter
+        '
+        Me.ConImagensAdapter.ClearBeforeFill = True
+        '
+        'ConImgDataAdapter
+        '
+        Me.ConImgDataAdapter.ClearBeforeFill = True
+        '
+        'ConScreenAdapter
+        '
+        Me.ConScreenAdapter.ClearBeforeFill = True
+        '
+        'CameraAdapter
+        '
+        Me.CameraAdapter.ClearBeforeFill = True
+        '
+        'SearchAdapter
+        '
+        Me.SearchAdapter.ClearBeforeFill = True
+        '
+        'ConSearchAdapter
+        '
+        Me.ConSearchAdapter.ClearBeforeFill = True
+        '
+        'AccountTableAdapter
+        '
+        Me.AccountTableAdapter.ClearBeforeFill = True
+        '
+        'AccountSearchTableAdapter
+        '
+        Me.AccountSearchTableAdapter.ClearBeforeFill = True
+        '
+        'CameraTableAdapter
+        '
+        Me.CameraTableAdapter.ClearBeforeFill = True
+        '
+        'CameraSearchTableAdapter
+        '
+        Me.CameraSearchTableAdapter.ClearBeforeFill = True
+        '
+        'ImageTableAdapter
+        '
+        Me.ImageTableAdapter.ClearBeforeFill = True
+        '
+        'frmarquivo
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Inherit
+        Me.BackgroundImage = CType(resources.GetObject("$this.BackgroundImage"), System.Drawing.Image)
+        Me.ClientSize = New System.Drawing.Size(947, 422)
+        Me.Controls.Add(Me.EmptyPictureBox)
+        Me.Controls.Add(Me.BannerPictureBox)
+        Me.Controls.Add(Me.LogoPictureBox)
+        Me.Controls.Add(Me.PreviewPictureBox)
+        Me.Controls.Add(Me.ThumbnailPictureBox)
+        Me.Controls.Add(Me.SecondaryPictureBox)
+        Me.Controls.Add(Me.PrimaryPictureBox)
+        Me.Controls.Add(Me.ThirdPreviewBox)
+        Me.Controls.Add(Me.SecondPreviewBox)
+        Me.Controls.Add(Me.FirstPreviewBox)
+        Me.Controls.Add(Me.OptionsGroupBox)
+        Me.Controls.Add(Me.LogoPictureBox2)
+        Me.Controls.Add(Me.NavigatorBar)
+        Me.Controls.Add(Me.MenuBar)
+        Me.Controls.Add(Me.ResultsGrid)
+        Me.Controls.Add(Label17)
+        Me.Controls.Add(Me.CameraSearchTextBox)
+        Me.Controls.Add(Label14)
+        Me.Controls.Add(Me.CameraTextBox)
+        Me.Controls.Add(Label13)
+        Me.Controls.Add(Me.ClientTextBox)
+        Me.Controls.Add(Label12)
+        Me.Controls.Add(Me.AccountSearchTextBox)
+        Me.Controls.Add(Me.DetailTextBox)
+        Me.Controls.Add(Me.EndDateText)
+        Me.Controls.Add(Me.CodeMaskedBox)
+        Me.Controls.Add(Label11)
+        Me.Controls.Add(Label10)
+        Me.Controls.Add(Me.KeywordTextBox)
+        Me.Controls.Add(Label9)
+        Me.Controls.Add(Me.SearchQueryTextBox)
+        Me.Controls.Add(Label7)
+        Me.Controls.Add(Me.CameraNameTextBox)
+        Me.Controls.Add(Label6)
+        Me.Controls.Add(Me.ScreenNameTextBox)
+        Me.Controls.Add(Label8)
+        Me.Controls.Add(Me.TitleTextBox)
+        Me.Controls.Add(Label18)
+        Me.Controls.Add(Me.ImageTextBox)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MenuBar
+        Me.MaximizeBox = False
+        Me.Name = "frmarquivo"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Arquivo"
+        CType(Me.ResultsGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ScreenBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ControlData, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NavigatorBar, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.NavigatorBar.ResumeLayout(False)
+        Me.NavigatorBar.PerformLayout()
+        CType(Me.PrimaryBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuBar.ResumeLayout(False)
+        Me.MenuBar.PerformLayout()
+        Me.OptionsGroupBox.ResumeLayout(False)
+        Me.OptionsGroupBox.PerformLayout()
+        CType(Me.CameraBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ResultBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SearchResultsSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ImagesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PageBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AccountSearchBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ClientBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CameraBindingSource2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.EmptyPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PreviewPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ThumbnailPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SecondaryPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PrimaryPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ThirdPreviewBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SecondPreviewBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.FirstPreviewBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LogoPictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BannerPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ReportBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class
+End Namespace

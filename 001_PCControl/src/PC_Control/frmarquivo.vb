@@ -1,0 +1,65 @@
+Namespace PC_Control
+Partial Class frmarquivo
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Declared WithEvents so that Handles clauses in this class can subscribe to their events.
+    ''' Assigning a new object to one of these fields detaches its handlers from the old object and
+    ''' attaches them to the new one.
+    ''' </summary>
+    Friend WithEvents PrimaryPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents DetailTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PageBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AccountTableAdapter As PC_Control.pccontrolDataSetTableAdapters.conteladataTableAdapter
+    Friend WithEvents AccountSearchTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents AccountSearchBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AccountSearchTableAdapter As PC_Control.pccontrolDataSetTableAdapters.contelapesqTableAdapter
+    Friend WithEvents ClientTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ClientBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents CameraTableAdapter As PC_Control.pccontrolDataSetTableAdapters.concamdataTableAdapter
+    Friend WithEvents CameraTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CameraBindingSource2 As System.Windows.Forms.BindingSource
+    Friend WithEvents CameraSearchTableAdapter As PC_Control.pccontrolDataSetTableAdapters.concampesqTableAdapter
+    Friend WithEvents CameraSearchTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SecondaryPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ThumbnailPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents PreviewPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents EmptyPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BannerPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ReportDocument As System.Drawing.Printing.PrintDocument
+    Friend WithEvents ReportPreviewDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents ToolbarSearchBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents HeightLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolbarFilterBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolbarCountLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ViewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReportBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ImageTableAdapter As PC_Control.pccontrolDataSetTableAdapters.imagensTableAdapter
+    Friend WithEvents ImageTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DeleteMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DeleteButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents HelpTooltip As System.Windows.Forms.ToolTip
+    Friend WithEvents ExitButton As System.Windows.Forms.Button
+    Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CodeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TimeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents StatusColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+
+    ''' <summary>
+    ''' This runs on every close request and never sets e.Cancel, so this handler itself never stops
+    ''' the form from closing.
+    ''' </summary>
+    Private Sub ReopenMainFormOnClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' My.Forms returns each form's default instance and creates one if none exists. Reading
+        ' MainMenu.Visible can therefore build a new, hidden MainMenu and lead to MainWindow being
+        ' shown. The test reads MainMenu but shows MainWindow, and these are two separate forms.
+        If Not My.Forms.MainMenu.Visible Then My.Forms.MainWindow.Show()
+    End Sub
+End Class
+End Namespace

@@ -1,0 +1,315 @@
+Namespace PC_Control.pccontrolDataSetTableAdapters
+    
+    '''<summary>
+    '''Represents the connection and commands used to retrieve and save data.
+    '''</summary>
+    <Global.System.ComponentModel.DesignerCategoryAttribute("code"),  _
+     Global.System.ComponentModel.ToolboxItem(true),  _
+     Global.System.ComponentModel.DataObjectAttribute(true),  _
+     Global.System.ComponentModel.DesignerAttribute("Microsoft.VSDesigner.DataSource.Design.TableAdapterDesigner, Microsoft.VSDesigner"& _ 
+        ", Version=10.0.0.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a"),  _
+     Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+    Public Class regaTableAdapter
+        Inherits Global.System.ComponentModel.Component
+        
+        Private WithEvents Adapter As Global.System.Data.OleDb.OleDbDataAdapter
+        
+        Private _connection As Global.System.Data.OleDb.OleDbConnection
+        
+        Private commands() As Global.System.Data.OleDb.OleDbCommand
+        
+        Private _clearBeforeFill As Boolean
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private ReadOnly Property DataAdapter() As Global.System.Data.OleDb.OleDbDataAdapter
+            Get
+                If (Me.Adapter Is Nothing) Then
+                    Me.InitAdapter
+                End If
+                Return Me.Adapter
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Friend Property Connection() As Global.System.Data.OleDb.OleDbConnection
+            Get
+                If (Me._connection Is Nothing) Then
+                    Me.InitConnection
+                End If
+                Return Me._connection
+            End Get
+            Set
+                Me._connection = value
+                If (Not (Me.DataAdapter.InsertCommand) Is Nothing) Then
+                    Me.DataAdapter.InsertCommand.Connection = value
+                End If
+                If (Not (Me.DataAdapter.DeleteCommand) Is Nothing) Then
+                    Me.DataAdapter.DeleteCommand.Connection = value
+                End If
+                If (Not (Me.DataAdapter.UpdateCommand) Is Nothing) Then
+                    Me.DataAdapter.UpdateCommand.Connection = value
+                End If
+                Dim i As Integer = 0
+                Do While (i < Me.CommandCollection.Length)
+                    If (Not (Me.CommandCollection(i)) Is Nothing) Then
+                        CType(Me.CommandCollection(i),Global.System.Data.OleDb.OleDbCommand).Connection = value
+                    End If
+                    i = (i + 1)
+                Loop
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Protected ReadOnly Property CommandCollection() As Global.System.Data.OleDb.OleDbCommand()
+            Get
+                If (Me.commands Is Nothing) Then
+                    Me.InitCommandCollection
+                End If
+                Return Me.commands
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitAdapter()
+            Me.Adapter = New Global.System.Data.OleDb.OleDbDataAdapter()
+            Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
+            tableMapping.SourceTable = "rega"
+            tableMapping.DataSetTable = "rega"
+            tableMapping.ColumnMappings.Add("idchave", "idchave")
+            tableMapping.ColumnMappings.Add("chave", "chave")
+            tableMapping.ColumnMappings.Add("rgnome", "rgnome")
+            Me.Adapter.TableMappings.Add(tableMapping)
+            Me.Adapter.DeleteCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me.Adapter.DeleteCommand.Connection = Me.Connection
+            Me.Adapter.DeleteCommand.CommandText = "DELETE FROM `rega` WHERE ((`idchave` = ?) AND ((? = 1 AND `chave` IS NULL) OR (`ch"& _ 
+                "ave` = ?)) AND ((? = 1 AND `rgnome` IS NULL) OR (`rgnome` = ?)))"
+            Me.Adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
+            Dim param As Global.System.Data.OleDb.OleDbParameter = Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_idchave", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "idchave", Global.System.Data.DataRowVersion.Original, false, Nothing))
+            param = Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Is_Null_Original_chave", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "chave", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            param = Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_chave", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "chave", Global.System.Data.DataRowVersion.Original, false, Nothing))
+            param = Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Is_Null_Original_rgnome", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "rgnome", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            param = Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_rgnome", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "rgnome", Global.System.Data.DataRowVersion.Original, false, Nothing))
+            Me.Adapter.InsertCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me.Adapter.InsertCommand.Connection = Me.Connection
+            Me.Adapter.InsertCommand.CommandText = "INSERT INTO `rega` (`chave`, `rgnome`) VALUES (?, ?)"
+            Me.Adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
+            param = Me.Adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("chave", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "chave", Global.System.Data.DataRowVersion.Current, false, Nothing))
+            param = Me.Adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("rgnome", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "rgnome", Global.System.Data.DataRowVersion.Current, false, Nothing))
+            Me.Adapter.UpdateCommand = New Global.System.Data.OleDb.OleDbCommand()
+            Me.Adapter.UpdateCommand.Connection = Me.Connection
+            Me.Adapter.UpdateCommand.CommandText = "UPDATE `rega` SET `chave` = ?, `rgnome` = ? WHERE ((`idchave` = ?) AND ((? = 1 AN"& _ 
+                "D `chave` IS NULL) OR (`chave` = ?)) AND ((? = 1 AND `rgnome` IS NULL) OR (`rgno"& _ 
+                "me` = ?)))"
+            Me.Adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("chave", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "chave", Global.System.Data.DataRowVersion.Current, false, Nothing))
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("rgnome", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "rgnome", Global.System.Data.DataRowVersion.Current, false, Nothing))
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_idchave", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "idchave", Global.System.Data.DataRowVersion.Original, false, Nothing))
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Is_Null_Original_chave", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "chave", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_chave", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "chave", Global.System.Data.DataRowVersion.Original, false, Nothing))
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Is_Null_Original_rgnome", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "rgnome", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            param = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_rgnome", Global.System.Data.OleDb.OleDbType.VarWChar, 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "rgnome", Global.System.Data.DataRowVersion.Original, false, Nothing))
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitConnection()
+            Me._connection = New Global.System.Data.OleDb.OleDbConnection()
+            Me._connection.ConnectionString = My.MySettings.Default.pccontrolConnectionString
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")>  _
+        Private Sub InitCommandCollection()
+            Me.commands = New Global.System.Data.OleDb.OleDbCommand(0) {}
+            Me.commands(0) = New Global.System.Data.OleDb.OleDbCommand()
+            Me.commands(0).Connection = Me.Connection
+            Me.commands(0).CommandText = "SELECT idchave, chave, rgnome FROM rega"
+            Me.commands(0).CommandType = Global.System.Data.CommandType.Text
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Fill, true)>  _
+        Public Overloads Overridable Function Fill(ByVal dataTable As pccontrolDataSet.regaDataTable) As Integer
+            Me.DataAdapter.SelectCommand = Me.CommandCollection(0)
+            If (Me.ClearBeforeFill = true) Then
+                dataTable.Clear
+            End If
+            Dim returnValue As Integer = Me.DataAdapter.Fill(dataTable)
+            Return returnValue
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.[Select], true)>  _
+        Public Overloads Overridable Function GetData() As pccontrolDataSet.regaDataTable
+            Me.DataAdapter.SelectCommand = Me.CommandCollection(0)
+            Dim dataTable As pccontrolDataSet.regaDataTable = New pccontrolDataSet.regaDataTable()
+            Me.DataAdapter.Fill(dataTable)
+            Return dataTable
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataTable As pccontrolDataSet.regaDataTable) As Integer
+            Return Me.DataAdapter.Update(dataTable)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataSet As pccontrolDataSet) As Integer
+            Return Me.DataAdapter.Update(dataSet, "rega")
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRow As Global.System.Data.DataRow) As Integer
+            Return Me.DataAdapter.Update(New Global.System.Data.DataRow() {dataRow})
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter")>  _
+        Public Overloads Overridable Function Update(ByVal dataRows() As Global.System.Data.DataRow) As Integer
+            Return Me.DataAdapter.Update(dataRows)
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Delete, true)>  _
+        Public Overloads Overridable Function Delete(ByVal Original_idchave As Integer, ByVal Original_chave As String, ByVal Original_rgnome As String) As Integer
+            Me.DataAdapter.DeleteCommand.Parameters(0).Value = CType(Original_idchave,Integer)
+            If (Original_chave Is Nothing) Then
+                Me.DataAdapter.DeleteCommand.Parameters(1).Value = CType(1,Object)
+                Me.DataAdapter.DeleteCommand.Parameters(2).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.DeleteCommand.Parameters(1).Value = CType(0,Object)
+                Me.DataAdapter.DeleteCommand.Parameters(2).Value = CType(Original_chave,String)
+            End If
+            If (Original_rgnome Is Nothing) Then
+                Me.DataAdapter.DeleteCommand.Parameters(3).Value = CType(1,Object)
+                Me.DataAdapter.DeleteCommand.Parameters(4).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.DeleteCommand.Parameters(3).Value = CType(0,Object)
+                Me.DataAdapter.DeleteCommand.Parameters(4).Value = CType(Original_rgnome,String)
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.DataAdapter.DeleteCommand.Connection.State
+            If ((Me.DataAdapter.DeleteCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.DataAdapter.DeleteCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.DataAdapter.DeleteCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.DataAdapter.DeleteCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Insert, true)>  _
+        Public Overloads Overridable Function Insert(ByVal chave As String, ByVal rgnome As String) As Integer
+            If (chave Is Nothing) Then
+                Me.DataAdapter.InsertCommand.Parameters(0).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.InsertCommand.Parameters(0).Value = CType(chave,String)
+            End If
+            If (rgnome Is Nothing) Then
+                Me.DataAdapter.InsertCommand.Parameters(1).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.InsertCommand.Parameters(1).Value = CType(rgnome,String)
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.DataAdapter.InsertCommand.Connection.State
+            If ((Me.DataAdapter.InsertCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.DataAdapter.InsertCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.DataAdapter.InsertCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.DataAdapter.InsertCommand.Connection.Close
+                End If
+            End Try
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0"),  _
+         Global.System.ComponentModel.Design.HelpKeywordAttribute("vs.data.TableAdapter"),  _
+         Global.System.ComponentModel.DataObjectMethodAttribute(Global.System.ComponentModel.DataObjectMethodType.Update, true)>  _
+        Public Overloads Overridable Function Update(ByVal chave As String, ByVal rgnome As String, ByVal Original_idchave As Integer, ByVal Original_chave As String, ByVal Original_rgnome As String) As Integer
+            If (chave Is Nothing) Then
+                Me.DataAdapter.UpdateCommand.Parameters(0).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.UpdateCommand.Parameters(0).Value = CType(chave,String)
+            End If
+            If (rgnome Is Nothing) Then
+                Me.DataAdapter.UpdateCommand.Parameters(1).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.UpdateCommand.Parameters(1).Value = CType(rgnome,String)
+            End If
+            Me.DataAdapter.UpdateCommand.Parameters(2).Value = CType(Original_idchave,Integer)
+            If (Original_chave Is Nothing) Then
+                Me.DataAdapter.UpdateCommand.Parameters(3).Value = CType(1,Object)
+                Me.DataAdapter.UpdateCommand.Parameters(4).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.UpdateCommand.Parameters(3).Value = CType(0,Object)
+                Me.DataAdapter.UpdateCommand.Parameters(4).Value = CType(Original_chave,String)
+            End If
+            If (Original_rgnome Is Nothing) Then
+                Me.DataAdapter.UpdateCommand.Parameters(5).Value = CType(1,Object)
+                Me.DataAdapter.UpdateCommand.Parameters(6).Value = Global.System.DBNull.Value
+            Else
+                Me.DataAdapter.UpdateCommand.Parameters(5).Value = CType(0,Object)
+                Me.DataAdapter.UpdateCommand.Parameters(6).Value = CType(Original_rgnome,String)
+            End If
+            Dim previousConnectionState As Global.System.Data.ConnectionState = Me.DataAdapter.UpdateCommand.Connection.State
+            If ((Me.DataAdapter.UpdateCommand.Connection.State And Global.System.Data.ConnectionState.Open)  _
+                        <> Global.System.Data.ConnectionState.Open) Then
+                Me.DataAdapter.UpdateCommand.Connection.Open
+            End If
+            Try 
+                Dim returnValue As Integer = Me.DataAdapter.UpdateCommand.ExecuteNonQuery
+                Return returnValue
+            Finally
+                If (previousConnectionState = Global.System.Data.ConnectionState.Closed) Then
+                    Me.DataAdapter.UpdateCommand.Connection.Close
+                End If
+            End Try
+        End Function
+    End Class
+    
+End Namespace

@@ -1,0 +1,81 @@
+Option Strict On
+Option Explicit On
+
+Imports System
+
+Namespace Resources
+
+    '''<summary>
+    '''  A strongly-typed resource class, for looking up localized strings, etc.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "4.0.0.0"),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+    Friend Class RegistrationFormStrings
+
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+
+        Friend Sub New()
+            MyBase.New()
+        End Sub
+
+        '''<summary>
+        '''  Returns the cached ResourceManager instance used by this class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("PC_Control.cmp", GetType(RegistrationFormStrings).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Overrides the current thread's CurrentUICulture property for all
+        '''  resource lookups using this strongly typed resource class.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)>  _
+        Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend Shared ReadOnly Property btcancel() As String
+            Get
+                Return ResourceManager.GetString("btcancel", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property btok() As String
+            Get
+                Return ResourceManager.GetString("btok", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property btreg() As String
+            Get
+                Return ResourceManager.GetString("btreg", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblchave() As String
+            Get
+                Return ResourceManager.GetString("lblchave", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property lblestado() As String
+            Get
+                Return ResourceManager.GetString("lblestado", resourceCulture)
+            End Get
+        End Property
+    End Class
+End Namespace
