@@ -55,6 +55,52 @@ namespace GarleDex
             jconf = Module1.j_jconf_new();
         }
 
+        /// <summary>
+        /// Creates the engine from its configuration file, with the first recognition process set
+        /// up for the language model the file names, so that loadGrammar and addGrammar work on it.
+        /// </summary>
+        /// <param name="jconfFile">the engine's configuration file</param>
+        unsafe public SREngine(string jconfFile)
+        {
+            jconf = Module1.j_config_load_file_new(Util.string2Char(jconfFile));
+            if (jconf == null)
+            {
+                throw new ArgumentException("Cannot read the engine configuration " + jconfFile);
+            }
+            recog = Module1.j_create_instance_from_jconf(jconf);
+        }
+
+        /// <summary>
+        /// Starts recognition on a background thread: OnSpeechReady is called whenever the engine
+        /// waits for speech, OnRecognition with each recognized sentence; stopRecognition ends it.
+        /// </summary>
+        unsafe public void startRecognition()
+        {
+            // The stream is open once this returns, so stopRecognition can end it at once.
+            Module1.j_open_stream(recog);
+            System.Threading.Thread thread = new System.Threading.Thread(recognize);
+            thread.IsBackground = true;
+            thread.Start();
+        }
+
+        unsafe private void recognize()
+        {
+            int ret = 0;
+            while (ret >= 0)
+            {
+                if (onSpeechReadyRecog != null)
+                {
+                    onSpeechReadyRecog();
+                }
+                ret = Module1.j_recognize_utterance(recog);
+                if (ret == 1 && onRecog != null)
+                {
+                    RECOG_RESULT* result = &recog->process_list->result;
+                    onRecog(new RecoResult(new string(result->sentence), result->confidence));
+                }
+            }
+        }
+
         unsafe private void __Dispose() 
         {
             // Frees only the recognizer; the configuration is not freed here.
