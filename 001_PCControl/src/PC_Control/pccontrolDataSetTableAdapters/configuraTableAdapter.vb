@@ -1,0 +1,27 @@
+Namespace PC_Control.pccontrolDataSetTableAdapters
+
+    ''' <summary>
+    ''' The adapter PcControlForm creates for its configura table. The form sets ClearBeforeFill and
+    ''' calls nothing else on it.
+    ''' </summary>
+    Public Class configuraTableAdapter
+        Inherits Global.System.ComponentModel.Component
+
+        Private _clearBeforeFill As Boolean
+
+        Public Sub New()
+            MyBase.New
+            Me.ClearBeforeFill = true
+        End Sub
+
+        Public Property ClearBeforeFill() As Boolean
+            Get
+                Return Me._clearBeforeFill
+            End Get
+            Set
+                Me._clearBeforeFill = value
+            End Set
+        End Property
+    End Class
+
+End Namespace
