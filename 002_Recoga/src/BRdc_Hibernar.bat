@@ -1,0 +1,3 @@
+@echo off
+rem Hibernates the machine.
+shutdown /h

@@ -1,0 +1,3 @@
+@echo off
+rem Restarts the machine.
+shutdown /r /t 0

@@ -1,0 +1,3 @@
+@echo off
+rem Ends the session.
+shutdown /l
