@@ -230,7 +230,6 @@ Namespace System.Data.OleDb
                 result.DbType = DbType.String
                 result.Value = Convert.ToDateTime(Value).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
             Else
-                result.DbType = DbType
                 result.Value = Value
             End If
             Return result
