@@ -45,7 +45,7 @@ Vacilou:
 
     End Sub
 
-    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cancelButton.Click
+    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
         MainPanel.Visible = False
         NoteTextBox.Text = ""
     End Sub

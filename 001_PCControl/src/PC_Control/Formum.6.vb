@@ -181,7 +181,7 @@ Partial Public Class Formum
                             msgz = dataagenda & " às " & horaagenda & " minuto(s): " & checkcheckerror & " "
                             Dim form = New Reminder()
                             AddHandler form.FinishedTalking, AddressOf Form_FinishedTalking
-                            form.speakTheMessage(CDate(msgz))
+                            form.speakTheMessage(msgz)
 
                         End If
 
@@ -237,7 +237,7 @@ Partial Public Class Formum
                             msgz = dataagenda & " às " & horaagenda & " minuto(s): " & checkcheckerror & " "
                             Dim form = New Reminder()
                             AddHandler form.FinishedTalking, AddressOf Form_FinishedTalking
-                            form.speakTheMessage(CDate(msgz))
+                            form.speakTheMessage(msgz)
 
                         End If
 

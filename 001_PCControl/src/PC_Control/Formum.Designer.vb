@@ -203,7 +203,7 @@ Partial Class Formum
         'ModeComboBox
         '
         Me.ModeComboBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.ModeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "lab", True))
+        Me.ModeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "tarefa", True))
         Me.ModeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ModeComboBox.FormattingEnabled = True
         Me.ModeComboBox.Items.AddRange(New Object() {"Laboratório 1", "Laboratório 2", "Laboratório 3", "Laboratório 4", "Laboratório 5", "Laboratório 6", "Laboratório 7", "Laboratório 24", "Laboratório 25 (Sala 6)", "Laboratório 26", "Notebook Marta"})
@@ -783,7 +783,7 @@ Partial Class Formum
         '
         'DateColumn
         '
-        Me.DateColumn.DataPropertyName = "lab"
+        Me.DateColumn.DataPropertyName = "tarefa"
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.AliceBlue
         DataGridViewCellStyle4.NullValue = Nothing
@@ -796,7 +796,7 @@ Partial Class Formum
         '
         'TimeColumn
         '
-        Me.TimeColumn.DataPropertyName = "title"
+        Me.TimeColumn.DataPropertyName = "data"
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.AliceBlue
         Me.TimeColumn.DefaultCellStyle = DataGridViewCellStyle1
         Me.TimeColumn.HeaderText = "Título"
@@ -807,7 +807,7 @@ Partial Class Formum
         '
         'DescriptionColumn
         '
-        Me.DescriptionColumn.DataPropertyName = "dia"
+        Me.DescriptionColumn.DataPropertyName = "hora"
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.AliceBlue
         Me.DescriptionColumn.DefaultCellStyle = DataGridViewCellStyle2
@@ -819,7 +819,7 @@ Partial Class Formum
         '
         'PlaceColumn
         '
-        Me.PlaceColumn.DataPropertyName = "hora"
+        Me.PlaceColumn.DataPropertyName = "minuto"
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.AliceBlue
         Me.PlaceColumn.DefaultCellStyle = DataGridViewCellStyle3
@@ -833,7 +833,7 @@ Partial Class Formum
         '
         Me.DatePicker.CalendarMonthBackground = System.Drawing.Color.AliceBlue
         Me.DatePicker.Checked = False
-        Me.DatePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.SecondBindingSource, "title", True))
+        Me.DatePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.SecondBindingSource, "data", True))
         Me.DatePicker.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DatePicker.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.DatePicker.Location = New System.Drawing.Point(341, 46)
@@ -1036,7 +1036,7 @@ Partial Class Formum
         '
         'FirstTextBox
         '
-        Me.FirstTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "bloquear", True))
+        Me.FirstTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "id", True))
         Me.FirstTextBox.Enabled = False
         Me.FirstTextBox.Location = New System.Drawing.Point(245, 265)
         Me.FirstTextBox.MaxLength = 3
@@ -1075,7 +1075,7 @@ Partial Class Formum
         'FirstMaskedTextBox
         '
         Me.FirstMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.FirstMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "dia", True))
+        Me.FirstMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "hora", True))
         Me.FirstMaskedTextBox.Location = New System.Drawing.Point(370, 72)
         Me.FirstMaskedTextBox.Mask = "00:00"
         Me.FirstMaskedTextBox.Name = "FirstMaskedTextBox"
@@ -1086,7 +1086,7 @@ Partial Class Formum
         'MinuteMaskedTextBox
         '
         Me.MinuteMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.MinuteMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "hora", True))
+        Me.MinuteMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "minuto", True))
         Me.MinuteMaskedTextBox.Location = New System.Drawing.Point(454, 72)
         Me.MinuteMaskedTextBox.Mask = "00:00"
         Me.MinuteMaskedTextBox.Name = "MinuteMaskedTextBox"
@@ -1106,7 +1106,7 @@ Partial Class Formum
         'AttachmentTextBox
         '
         Me.AttachmentTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.AttachmentTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "color", True))
+        Me.AttachmentTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "anexo", True))
         Me.AttachmentTextBox.Enabled = False
         Me.AttachmentTextBox.Location = New System.Drawing.Point(11, 297)
         Me.AttachmentTextBox.MaxLength = 200
@@ -1195,7 +1195,7 @@ Partial Class Formum
         '
         'NameTextBox
         '
-        Me.NameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "lab", True))
+        Me.NameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "tarefa", True))
         Me.NameTextBox.Location = New System.Drawing.Point(290, 237)
         Me.NameTextBox.Name = "NameTextBox"
         Me.NameTextBox.Size = New System.Drawing.Size(100, 20)

@@ -5,10 +5,10 @@ Namespace Resources
         End Sub
 
         <STAThread>
-        Private Shared Sub Main()
+        Friend Shared Sub Main()
             Application.EnableVisualStyles()
             Application.SetCompatibleTextRenderingDefault(False)
-            Application.Run(New PC_Control.Formum())
+            Application.Run(ProjectHelpers.Forms.MainWindow)
         End Sub
     End Class
 End Namespace
