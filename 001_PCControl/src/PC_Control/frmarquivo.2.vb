@@ -28,7 +28,7 @@ Partial Public Class frmarquivo
     ''' Shared by the delete button and the delete option. The steps run in this order: refuse on an
     ''' empty grid, ask for confirmation, pick the filter text, call Apaga, then rerun the search.
     ''' </summary>
-    Private Sub ConfirmAndSave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteButton.Click, DeleteOption.Click
+    Private Sub ConfirmAndSave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteButton.Click, DeleteMenu.Click
         ' Any runtime error from here on jumps to erron, which shows the option warning and calls
         ' FecharBD.
         On Error GoTo erron
@@ -118,45 +118,45 @@ erron:
     End Sub
 
     ''' <summary>
-    ''' All ten shortcuts forward to ValidatePrintAndPreview and pass their own sender.
+    ''' All ten pictures forward to ValidatePrintAndPreview and pass their own sender.
     ''' </summary>
-    Private Sub RelayFirstClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstShortcut.DoubleClick
+    Private Sub RelayFirstClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FirstPreviewBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelaySecondClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondShortcut.DoubleClick
+    Private Sub RelaySecondClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondPreviewBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelayThirdClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdShortcut.DoubleClick
+    Private Sub RelayThirdClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThirdPreviewBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelayFourthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourthShortcut.DoubleClick
+    Private Sub RelayFourthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrimaryPictureBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelayFifthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles FifthShortcut.DoubleClick
+    Private Sub RelayFifthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondaryPictureBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelaySixthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SixthShortcut.DoubleClick
+    Private Sub RelaySixthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ThumbnailPictureBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelaySeventhClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SeventhShortcut.DoubleClick
+    Private Sub RelaySeventhClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PreviewPictureBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelayEighthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles EighthShortcut.DoubleClick
+    Private Sub RelayEighthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogoPictureBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelayNinthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles NinthShortcut.DoubleClick
+    Private Sub RelayNinthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogoPictureBox2.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 
-    Private Sub RelayTenthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TenthShortcut.DoubleClick
+    Private Sub RelayTenthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BannerPictureBox.DoubleClick
         ValidatePrintAndPreview(sender, e)
     End Sub
 

@@ -268,7 +268,7 @@ Public Class frmpingnet
     Private Sub FourthActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FourthActionButton.Click
         Try
 
-            System.Diagnostics.Process.Start("http://192.168.0.1")
+            System.Diagnostics.Process.Start(Global.Resources.Settings.RouterAddress)
         Catch
         End Try
 

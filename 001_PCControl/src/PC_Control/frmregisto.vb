@@ -72,7 +72,7 @@ Public Class frmregisto
 
     Public Sub tocaerro()
         Dim teste As String = Application.StartupPath
-        My.Computer.Audio.Play(teste & "\sons\success.wav")
+        My.Computer.Audio.Play(teste & "\Sons\success.wav")
     End Sub
     'funções para abrir bases de dados
     Public Sub Abredois()

@@ -98,6 +98,16 @@ Namespace Resources
         '''<summary>
         '''  Looks up a localized resource of type System.Drawing.Bitmap.
         '''</summary>
+        Friend ReadOnly Property bribelor() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("bribelor", resourceCulture)
+                Return CType(obj,System.Drawing.Bitmap)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Looks up a localized resource of type System.Drawing.Bitmap.
+        '''</summary>
         Friend ReadOnly Property controls1() As System.Drawing.Bitmap
             Get
                 Dim obj As Object = ResourceManager.GetObject("controls1", resourceCulture)

@@ -1,0 +1,122 @@
+Namespace PC_Control
+Partial Public Class frmarquivo
+    Inherits System.Windows.Forms.Form
+
+    Private _components As System.ComponentModel.IContainer
+    Friend WithEvents ScreenBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents NavigatorBar As System.Windows.Forms.BindingNavigator
+    Friend WithEvents CountLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents AddButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DeleteButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SearchTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SaveButton As System.Windows.Forms.ToolStripButton
+    Friend Shadows WithEvents CancelButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExportButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PrintButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PrimaryBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents MenuBar As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CloseMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OptionsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents SearchButton As System.Windows.Forms.Button
+    Friend WithEvents CameraBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SearchQueryTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SearchResultsSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ImagesBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents FirstPreviewBox As System.Windows.Forms.PictureBox
+    Friend WithEvents SecondPreviewBox As System.Windows.Forms.PictureBox
+    Friend WithEvents ThirdPreviewBox As System.Windows.Forms.PictureBox
+    Friend WithEvents LogoPictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents ConImagensAdapter As PC_Control.pccontrolDataSetTableAdapters.conimagensTableAdapter
+    Friend WithEvents ConImgDataAdapter As PC_Control.pccontrolDataSetTableAdapters.conimgdataTableAdapter
+    Friend WithEvents ConScreenAdapter As PC_Control.pccontrolDataSetTableAdapters.contelaTableAdapter
+    Friend WithEvents CameraAdapter As PC_Control.pccontrolDataSetTableAdapters.concamaraTableAdapter
+    Friend WithEvents ConSearchAdapter As PC_Control.pccontrolDataSetTableAdapters.conpesquisaTableAdapter
+
+    Private _printImage As System.Drawing.Image
+
+    Public Sub New()
+        InitializeComponent()
+        ' The archive holds the records of the sites used: the mode ConfirmAndSave asks for.
+        _accessMode = "Utilização de Sites"
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso _components IsNot Nothing Then
+                _components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Fills the archive's searches and keeps those of the days the calendars tick: from the first
+    ''' calendar's day, up to the second's when it is ticked too; with none ticked, all of them.
+    ''' </summary>
+    Private Sub ApplySearchFilter(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.Click, PrintButton.Click, ExitMenuItem.Click
+        SearchAdapter.Fill(ControlData.pesquisa)
+        If EndDatePicker2.Checked Then
+            Dim inicio As Date = EndDatePicker2.Value.Date
+            Dim fim As Date = If(EndDatePicker.Checked, EndDatePicker.Value.Date, inicio)
+            ScreenBindingSource.Filter = String.Format(System.Globalization.CultureInfo.InvariantCulture, _
+                "pesqdatainicial >= #{0:MM/dd/yyyy}# AND pesqdatainicial < #{1:MM/dd/yyyy}#", inicio, fim.AddDays(1))
+        Else
+            ScreenBindingSource.RemoveFilter()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the record selected in the archive and saves.
+    ''' </summary>
+    Private Sub Apaga()
+        ScreenBindingSource.RemoveCurrent()
+        SearchAdapter.Update(ControlData.pesquisa)
+    End Sub
+
+    Private Sub FecharBD()
+        If SearchAdapter.Connection.State = ConnectionState.Open Then SearchAdapter.Connection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the print preview of the archive list and of the picture double-clicked (or of the
+    ''' one the archive shows); with nothing to print, a warning.
+    ''' </summary>
+    Private Sub ValidatePrintAndPreview(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click, ExportButton.Click, EditMenuItem.Click, FileMenuItem.Click
+        Dim imagem As PictureBox = TryCast(sender, PictureBox)
+        If imagem Is Nothing Then imagem = LogoPictureBox2
+        If ResultsGrid.Rows.Count = 0 And imagem.Image Is Nothing Then
+            MsgBox("Não existem registos para imprimir", MsgBoxStyle.Exclamation, "Aviso")
+            Exit Sub
+        End If
+        _printImage = imagem.Image
+        ReportPreviewDialog.Document = ReportDocument
+        ReportPreviewDialog.ShowDialog()
+    End Sub
+
+    Private Sub PrintArchive(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ReportDocument.PrintPage
+        Dim y As Single = e.MarginBounds.Top
+        For Each linha As DataGridViewRow In ResultsGrid.Rows
+            Dim campos As New List(Of String)
+            For Each celula As DataGridViewCell In linha.Cells
+                campos.Add(CStr(celula.FormattedValue))
+            Next
+            e.Graphics.DrawString(String.Join("    ", campos), Me.Font, Brushes.Black, e.MarginBounds.Left, y)
+            y += Me.Font.GetHeight(e.Graphics)
+        Next
+        If _printImage IsNot Nothing Then e.Graphics.DrawImage(_printImage, e.MarginBounds.Left, y)
+    End Sub
+
+    Private Sub CloseArchive(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenu.Click, DeleteButton2.Click
+        Me.Close()
+    End Sub
+
+End Class
+End Namespace
