@@ -73,5 +73,10 @@ Partial Class PcControlForm
         End Try
     End Sub
 
+    ' The archive of the screens and cameras recorded, from the menu's "Logs" item.
+    Private Sub OpenArchive(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
+        frmarquivo.Show()
+    End Sub
+
 End Class
 End Namespace
