@@ -145,6 +145,22 @@ Public Class FormumTests
     End Sub
 
     <Fact>
+    Public Sub RestartingTheAgendaClearsThePastAndRunsTheRest()
+        Dim adapter As New agendaTableAdapter()
+        adapter.Insert("Programa", "10", "00", Now.Date.AddDays(-1), Nothing)
+        adapter.Insert("Bloquear", "10", "00", Now.Date.AddDays(1), Nothing)
+        adapter.Fill(CType(GetType(Formum).GetProperty("AgendaDataSet", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(_form), pccontrolDataSet).agenda)
+        Dim restart As ToolStripMenuItem = Ctl("AboutMenuItem")
+        restart.Enabled = True
+        restart.PerformClick()
+        Assert.Equal(_form.MinimumSize, _form.Size)
+        Assert.True(CType(Ctl("LoadProgressBar"), ProgressBar).Visible)
+        Assert.False(CType(Ctl("ExitMenuItem"), ToolStripMenuItem).Enabled)
+        Dim data As New pccontrolDataSet()
+        Assert.Equal(1, adapter.Fill(data.agenda))
+    End Sub
+
+    <Fact>
     Public Sub TheCountdownCountsMinutesAndFreesTheControlsAtItsEnd()
         Dim input As TextBox = Ctl("InputTextBox")
         Dim bar As ProgressBar = Ctl("LoadProgressBar")

@@ -206,7 +206,7 @@ Partial Class Formum
         Me.ModeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "tarefa", True))
         Me.ModeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ModeComboBox.FormattingEnabled = True
-        Me.ModeComboBox.Items.AddRange(New Object() {"Laboratório 1", "Laboratório 2", "Laboratório 3", "Laboratório 4", "Laboratório 5", "Laboratório 6", "Laboratório 7", "Laboratório 24", "Laboratório 25 (Sala 6)", "Laboratório 26", "Notebook Marta"})
+        Me.ModeComboBox.Items.AddRange(New Object() {"Encerrar", "Suspender", "Reiniciar", "Bloquear", "Informação", "probagama", "Programa", "Shutdown", "Hibernar", "Opcao10", "Opcao11"})
         Me.ModeComboBox.Location = New System.Drawing.Point(12, 44)
         Me.ModeComboBox.Name = "ModeComboBox"
         Me.ModeComboBox.Size = New System.Drawing.Size(200, 21)
