@@ -41,13 +41,17 @@ Public Class FormsTests
         Next
     End Sub
 
-    ' A file the program ships, copied beside the program when the test runs elsewhere.
+    ' A file the program ships, copied beside the program when the test runs elsewhere; the
+    ' sounds play after their handler has returned, so these go when the tests end.
     Private Sub Place(ByVal name As String)
         Dim target As String = Path.Combine(_folder, name)
         If File.Exists(target) Then Return
         Directory.CreateDirectory(Path.GetDirectoryName(target))
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), target)
-        _made.Add(target)
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             File.Delete(target)
+                                                             If Not Directory.EnumerateFileSystemEntries(Path.GetDirectoryName(target)).Any() Then Directory.Delete(Path.GetDirectoryName(target))
+                                                         End Sub
     End Sub
 
     ' A file the program reads, written for the test; a database left by another test goes.
