@@ -11,10 +11,13 @@ if [ -z "${DISPLAY:-}" ]; then
   trap 'kill $xvfb 2>/dev/null' EXIT
   sleep 1
 fi
-runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+runner=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48
 status=0
 for dll in $(ls */tests/bin/Debug/*.Tests.dll); do
   echo "== $dll"
-  (cd "$(dirname "$dll")" && mono "$runner" "$(basename "$dll")" -parallel none) || status=1
+  # The runner runs from the test folder, so that the programs' folder (Application.StartupPath)
+  # is the one the build filled.
+  cp -n "$runner"/* "$(dirname "$dll")/"
+  (cd "$(dirname "$dll")" && mono xunit.console.exe "$(basename "$dll")" -parallel none -noshadow) || status=1
 done
 exit $status

@@ -3,26 +3,13 @@ Imports PC_Control
 
 ' The windows behind the registration check, each created as the main window's menus create it
 ' and worked through its own controls, found by the names the designer gives them. The files
-' the forms read beside the program (Application.StartupPath: the sounds, the language files,
-' the databases) are put there by the test and taken away after it.
+' the forms read beside the program (Application.StartupPath: the language files, the databases)
+' are put there by the test and taken away after it.
 Public Class FormsTests
     Implements IDisposable
 
     Private ReadOnly _folder As String = Application.StartupPath
     Private ReadOnly _made As New List(Of String)
-
-    Public Sub New()
-        Place("altera.wav")
-        Place("error.wav")
-        Place(Path.Combine("Sons", "success.wav"))
-        ' The native stand-in (built beside the program) beside the program's assembly, wherever
-        ' the runner has copied that.
-        Dim program As String = Path.Combine(Path.GetDirectoryName(GetType(frmLog).Assembly.Location), "libwinapi.so")
-        For Each built As String In {AppDomain.CurrentDomain.BaseDirectory, Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "src", "bin", "Debug")}
-            built = Path.Combine(built, "libwinapi.so")
-            If File.Exists(built) AndAlso Not File.Exists(program) Then File.Copy(built, program)
-        Next
-    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each form As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -39,19 +26,6 @@ Public Class FormsTests
             Dim folder As String = Path.GetDirectoryName(made)
             If folder <> _folder AndAlso Directory.Exists(folder) AndAlso Not Directory.EnumerateFileSystemEntries(folder).Any() Then Directory.Delete(folder)
         Next
-    End Sub
-
-    ' A file the program ships, copied beside the program when the test runs elsewhere; the
-    ' sounds play after their handler has returned, so these go when the tests end.
-    Private Sub Place(ByVal name As String)
-        Dim target As String = Path.Combine(_folder, name)
-        If File.Exists(target) Then Return
-        Directory.CreateDirectory(Path.GetDirectoryName(target))
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), target)
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
-                                                             File.Delete(target)
-                                                             If Not Directory.EnumerateFileSystemEntries(Path.GetDirectoryName(target)).Any() Then Directory.Delete(Path.GetDirectoryName(target))
-                                                         End Sub
     End Sub
 
     ' A file the program reads, written for the test; a database left by another test goes.
