@@ -77,6 +77,24 @@ Public Class FormumTests
         Return File.ReadAllText(Path.Combine(_folder, name))
     End Function
 
+    ' The agenda as the start loads it into the grid, through the window's own adapter.
+    Private Sub FillAgenda()
+        CType(Ctl("AgendaTableAdapter2"), agendaTableAdapter).Fill(CType(Ctl("AgendaDataSet"), pccontrolDataSet).agenda)
+    End Sub
+
+    ' A minute later today, about an hour ahead (past 23:58 the test waits for the next day).
+    Private Shared Function LaterToday() As Date
+        If Now.Hour = 23 AndAlso Now.Minute >= 58 Then Threading.Thread.Sleep(Today.AddDays(1).AddSeconds(1) - Now)
+        Dim due As Date = Now.AddMinutes(75)
+        Return If(due.Date = Today, due, Today.AddMinutes(23 * 60 + 59))
+    End Function
+
+    ' The minutes the countdown counts to a time today, as the agenda reckons them.
+    Private Shared Function MinutesTo(ByVal due As Date) As Integer
+        Dim at As Date = Now
+        Return (due.Hour - at.Hour) * 60 + due.Minute - at.Minute
+    End Function
+
     <Fact>
     Public Sub CriarFileCreatesTheStartFilesAndKeepsWhatIsThere()
         Assert.Equal("abrir", FileText("config.dat"))
@@ -156,8 +174,60 @@ Public Class FormumTests
         Assert.Equal(_form.MinimumSize, _form.Size)
         Assert.True(CType(Ctl("LoadProgressBar"), ProgressBar).Visible)
         Assert.False(CType(Ctl("ExitMenuItem"), ToolStripMenuItem).Enabled)
+        Assert.False(CType(Ctl("ClockTimer"), Timer).Enabled)
         Dim data As New pccontrolDataSet()
         Assert.Equal(1, adapter.Fill(data.agenda))
+    End Sub
+
+    <Fact>
+    Public Sub RestartingTheAgendaCountsDownToTheNextEntryOfTodayAndLocksTheControls()
+        Dim due As Date = LaterToday()
+        Dim adapter As New agendaTableAdapter()
+        adapter.Insert("Encerrar", due.Hour.ToString("00"), due.Minute.ToString("00"), Today, Nothing)
+        adapter.Insert("Programa", "10", "00", Today.AddDays(-1), Nothing)
+        FillAgenda()
+        Dim input As TextBox = Ctl("InputTextBox")
+        Dim bar As ProgressBar = Ctl("LoadProgressBar")
+        Dim clock As Timer = Ctl("ClockTimer")
+        CType(Ctl("BrowseButton"), Button).PerformClick()
+        Dim most As Integer = MinutesTo(due)
+        CType(Ctl("AboutMenuItem"), ToolStripMenuItem).PerformClick()
+        Dim left As Integer = CInt(input.Text)
+        Assert.InRange(left, MinutesTo(due), most)
+        Assert.True(clock.Enabled)
+        Assert.Equal(left, bar.Maximum)
+        Assert.Equal("Encerrar", CType(Ctl("ModeComboBox"), ComboBox).Text)
+        Assert.False(CType(Ctl("ModeComboBox"), ComboBox).Enabled)
+        Assert.False(CType(Ctl("ApplyButton"), Button).Enabled)
+        Assert.False(CType(Ctl("AboutMenuItem"), ToolStripMenuItem).Enabled)
+        Assert.True(CType(Ctl("CancelButton"), Button).Enabled)
+        Dim data As New pccontrolDataSet()
+        Assert.Equal(1, adapter.Fill(data.agenda))
+        Run("ClockTimer_Tick", clock, EventArgs.Empty)
+        Assert.Equal((left - 1).ToString(), input.Text)
+        Assert.Equal(1, bar.Value)
+    End Sub
+
+    <Fact>
+    Public Sub ALockBeforeAProgramShowsTheProgramsReminderAndCountsDown()
+        Dim due As Date = LaterToday()
+        Dim adapter As New agendaTableAdapter()
+        adapter.Insert("Bloquear", due.Hour.ToString("00"), due.Minute.ToString("00"), Today, Nothing)
+        adapter.Insert("Programa", "10", "05", Today.AddDays(1), Nothing)
+        FillAgenda()
+        CType(Ctl("BrowseButton"), Button).PerformClick()
+        CType(Ctl("AboutMenuItem"), ToolStripMenuItem).PerformClick()
+        Dim reminder As Reminder = Application.OpenForms.OfType(Of Reminder)().Single()
+        Assert.Equal(Today.AddDays(1) & " às 10 minuto(s): 5 ", reminder.Controls(0).Text)
+        Assert.True(CType(Ctl("ClockTimer"), Timer).Enabled)
+        Assert.Equal("Bloquear", CType(Ctl("ModeComboBox"), ComboBox).Text)
+        ' Read out, the reminder closes.
+        Dim limit As Date = Now.AddSeconds(20)
+        While Application.OpenForms.OfType(Of Reminder)().Any() AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.Empty(Application.OpenForms.OfType(Of Reminder)())
     End Sub
 
     <Fact>
@@ -236,6 +306,14 @@ Public Class FormumTests
         item.PerformClick()
         _form.Le_recoga()
         Assert.Equal("off", _form.recoga)
+    End Sub
+
+    <Fact>
+    Public Sub TheHelpPageShipsWhereTheHelpItemOpensIt()
+        ' CriarFile's folder: the program's own (here the runner's), where the build copies the page.
+        SetField("_baseDirectory", Path.GetDirectoryName(New Uri(GetType(Formum).Assembly.CodeBase).LocalPath) & Path.DirectorySeparatorChar)
+        ' The path as OpenDataDirectory builds it; MONO_IOMAP=all reads its backslash.
+        Assert.Contains("<title>Ajuda</title>", File.ReadAllText(GetField("_baseDirectory") + "Help\Index.html"))
     End Sub
 
     <Fact>

@@ -20,6 +20,12 @@ BEGIN
     DELETE FROM agenda WHERE id = old.DATASEGUINT;
 END;
 
+-- ExecutarAgenda reads the next entry due from its first row, in the order of conagenda: date,
+-- id, hour and minute under the names it reads, with no user.
+CREATE VIEW Conta AS
+    SELECT data, id AS Serie, hora AS Hora, minuto AS checkerror, '' AS Utilizador
+    FROM agenda ORDER BY data, CAST(hora AS INTEGER), CAST(minuto AS INTEGER);
+
 -- AvisaValidade and Confirmavalidade read its first row: a new copy is under evaluation.
 CREATE TABLE CONVAR (NOMEDORGAOMES VARCHAR(255));
 INSERT INTO CONVAR (NOMEDORGAOMES) VALUES ('ALAC');

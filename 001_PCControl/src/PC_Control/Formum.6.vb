@@ -168,10 +168,10 @@ Partial Public Class Formum
                         Dim msgz As String
 
                         _secondReader.Read()
-                        descricaoo = Trim(_secondReader("descricao"))
+                        descricaoo = Trim(_secondReader("tarefa"))
                         dataagenda = Trim(_secondReader("data"))
                         horaagenda = Trim(_secondReader("Hora"))
-                        checkcheckerror = Trim(_secondReader("checkerror"))
+                        checkcheckerror = Trim(_secondReader("minuto"))
                         _secondReader.Close()
                         FecharBD()
 
@@ -226,10 +226,10 @@ Partial Public Class Formum
                         Dim msgz As String
 
                         _secondReader.Read()
-                        descricaoo = Trim(_secondReader("descricao"))
+                        descricaoo = Trim(_secondReader("tarefa"))
                         dataagenda = Trim(_secondReader("data"))
                         horaagenda = Trim(_secondReader("Hora"))
-                        checkcheckerror = Trim(_secondReader("checkerror"))
+                        checkcheckerror = Trim(_secondReader("minuto"))
                         _secondReader.Close()
                         FecharBD()
 
