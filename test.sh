@@ -5,7 +5,7 @@ cd "$(dirname "$0")"
 dotnet build PCControl.slnx -nologo -v q || exit 1
 export MONO_IOMAP=all
 if [ -z "${DISPLAY:-}" ]; then
-  Xvfb :99 -screen 0 1280x1024x24 >/dev/null 2>&1 &
+  Xvfb :99 -noreset -screen 0 1280x1024x24 >/dev/null 2>&1 &
   xvfb=$!
   export DISPLAY=:99
   trap 'kill $xvfb 2>/dev/null' EXIT
