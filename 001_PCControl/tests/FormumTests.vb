@@ -284,6 +284,19 @@ Public Class FormumTests
     End Sub
 
     <Fact>
+    Public Sub ANewEntryFollowsTheStartsBlankRow()
+        Dim adapter As New agendaTableAdapter()
+        adapter.Insert("Bloquear", "10", "00", Now.Date.AddDays(1), Nothing)
+        FillAgenda()
+        ' The start adds a blank row (HandleFormLoad); "+" moves onto it and to a new one.
+        CType(Ctl("SecondBindingSource"), BindingSource).AddNew()
+        CType(Ctl("BrowseButton"), Button).PerformClick()
+        Assert.Equal(_form.MaximumSize, _form.Size)
+        Assert.Equal(Now.Date, CType(Ctl("DatePicker"), DateTimePicker).Value.Date)
+        Assert.True(CType(Ctl("AboutMenuItem"), ToolStripMenuItem).Enabled)
+    End Sub
+
+    <Fact>
     Public Sub TheVoiceProgramStartsAndEndsFromItsMenu()
         Dim item As ToolStripMenuItem = Ctl("PrintMenuItem")
         item.PerformClick()

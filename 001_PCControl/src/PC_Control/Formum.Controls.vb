@@ -51,6 +51,9 @@ Partial Public Class Formum
         loginButton = ThirdButton
         HelpButton = FifthMenuItem
         IncluirToolStripMenuItem = ThirdMenuItem
+        ' A new agenda row has no date yet: Mono hands its DBNull on to the picker and throws,
+        ' where .NET leaves the picker as it is.
+        DatePicker.DataBindings("Value").NullValue = Now
     End Sub
 
     ' The registration forms set these on the main window; each stands for the menu item that
