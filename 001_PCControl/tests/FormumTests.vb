@@ -322,6 +322,24 @@ Public Class FormumTests
     End Sub
 
     <Fact>
+    Public Sub TheProfileMenusStoreTheChoiceCopyItAndRestart()
+        ' In the runner's test domain there is no entry assembly: Application.Restart refuses (the
+        ' handler reports it) rather than start the runner again.
+        Assert.Null(Reflection.Assembly.GetEntryAssembly())
+        Answer(DialogResult.Yes, DialogResult.OK)
+        CType(Ctl("ImportMenuItem"), ToolStripMenuItem).PerformClick()
+        Assert.Equal("on", FileText("config.dat"))
+        Assert.Equal("on", FileText("senha.dat"))
+        Assert.Equal("File", CType(Ctl("FileMenuItem"), ToolStripMenuItem).Text)
+        Assert.False(CType(Ctl("ImportMenuItem"), ToolStripMenuItem).Enabled)
+        Answer(DialogResult.Yes, DialogResult.OK)
+        CType(Ctl("ExitMenuItem2"), ToolStripMenuItem).PerformClick()
+        Assert.Equal("abrir", FileText("senha.dat"))
+        Assert.Equal("Arquivo", CType(Ctl("FileMenuItem"), ToolStripMenuItem).Text)
+        Assert.True(CType(Ctl("ImportMenuItem"), ToolStripMenuItem).Enabled)
+    End Sub
+
+    <Fact>
     Public Sub TheHelpPageShipsWhereTheHelpItemOpensIt()
         ' CriarFile's folder: the program's own (here the runner's), where the build copies the page.
         SetField("_baseDirectory", Path.GetDirectoryName(New Uri(GetType(Formum).Assembly.CodeBase).LocalPath) & Path.DirectorySeparatorChar)
