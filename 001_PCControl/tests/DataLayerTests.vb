@@ -180,7 +180,7 @@ Public Class DataLayerTests
     <Fact>
     Public Sub SqlErrorsComeBackAsOleDbErrors()
         Using connection As DbConnection = Connect(Settings)
-            Dim ex As Exception = Assert.ThrowsAny(Of DbException)(Function() Command(connection, "select * from Conta").ExecuteReader())
+            Dim ex As Exception = Assert.ThrowsAny(Of DbException)(Function() Command(connection, "select * from sem_tabela").ExecuteReader())
             Assert.Equal("OleDbException", ex.GetType().Name)
         End Using
     End Sub

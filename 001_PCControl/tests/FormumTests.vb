@@ -186,6 +186,8 @@ Public Class FormumTests
         adapter.Insert("Encerrar", due.Hour.ToString("00"), due.Minute.ToString("00"), Today, Nothing)
         adapter.Insert("Programa", "10", "00", Today.AddDays(-1), Nothing)
         FillAgenda()
+        ' The start's blank row (HandleFormLoad) is there as well.
+        CType(Ctl("SecondBindingSource"), BindingSource).AddNew()
         Dim input As TextBox = Ctl("InputTextBox")
         Dim bar As ProgressBar = Ctl("LoadProgressBar")
         Dim clock As Timer = Ctl("ClockTimer")

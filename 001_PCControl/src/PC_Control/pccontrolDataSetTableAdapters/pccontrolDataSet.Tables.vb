@@ -196,7 +196,12 @@ Namespace PC_Control
 
             Public Sub New()
                 MyBase.New("agenda")
-                Me.Columns.Add("id", GetType(Integer))
+                ' id is the database's autonumber: a new row takes a temporary negative one.
+                With Me.Columns.Add("id", GetType(Integer))
+                    .AutoIncrement = True
+                    .AutoIncrementSeed = -1
+                    .AutoIncrementStep = -1
+                End With
                 Me.Columns.Add("tarefa", GetType(String))
                 Me.Columns.Add("hora", GetType(String))
                 Me.Columns.Add("minuto", GetType(String))
