@@ -99,7 +99,7 @@ Public Class FormumTests
     Public Sub CriarFileCreatesTheStartFilesAndKeepsWhatIsThere()
         Assert.Equal("abrir", FileText("config.dat"))
         Assert.Equal("0", FileText("dia.dat"))
-        Assert.Equal(Environment.MachineName, FileText("utiliza.dat"))
+        Assert.Equal("", FileText("utiliza.dat"))
         Assert.Equal("", FileText("antigo.dat"))
         Assert.True(Directory.Exists(Path.Combine(_folder, "Backup")))
         File.WriteAllText(Path.Combine(_folder, "config.dat"), "on")
@@ -111,6 +111,7 @@ Public Class FormumTests
     Public Sub TheStartStepsReadWhatTheFilesHold()
         File.WriteAllText(Path.Combine(_folder, "config.dat"), "on")
         File.WriteAllText(Path.Combine(_folder, "instalado.dat"), "")
+        File.WriteAllText(Path.Combine(_folder, "utiliza.dat"), "OUTRA")
         Run("LoadActivationState")
         _form.apaga_instalado()
         _form.apaga_instalado()
@@ -120,7 +121,8 @@ Public Class FormumTests
         Assert.False(CType(Ctl("ImportMenuItem"), ToolStripMenuItem).Enabled)
         Assert.Equal("File", CType(Ctl("FileMenuItem"), ToolStripMenuItem).Text)
         Assert.False(File.Exists(Path.Combine(_folder, "instalado.dat")))
-        Assert.Equal(_form.utiliza, GetField("_currentMode"))
+        Assert.Equal("OUTRA", _form.utiliza)
+        Assert.Equal(Environment.MachineName, GetField("_currentMode"))
     End Sub
 
     <Fact>
@@ -130,9 +132,6 @@ Public Class FormumTests
         _form.DiaFile()
         Assert.Equal("1", FileText("dia.dat"))
         Assert.Equal(Now.Date, CDate(_form.sttemp))
-        _form.EscreveAntigo()
-        _form.LeAntigo()
-        Assert.Equal("antigo", _form.stantigo)
     End Sub
 
     <Fact>

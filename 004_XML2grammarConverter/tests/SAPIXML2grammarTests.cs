@@ -34,29 +34,20 @@ public class SAPIXML2grammarTests
         }
     }
 
-    [Theory]
-    [InlineData("chave", "S a v e")]
-    [InlineData("filho", "f i L o")]
-    [InlineData("vinho", "v i J o")]
-    [InlineData("carro", "k a R o")]
-    [InlineData("rato", "R a t o")]
-    [InlineData("honra", "o~ R a")]
-    [InlineData("passo", "p a s o")]
-    [InlineData("casa", "k a z a")]
-    [InlineData("caça", "k a s a")]
-    [InlineData("cedo", "s e d o")]
-    [InlineData("gelo", "Z e l o")]
-    [InlineData("gato", "g a t o")]
-    [InlineData("guerra", "g e R a")]
-    [InlineData("quilo", "k i l o")]
-    [InlineData("quando", "k w a~ d o")]
-    [InlineData("campo", "k a~ p o")]
-    [InlineData("bom", "b o~")]
-    [InlineData("mãe", "m a~ e")]
-    [InlineData("café", "k a f E")]
-    [InlineData("ano", "a n o")]
-    public void PhonesFollowThePortugueseSpelling(string word, string phones)
+    [Fact]
+    public void DetStressGivesEachWordThePhonesOfItsPortugueseSpelling()
     {
-        Assert.Equal(phones, G2P.Phones(word));
+        string list = Path.GetTempFileName(), dict = Path.GetTempFileName();
+        string[] words = { "chave", "filho", "vinho", "carro", "rato", "honra", "passo", "casa", "caça", "cedo",
+            "gelo", "gato", "guerra", "quilo", "quando", "campo", "bom", "mãe", "café", "ano" };
+        File.WriteAllLines(list, words.Select((w, i) => (i + 2) + " 0 " + w));
+        new G2P().detStress(false, list, dict);
+        string[] phones = { "S a v e", "f i L o", "v i J o", "k a R o", "R a t o", "o~ R a", "p a s o", "k a z a",
+            "k a s a", "s e d o", "Z e l o", "g a t o", "g e R a", "k i l o", "k w a~ d o", "k a~ p o", "b o~",
+            "m a~ e", "k a f E", "a n o" };
+        Assert.Equal(words.Select((w, i) => (i + 2) + " [" + w + "] " + phones[i]),
+            File.ReadAllLines(dict).Skip(2));
+        File.Delete(list);
+        File.Delete(dict);
     }
 }

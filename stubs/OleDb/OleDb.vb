@@ -179,15 +179,6 @@ Namespace System.Data.OleDb
             Me.Value = value
         End Sub
 
-        Public Property OleDbType As OleDbType
-            Get
-                Return _oleDbType
-            End Get
-            Set(ByVal value As OleDbType)
-                _oleDbType = value
-            End Set
-        End Property
-
         Public Overrides Property DbType As DbType
             Get
                 Select Case _oleDbType
@@ -250,13 +241,10 @@ Namespace System.Data.OleDb
             Return Add(New OleDbParameter(parameterName, value))
         End Function
 
-        Default Public Overloads Property Item(ByVal index As Integer) As OleDbParameter
+        Default Public Overloads ReadOnly Property Item(ByVal index As Integer) As OleDbParameter
             Get
                 Return _items(index)
             End Get
-            Set(ByVal value As OleDbParameter)
-                _items(index) = value
-            End Set
         End Property
 
         Public Overrides ReadOnly Property Count As Integer

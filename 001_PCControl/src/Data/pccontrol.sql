@@ -26,9 +26,8 @@ CREATE VIEW Conta AS
     SELECT data, id AS Serie, hora AS Hora, minuto AS checkerror, '' AS Utilizador
     FROM agenda ORDER BY data, CAST(hora AS INTEGER), CAST(minuto AS INTEGER);
 
--- AvisaValidade and Confirmavalidade read its first row: a new copy is under evaluation.
+-- AvisaValidade and Confirmavalidade read its first row (an empty table gives neither notice).
 CREATE TABLE CONVAR (NOMEDORGAOMES VARCHAR(255));
-INSERT INTO CONVAR (NOMEDORGAOMES) VALUES ('ALAC');
 
 -- Saved queries behind the other TableAdapters whose definitions the code does not give: their
 -- columns as the adapters map them, and no rows.

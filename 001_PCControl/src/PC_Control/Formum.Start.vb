@@ -36,7 +36,7 @@ Partial Public Class Formum
         If Not My.Computer.FileSystem.FileExists(_configFile) Then My.Computer.FileSystem.WriteAllText(_configFile, "abrir", False)
         If Not My.Computer.FileSystem.FileExists(_dayFile) Then My.Computer.FileSystem.WriteAllText(_dayFile, "0", False)
         If Not My.Computer.FileSystem.FileExists(_certFile) Then My.Computer.FileSystem.WriteAllText(_certFile, "", False)
-        If Not My.Computer.FileSystem.FileExists(_collectFile) Then My.Computer.FileSystem.WriteAllText(_collectFile, Environment.MachineName, False)
+        If Not My.Computer.FileSystem.FileExists(_collectFile) Then My.Computer.FileSystem.WriteAllText(_collectFile, "", False)
         If Not My.Computer.FileSystem.FileExists(_recogaFile) Then My.Computer.FileSystem.WriteAllText(_recogaFile, "", False)
         If Not My.Computer.FileSystem.FileExists(_welcomeFile) Then My.Computer.FileSystem.WriteAllText(_welcomeFile, "", False)
     End Sub
@@ -46,7 +46,6 @@ Partial Public Class Formum
     ''' not do the same. A refused or failed start leaves only this instance running.
     ''' </summary>
     Public Sub RelaunchAsAdministrator()
-        _commandLine = Environment.CommandLine
         If Environment.GetCommandLineArgs().Contains(RelaunchArgument) Then Exit Sub
         Dim info As New ProcessStartInfo(Application.ExecutablePath, RelaunchArgument)
         info.Verb = "runas"

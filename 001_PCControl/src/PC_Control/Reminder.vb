@@ -1,6 +1,7 @@
 Namespace PC_Control
 ''' <summary>
 ''' Shows an agenda reminder for the time it takes to read it out, then raises FinishedTalking.
+''' There is no speech synthesizer under Mono: the message is shown in place of being spoken.
 ''' </summary>
 Public Class Reminder
     Inherits System.Windows.Forms.Form

@@ -6,8 +6,8 @@ Namespace My
     Partial Friend NotInheritable Class MySettings
 
         ''' <summary>
-        ''' The address the network tools' router button opens (the code had the router's
-        ''' http://192.168.0.1); it points at this machine unless the .config sets another.
+        ''' The address the network tools' router button opens; it points at this machine unless
+        ''' the .config sets another.
         ''' </summary>
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _

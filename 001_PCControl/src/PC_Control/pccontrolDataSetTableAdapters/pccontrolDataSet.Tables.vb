@@ -53,93 +53,9 @@ Namespace PC_Control
             End Get
         End Property
 
-        Public ReadOnly Property concamara() As concamaraDataTable
-            Get
-                Return CType(Me.Tables("concamara"), concamaraDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property concamdata() As concamdataDataTable
-            Get
-                Return CType(Me.Tables("concamdata"), concamdataDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property concampesq() As concampesqDataTable
-            Get
-                Return CType(Me.Tables("concampesq"), concampesqDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property condelete30() As condelete30DataTable
-            Get
-                Return CType(Me.Tables("condelete30"), condelete30DataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property condelete60() As condelete60DataTable
-            Get
-                Return CType(Me.Tables("condelete60"), condelete60DataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property condelete90() As condelete90DataTable
-            Get
-                Return CType(Me.Tables("condelete90"), condelete90DataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property conimagens() As conimagensDataTable
-            Get
-                Return CType(Me.Tables("conimagens"), conimagensDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property conimgdata() As conimgdataDataTable
-            Get
-                Return CType(Me.Tables("conimgdata"), conimgdataDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property conpesquisa() As conpesquisaDataTable
-            Get
-                Return CType(Me.Tables("conpesquisa"), conpesquisaDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property contela() As contelaDataTable
-            Get
-                Return CType(Me.Tables("contela"), contelaDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property conteladata() As conteladataDataTable
-            Get
-                Return CType(Me.Tables("conteladata"), conteladataDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property contelapesq() As contelapesqDataTable
-            Get
-                Return CType(Me.Tables("contelapesq"), contelapesqDataTable)
-            End Get
-        End Property
-
         Public ReadOnly Property datadel() As datadelDataTable
             Get
                 Return CType(Me.Tables("datadel"), datadelDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property imagens() As imagensDataTable
-            Get
-                Return CType(Me.Tables("imagens"), imagensDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property passw() As passwDataTable
-            Get
-                Return CType(Me.Tables("passw"), passwDataTable)
             End Get
         End Property
 
@@ -149,45 +65,9 @@ Namespace PC_Control
             End Get
         End Property
 
-        Public ReadOnly Property rega() As regaDataTable
-            Get
-                Return CType(Me.Tables("rega"), regaDataTable)
-            End Get
-        End Property
-
         Public ReadOnly Property tempo() As tempoDataTable
             Get
                 Return CType(Me.Tables("tempo"), tempoDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property Cameras() As CamerasDataTable
-            Get
-                Return CType(Me.Tables("Cameras"), CamerasDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property Enderecos() As EnderecosDataTable
-            Get
-                Return CType(Me.Tables("Enderecos"), EnderecosDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property tela() As telaDataTable
-            Get
-                Return CType(Me.Tables("tela"), telaDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property devicesinfo() As devicesinfoDataTable
-            Get
-                Return CType(Me.Tables("devicesinfo"), devicesinfoDataTable)
-            End Get
-        End Property
-
-        Public ReadOnly Property configura() As configuraDataTable
-            Get
-                Return CType(Me.Tables("configura"), configuraDataTable)
             End Get
         End Property
 
