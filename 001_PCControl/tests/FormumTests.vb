@@ -182,8 +182,9 @@ Public Class FormumTests
     Public Sub RestartingTheAgendaCountsDownToTheNextEntryOfTodayAndLocksTheControls()
         Dim due As Date = LaterToday()
         Dim adapter As New agendaTableAdapter()
-        adapter.Insert("Encerrar", due.Hour.ToString("00"), due.Minute.ToString("00"), Today, Nothing)
+        ' Added out of order: the entry due is not the agenda's first row.
         adapter.Insert("Programa", "10", "00", Today.AddDays(-1), Nothing)
+        adapter.Insert("Encerrar", due.Hour.ToString("00"), due.Minute.ToString("00"), Today, Nothing)
         FillAgenda()
         ' The start's blank row (HandleFormLoad) is there as well.
         CType(Ctl("SecondBindingSource"), BindingSource).AddNew()
@@ -260,14 +261,29 @@ Public Class FormumTests
         Dim id As TextBox = Ctl("IdTextBox")
         id.Text = data.agenda.Rows(0)("id").ToString()
         SetField("_currentState", "Administrador")
-        ' No control on the form carries the delete buttons (Button17, Button5): the handler is called.
+        Dim delete As Button = Ctl("Button17")
         Answer(DialogResult.No)
-        Run("SaveRegistration", Nothing, EventArgs.Empty)
+        delete.PerformClick()
         Assert.Equal(1, adapter.Fill(data.agenda))
         Answer(DialogResult.Yes, DialogResult.OK)
-        Run("SaveRegistration", Nothing, EventArgs.Empty)
+        delete.PerformClick()
         Assert.Equal(0, adapter.Fill(data.agenda))
         Assert.Equal("", id.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheArchiveButtonOpensTheArchiveInPlaceOfTheWindow()
+        CType(Ctl("Button10"), Button).PerformClick()
+        Dim archive As frmarquivo = Application.OpenForms.OfType(Of frmarquivo)().Single()
+        Assert.True(archive.Visible)
+        Assert.False(_form.Visible)
+        archive.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub TheDescriptionButtonOpensTheUsersDescriptionFile()
+        ' Its folder (C:\USUARIOS\DESCRIÇÃO\<user>) is not on this machine: the start is refused.
+        Assert.Throws(Of System.ComponentModel.Win32Exception)(Sub() CType(Ctl("Button2"), Button).PerformClick())
     End Sub
 
     <Fact>

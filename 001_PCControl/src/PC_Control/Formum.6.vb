@@ -70,9 +70,9 @@ Partial Public Class Formum
 
             ElseIf data.Date = _lastDate And checkhora > _currentHour Then
 1:
-                ' The first entry is selected and the form repainted so it is shown before the
+                ' The entry due is selected and the form repainted so it is shown before the
                 ' countdown starts.
-                SecondBindingSource.MoveFirst()
+                SecondBindingSource.Position = SecondBindingSource.Find("id", CInt(serie))
                 Me.Refresh()
 
                 ' The countdown is counted in minutes: hours times 60 plus the minute difference.

@@ -51,6 +51,18 @@ Partial Public Class Formum
         loginButton = ThirdButton
         HelpButton = FifthMenuItem
         IncluirToolStripMenuItem = ThirdMenuItem
+        ' The agenda entry's delete and the archive beside the agenda's list, the description file
+        ' beside Monitor Travado; placed from their neighbours, which InitializeComponent has scaled.
+        Button17 = New System.Windows.Forms.Button With {.Text = "Excluir"}
+        Button10 = New System.Windows.Forms.Button With {.Text = "Arquivo"}
+        Button2 = New System.Windows.Forms.Button With {.Text = "Descrição"}
+        Controls.AddRange({Button17, Button10, Button2})
+        For Each button In {Button17, Button10, Button2}
+            button.Width = TextRenderer.MeasureText(button.Text, button.Font).Width + 12
+        Next
+        Button17.Location = New System.Drawing.Point(TitleLabel.Right + 4, ActionButton.Bottom + 1)
+        Button10.Location = New System.Drawing.Point(Button17.Right + 2, Button17.Top)
+        Button2.Location = New System.Drawing.Point(EnableCheckBox.Right + 4, ModeComboBox.Bottom + 3)
         ' A new agenda row has no date yet: Mono hands its DBNull on to the picker and throws,
         ' where .NET leaves the picker as it is.
         DatePicker.DataBindings("Value").NullValue = Now
