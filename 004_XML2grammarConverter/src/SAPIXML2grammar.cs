@@ -123,10 +123,12 @@ namespace XML2grammarConverter
                         }
                         if (rule_child[j].Name.ToUpper() == "RULEREF")
                         {
-                            //ruleRef to rule with attribute
+                            //ruleRef to rule with attribute, also one named further down
                             for (int k = 0; k < nodelist_child.Count; k++)
-                            {   if(rule_child[j].Attributes.Item(0).Value + "_R" == rule_Name[k])
-                                   rule_Content[i] = rule_Content[i] + " " + rule_Name[k];
+                            {   if(rule_child[j].Attributes.Item(0).Value + "_R" == rule_Name[k]
+                                   || k > i && nodelist_child[k].Name.ToUpper() == "RULE" && nodelist_child[k].Attributes.Count > 0 && nodelist_child[k].Attributes.Item(0).Name.ToUpper() == "NAME"
+                                      && rule_child[j].Attributes.Item(0).Value == nodelist_child[k].Attributes.Item(0).Value)
+                                   rule_Content[i] = rule_Content[i] + " " + rule_child[j].Attributes.Item(0).Value + "_R";
                                   
                             }
                         }

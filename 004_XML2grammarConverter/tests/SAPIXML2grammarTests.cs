@@ -15,15 +15,16 @@ public class SAPIXML2grammarTests
         Directory.SetCurrentDirectory(dir);
         try
         {
-            File.WriteAllText("g.xml", "<GRAMMAR><RULE NAME=\"abrir\"><P>abrir chrome</P></RULE>" +
-                "<RULE><L PROPNAME=\"cor\"><P>azul</P><P>santa bárbara</P></L></RULE></GRAMMAR>");
+            // The first rule refers to one named further down.
+            File.WriteAllText("g.xml", "<GRAMMAR><RULE NAME=\"abrir\"><P>abrir chrome</P><RULEREF NAME=\"fim\"/></RULE>" +
+                "<RULE><L PROPNAME=\"cor\"><P>azul</P><P>santa bárbara</P></L></RULE><RULE NAME=\"fim\"><P>agora</P></RULE></GRAMMAR>");
             SAPIXML2grammar.Convert("g");
 
-            Assert.Equal(new[] { "S : NS_E ABRIR_R NS_B", "S : NS_E R1_R NS_B",
-                "ABRIR_R : CHROME ABRIR ", "R1_R : COR_L " }, File.ReadAllLines("g.grammar"));
-            Assert.Equal(new[] { "#NS_B", "#NS_E", "#ABRIR", "#CHROME", "#COR_L" }, File.ReadAllLines("g.voca"));
+            Assert.Equal(new[] { "S : NS_E ABRIR_R NS_B", "S : NS_E R1_R NS_B", "S : NS_E FIM_R NS_B",
+                "ABRIR_R : FIM_R CHROME ABRIR ", "R1_R : COR_L ", "FIM_R : AGORA " }, File.ReadAllLines("g.grammar"));
+            Assert.Equal(new[] { "#NS_B", "#NS_E", "#ABRIR", "#CHROME", "#COR_L", "#AGORA" }, File.ReadAllLines("g.voca"));
             Assert.Equal(new[] { "0 [<s>] sil", "1 [</s>] sil", "2 [abrir] a b r i r", "3 [chrome] S r o m e",
-                "4 [azul] a z u l", "4 [santa bárbara] s a~ t a b a r b a r a" }, File.ReadAllLines("g.dict"));
+                "4 [azul] a z u l", "4 [santa bárbara] s a~ t a b a r b a r a", "5 [agora] a g o r a" }, File.ReadAllLines("g.dict"));
             Assert.Equal(new[] { "g.dict", "g.grammar", "g.voca", "g.xml" },
                 Directory.GetFiles(".").Select(Path.GetFileName).OrderBy(f => f, StringComparer.Ordinal));
         }
