@@ -81,6 +81,10 @@ namespace GarleDex.Tests
             Assert.Contains("#COR_L", File.ReadAllLines(prefix + ".voca"));
             Assert.Contains("4 [verde claro] v e r d e k l a r o", File.ReadAllLines(prefix + ".dict"));
             Assert.Equal(8, File.ReadAllLines(prefix + ".dfa").Length);
+
+            // A rule that refers to itself gives no dfa.
+            Write("loop.xml", "<GRAMMAR><RULE NAME=\"a\"><P>x</P><RULEREF NAME=\"a\"/></RULE></GRAMMAR>");
+            Assert.False(Grammar.ConvertXML2dfa(Path.Combine(dir, "loop")));
         }
 
         [Fact]
@@ -88,16 +92,18 @@ namespace GarleDex.Tests
         {
             SREngine engine = Engine();
             engine.loadGrammar(Write("cmd.xml", Xml));
-            Console.SetIn(new StringReader("abrir navegador\nnavegador abrir\n\nVerde  Claro\nazul verde claro\n"));
+            // A second grammar is added to the first.
+            engine.loadGrammar(Write("win.xml", "<GRAMMAR><RULE><P>fechar janela</P></RULE></GRAMMAR>"));
+            Console.SetIn(new StringReader("abrir navegador\nnavegador abrir\n\nVerde  Claro\nazul verde claro\nfechar janela\n"));
 
             engine.startRecognition();
 
-            // Once for each of the five lines and once more when the input ends.
-            for (int i = 0; i < 6; i++)
+            // Once for each of the six lines and once more when the input ends.
+            for (int i = 0; i < 7; i++)
                 Assert.True(ready.Wait(5000));
             lock (results)
             {
-                Assert.Equal(new[] { "abrir navegador", "verde claro" }, results.ConvertAll(r => r.getUterrance()));
+                Assert.Equal(new[] { "abrir navegador", "verde claro", "fechar janela" }, results.ConvertAll(r => r.getUterrance()));
                 Assert.All(results, r => Assert.InRange(r.getConfidence(), 0f, 1f));
             }
         }
@@ -136,6 +142,12 @@ namespace GarleDex.Tests
             // A probabilistic model reads the dictionary alone.
             SREngine prob = Engine(Write("prob.xml", "<engine><lm type=\"prob\"/></engine>"));
             Assert.True(prob.addGrammar("g", prefix + ".dict", prefix + ".missing"));
+
+            // Freed once, however it is asked.
+            engine.dSREngine();
+            engine.Dispose();
+            prob.Dispose();
+            prob.Dispose();
         }
 
         class BlockingReader : TextReader

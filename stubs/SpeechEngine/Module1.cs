@@ -95,6 +95,7 @@ public static unsafe class Module1
         proc->lmconf->type = jconf->lmtype;
         proc->lm_root = alloc<PROCESS_LM>();
         recog->process_list = proc;
+        recog->jconf = jconf;
         return recog;
     }
 
@@ -110,6 +111,7 @@ public static unsafe class Module1
             Marshal.FreeHGlobal((IntPtr)proc->result.sentence);
             Marshal.FreeHGlobal((IntPtr)proc);
         }
+        Marshal.FreeHGlobal((IntPtr)recog->jconf);
         Marshal.FreeHGlobal((IntPtr)recog);
     }
 

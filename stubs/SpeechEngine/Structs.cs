@@ -64,6 +64,8 @@ public unsafe struct __recogprocess__
 
 public unsafe struct __Recog__
 {
+    /// <summary>The configuration the engine was made from, freed with it.</summary>
+    public __Jconf__* jconf;
     public __recogprocess__* process_list;
     /// <summary>1 while the input stream is open.</summary>
     public int process_active;

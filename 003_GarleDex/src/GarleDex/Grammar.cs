@@ -84,11 +84,8 @@ namespace GarleDex
             // voca already existing.
             XML2grammarConverter.SAPIXML2grammar.Convert(xmlFileName, grammarFileName, vocaFileName, dictFileName);
 
-            // The result of the dfa step is not consulted here.
-            genDfa(grammarFileName, vocaFileName, dfaFileName);
-            // This method returns true whenever no exception is thrown, regardless of the dfa
-            // result.
-            bool repVal = true;
+            // The result is that of the dfa step.
+            bool repVal = genDfa(grammarFileName, vocaFileName, dfaFileName);
 
             return repVal;
         }

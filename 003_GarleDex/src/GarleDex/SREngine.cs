@@ -11,6 +11,10 @@ namespace GarleDex
     {
         unsafe private __Recog__* recog;
         unsafe private __Jconf__* jconf;
+        /// <summary>
+        /// True until the first grammar is added, which replaces those the engine started with.
+        /// </summary>
+        private bool isFirstTime = true;
 		
 
         /// <summary>
@@ -49,10 +53,10 @@ namespace GarleDex
 
         unsafe public SREngine()
         {
-            // The recognizer and the configuration are created independently here; the
-            // configuration is not attached to the recognizer in this constructor.
+            // The configuration is attached to the recognizer, which frees it with itself.
             recog = Module1.j_recog_new();
             jconf = Module1.j_jconf_new();
+            recog->jconf = jconf;
         }
 
         /// <summary>
@@ -103,8 +107,12 @@ namespace GarleDex
 
         unsafe private void __Dispose() 
         {
-            // Frees only the recognizer; the configuration is not freed here.
-            Module1.j_recog_free(recog);
+            // Frees the recognizer and its configuration, once.
+            if (recog != null)
+            {
+                Module1.j_recog_free(recog);
+                recog = null;
+            }
         }
 
         /// <summary>
@@ -113,8 +121,7 @@ namespace GarleDex
 
         unsafe public void dSREngine() 
         {
-            // Calling this and then Dispose frees the same recognizer twice.
-            Module1.j_recog_free(recog);
+            __Dispose();
         }
 
         /// <summary>
@@ -154,7 +161,6 @@ namespace GarleDex
             // Only the first recognition process receives the grammar.
             __recogprocess__* proc = recog->process_list;
             byte ret;
-            bool isFirstTime = true;
             // The language model type of that process decides whether a dfa is loaded alongside
             // the dictionary.
             int mode = proc->lmconf->type;
@@ -200,10 +206,11 @@ namespace GarleDex
                     return false;
             }
 
-            // Always true, so every call removes all existing grammars before adding the new one.
+            // Only the first call removes the grammars the engine started with; later ones add.
             if (isFirstTime == true)
             {
                 Module1.multigram_delete_all(proc->lm_root);
+                isFirstTime = false;
             }
             // After this the grammar list owns the word and dfa structures.
             Module1.multigram_add(tmpDfaInfo, tmpWInfo, gramName, proc->lm_root);
@@ -219,18 +226,17 @@ namespace GarleDex
         /// 静态加载一个现成的grammar-dfa组合进行识别    
         /// </summary>
         /// <param name="xmlFile">XML格式的grammar文件</param>
-        public void loadGrammar(string xmlFile) 
+        /// <returns>false when the conversion or the load fails</returns>
+        public bool loadGrammar(string xmlFile) 
         {
             // Output names are appended to the full xml name, so "a.xml" yields "a.xml.dict" and
             // "a.xml.dfa".
-            Grammar.ConvertXML2dfa(xmlFile, xmlFile + ".grammar",
+            bool converted = Grammar.ConvertXML2dfa(xmlFile, xmlFile + ".grammar",
                                     xmlFile + ".dfa",
                                     xmlFile + ".voca",
                                     xmlFile + ".dict");
-            // Conversion and load results are ignored; a failed conversion only shows up as a
-            // missing file during loading.
-            addGrammar("nova", xmlFile + ".dict",
-                                xmlFile + ".dfa");
+            return addGrammar("nova", xmlFile + ".dict",
+                                xmlFile + ".dfa") && converted;
         }
 
         /// <summary>
