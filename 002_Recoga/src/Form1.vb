@@ -217,9 +217,9 @@ Public Class Form1
 
         texto = result.getUterrance
 
-        ' Square brackets and opening parentheses are removed so the utterance can be compared
-        ' with the SR constants. For example, "[abc]" becomes "abc".
-        Dim textomod As String = texto.Replace("[", "").Replace("]", "").Replace("(", "").Replace(")", "(")
+        ' Square brackets and parentheses are removed so the utterance can be compared with the
+        ' SR constants. For example, "[abc]" becomes "abc".
+        Dim textomod As String = texto.Replace("[", "").Replace("]", "").Replace("(", "").Replace(")", "")
 
         setTextBoxText(textomod)
     End Sub
@@ -629,7 +629,7 @@ Public Class Form1
 
                     If resultado = MsgBoxResult.Yes Then
                         Try
-                            recognizer.stopRecognition()
+                            _recognizer.RecognizeAsyncStop()
                             System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
                         Catch ex As Exception
                             Dim error_message = ex.Message.ToString
@@ -645,7 +645,7 @@ Public Class Form1
 
                     If resultado = MsgBoxResult.Yes Then
                         Try
-                            recognizer.stopRecognition()
+                            _recognizer.RecognizeAsyncStop()
 
                             Dim res As Integer
                             res = ExitWindowsEx(EWX_LOGOFF, 0)
@@ -667,7 +667,7 @@ Public Class Form1
                     If resultado = MsgBoxResult.Yes Then
 
                         Try
-                            recognizer.stopRecognition()
+                            _recognizer.RecognizeAsyncStop()
                             Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_Dormir.bat")
                         Catch ex As Exception
                             Dim error_message = ex.Message.ToString

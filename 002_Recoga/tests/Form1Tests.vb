@@ -251,17 +251,50 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub EngineResult_FromTheEngineThreadLosesItsBrackets()
+    Public Sub DotNetMode_SessionAndPowerCommandsStopDictationAndRunTheirBatchFiles()
+        Dim stderrFile = Path.Combine(dir, "stderr")
+        OnWindowThread(
+            Sub()
+                For Each answer In {DialogResult.Yes, DialogResult.Yes, DialogResult.Yes}
+                    answers.Enqueue(answer)
+                Next
+                Dim form = Open("2")
+                ' Each command phrase as one recognized word unit, through the window's own handler.
+                Dim handler = GetType(Form1).GetMethod("reconocedor_SpeechRecognized", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim hear = Sub(phrase As String) handler.Invoke(form, {Nothing, New Speech.Recognition.SpeechRecognizedEventArgs(
+                    New Speech.Recognition.RecognitionResult({New Speech.Recognition.RecognizedWordUnit(phrase)}))})
+                hear("salir del comando")
+                hear("obradoiro santa bárbara")
+                Using capture As New FileStream(stderrFile, FileMode.Create)
+                    Dim saved = dup(2)
+                    dup2(capture.SafeFileHandle.DangerousGetHandle().ToInt32(), 2)
+                    hear("obradoiro alvaro de luna")
+                    dup2(saved, 2)
+                End Using
+
+                Assert.Equal(3, asked)
+                Assert.True(WaitFor(Function() Started().Count = 2))
+                Assert.Equal({"BRdc_Dormir.bat ", "BRdc_SesingClose.bat "}, Started())
+                form.Close()
+            End Sub)
+        Assert.Equal("ExitWindowsEx requested: flags=0 reserved=0", File.ReadAllText(stderrFile).Trim())
+    End Sub
+
+    <Fact>
+    Public Sub EngineResult_FromTheEngineThreadLosesItsBracketsAndParentheses()
         OnWindowThread(
             Sub()
                 Dim form = Open("1")
                 ' On the window thread itself handleResult hands nothing on.
                 form.handleResult(New GarleDex.RecoResult("[joker]", 1))
-                Dim engine As New Thread(Sub() form.handleResult(New GarleDex.RecoResult("[joker]", 1)))
+                Dim engine As New Thread(Sub()
+                                             form.handleResult(New GarleDex.RecoResult("[joker]", 1))
+                                             form.handleResult(New GarleDex.RecoResult("(joker)", 1))
+                                         End Sub)
                 engine.Start()
 
                 Assert.True(WaitFor(Function() Not engine.IsAlive))
-                Assert.Equal("Base Laps Inicializadojoker" & vbLf, Lines(form))
+                Assert.Equal("Base Laps Inicializadojoker" & vbLf & "joker" & vbLf, Lines(form))
                 form.Close()
             End Sub)
     End Sub
