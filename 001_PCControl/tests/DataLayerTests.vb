@@ -126,6 +126,16 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub ContelaFillsWithEveryAccount()
+        Using connection As DbConnection = Connect(Settings)
+            Command(connection, "insert into conte (id_utente, nome) values (?, ?)", "1", "Ana").ExecuteNonQuery()
+        End Using
+        Dim accounts As pccontrolDataSet.contelaDataTable = New contelaTableAdapter().GetData()
+        Assert.Equal(1, accounts.Rows.Count)
+        Assert.Equal("Ana", accounts.Rows(0)("nome"))
+    End Sub
+
+    <Fact>
     Public Sub PesquisaSavesTheSearchDatesOfTheDataSet()
         Dim data As New pccontrolDataSet()
         Dim row As DataRow = data.pesquisa.NewRow()

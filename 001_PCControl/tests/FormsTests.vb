@@ -137,6 +137,10 @@ Public Class FormsTests
             Assert.Equal("abc", Query("pc_control.mdb", "select Pass from Tabela1"))
             Assert.Contains("A password foi alterada.", dialogs.Seen)
             Assert.True(form.IsDisposed)
+
+            ' The password changed once is changed again from what it is now.
+            Find(Of Button)(PasswordForm("abc", "xyz", "xyz"), "btAlterar").PerformClick()
+            Assert.Equal("xyz", Query("pc_control.mdb", "select Pass from Tabela1"))
         End Using
     End Sub
 

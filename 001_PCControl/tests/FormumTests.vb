@@ -272,12 +272,19 @@ Public Class FormumTests
     End Sub
 
     <Fact>
-    Public Sub TheArchiveButtonOpensTheArchiveInPlaceOfTheWindow()
+    Public Sub TheArchiveButtonOpensTheArchiveInPlaceOfTheWindowUntilItCloses()
+        ' The window as the program runs it: My.Forms' MainWindow.
+        Dim forms As Object = GetType(Formum).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim mainWindow As FieldInfo = forms.GetType().GetField("m_Formum")
+        mainWindow.SetValue(forms, _form)
         CType(Ctl("Button10"), Button).PerformClick()
         Dim archive As frmarquivo = Application.OpenForms.OfType(Of frmarquivo)().Single()
         Assert.True(archive.Visible)
         Assert.False(_form.Visible)
-        archive.Dispose()
+
+        archive.Close()
+        Assert.True(_form.Visible)
+        mainWindow.SetValue(forms, Nothing)
     End Sub
 
     <Fact>

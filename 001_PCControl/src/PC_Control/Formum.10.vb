@@ -85,7 +85,7 @@ Partial Public Class Formum
 
     Private Sub SwitchProfileOne(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImportMenuItem.Click
         Try
-            If MsgBox("Você tem certeza que deseja Abrir o Sistema ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Pc_Control") = MsgBoxResult.Yes Then
+            If MsgBox("Você tem certeza que deseja Abrir o Sistema ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Pc_Control") = MsgBoxResult.Yes Then
 
                 ' Menus are relabelled before the file write, so they change even if the write
                 ' below throws.
@@ -118,7 +118,7 @@ Partial Public Class Formum
 
     Private Sub SwitchProfileTwo(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
         Try
-            If MsgBox("Você tem certeza que deseja Fechar o Sistema ?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Pc_Control") = MsgBoxResult.Yes Then
+            If MsgBox("Você tem certeza que deseja Fechar o Sistema ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Pc_Control") = MsgBoxResult.Yes Then
                 LocalizeMenus()
 
                 My.Computer.FileSystem.WriteAllText(_configFile, "abrir", False)

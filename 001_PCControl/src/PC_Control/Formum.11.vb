@@ -557,7 +557,7 @@ Partial Public Class Formum
                 ' Critical (16) + Question (32) = 48, which is the value of Exclamation. So this
                 ' box and the one for 25348 show the exclamation icon, while the rest of this
                 ' group shows Information.
-                If MsgBox(StringTable.GetString(37780), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.GetString(37780), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     Try
                         Process.Start(StringTable.GetString(25815), StringTable.GetString(37863))
                     Catch
@@ -578,7 +578,7 @@ Partial Public Class Formum
                     InputTextBox.Enabled = False
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(25348) Then
-                If MsgBox(StringTable.GetString(37880), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.GetString(37880), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     Try
                         Process.Start(StringTable.GetString(25815), StringTable.GetString(37863))
                     Catch

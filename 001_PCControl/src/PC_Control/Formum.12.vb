@@ -37,6 +37,7 @@ Partial Public Class Formum
         Exit Sub
 
 Vacilou:
+        FecharBD()
         If _currentState = StringTable.GetString(7131) Then
             MsgBox(StringTable.GetString(40541), MsgBoxStyle.Critical, StringTable.GetString(5308))
         Else

@@ -85,7 +85,7 @@ Partial Public Class Formum
         ' otherwise it closes without asking.
         If LoadProgressBar.Visible = True And _currentMode = utiliza Then
             If _currentState = StringTable.GetString(7131) Then
-                If MsgBox(StringTable.GetString(26253), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.GetString(26253), MsgBoxStyle.YesNo + MsgBoxStyle.Question, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     Try 'Cerrar Aplicacion
                         ' Kill throws if no process was started or it already exited; the empty
                         ' Catch lets Application.Exit still run.
@@ -93,19 +93,19 @@ Partial Public Class Formum
                     Catch ex As Exception
                     End Try
                     Application.Exit()
-                ElseIf _currentState = StringTable.GetString(8602) Then
-                    If MsgBox(StringTable.GetString(26360), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
-                        Try 'Cerrar Aplicacion
-                            _runningProcess.Kill()
-                        Catch ex As Exception
-                        End Try
-                        Application.Exit()
-                    Else
-
-                    End If
+                End If
+            ElseIf _currentState = StringTable.GetString(8602) Then
+                If MsgBox(StringTable.GetString(26360), MsgBoxStyle.YesNo + MsgBoxStyle.Question, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
+                    Try 'Cerrar Aplicacion
+                        _runningProcess.Kill()
+                    Catch ex As Exception
+                    End Try
+                    Application.Exit()
                 Else
 
                 End If
+            Else
+
             End If
         Else
             Try 'Cerrar Aplicacion
@@ -127,25 +127,25 @@ Partial Public Class Formum
 
         If InputTextBox.Text <> "" And _currentMode = utiliza Then
             If _currentState = StringTable.GetString(7131) Then
-                If MsgBox(StringTable.GetString(26253), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
+                If MsgBox(StringTable.GetString(26253), MsgBoxStyle.YesNo + MsgBoxStyle.Question, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     Try 'Cerrar Aplicacion
                         _runningProcess.Kill()
                     Catch ex As Exception
                     End Try
                     Application.Exit()
-                ElseIf _currentState = StringTable.GetString(8602) Then
-                    If MsgBox(StringTable.GetString(26360), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
-                        Try 'Cerrar Aplicacion
-                            _runningProcess.Kill()
-                        Catch ex As Exception
-                        End Try
-                        Application.Exit()
-                    Else
-
-                    End If
+                End If
+            ElseIf _currentState = StringTable.GetString(8602) Then
+                If MsgBox(StringTable.GetString(26360), MsgBoxStyle.YesNo + MsgBoxStyle.Question, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
+                    Try 'Cerrar Aplicacion
+                        _runningProcess.Kill()
+                    Catch ex As Exception
+                    End Try
+                    Application.Exit()
                 Else
 
                 End If
+            Else
+
             End If
         Else
             Try 'Cerrar Aplicacion

@@ -211,7 +211,7 @@ Partial Public Class Formum
         ' The milliseconds are dropped. The formatted timestamp plus .txt becomes the remote file
         ' name of the report uploaded below.
         Dim dataHora As New Date(Now.Year, Today.Month, Today.Day, DateTime.Now.Hour, DateTime.Now.Minute, DateTime.Now.Second)
-        Dim s = dataHora.ToString("dd-MM-yyy_hh-mm-ss")
+        Dim s = dataHora.ToString("dd-MM-yyy_HH-mm-ss")
         Dim data As String = s + ".txt"
 
         SD2.FileName = data

@@ -47,10 +47,11 @@ Public Class frmLog
     Public Sub AlteraRegisto(ByVal nova As String)
         nova = NewPasswordBox.Text
         AbrirBD()
-        query = "update Tabela1 set Pass=? where Pass='" & 1 & "'"
+        query = "update Tabela1 set Pass=? where Pass=?"
         cmd = New OleDbCommand(query, cn)
         cmd.CommandType = CommandType.Text
         cmd.Parameters.AddWithValue("@nova", nova)
+        cmd.Parameters.AddWithValue("@velha", velhaPW)
         cmd.ExecuteNonQuery()
         FecharBD()
         tocaltera()

@@ -40,6 +40,7 @@ Partial Public Class frmarquivo
     Private Sub OnStartDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EndDatePicker2.ValueChanged
 
         If EndDatePicker2.Checked = False Then
+            EndDatePicker.Checked = False
             CodeMaskedBox.Text = ""
             EndDateText.Text = ""
             EndDatePicker.ShowCheckBox = False

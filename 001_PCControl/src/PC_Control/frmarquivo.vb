@@ -56,10 +56,10 @@ Partial Class frmarquivo
     ''' the form from closing.
     ''' </summary>
     Private Sub ReopenMainFormOnClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' My.Forms returns each form's default instance and creates one if none exists. Reading
-        ' MainMenu.Visible can therefore build a new, hidden MainMenu and lead to MainWindow being
-        ' shown. The test reads MainMenu but shows MainWindow, and these are two separate forms.
-        If Not My.Forms.MainMenu.Visible Then My.Forms.MainWindow.Show()
+        ' The archive opened from the visible main menu returns to it; opened from MainWindow,
+        ' which hid itself, it shows MainWindow again. The menu is looked up among the open forms,
+        ' since My.Forms.MainMenu would create a hidden one when none exists.
+        If Not Application.OpenForms.OfType(Of PcControlForm)().Any(Function(menu) menu.Visible) Then My.Forms.MainWindow.Show()
     End Sub
 End Class
 End Namespace

@@ -8,6 +8,7 @@ Public Class frmpingnet
         ' Closing this form brings MainWindow back, so the main window is hidden, not closed,
         ' while this form is open.
         My.Forms.MainWindow.Show()
+        RemoveHandler NetworkChange.NetworkAddressChanged, AddressOf AddressChangedCallback
     End Sub
     Dim user As String = Application.StartupPath
     Dim EstadoFile As String
@@ -106,6 +107,10 @@ Public Class frmpingnet
 
     End Function
     Private Sub AddressChangedCallback(ByVal sender As Object, ByVal e As System.EventArgs)
+        If InvokeRequired Then
+            Invoke(New EventHandler(AddressOf AddressChangedCallback), sender, e)
+            Exit Sub
+        End If
         Dim nics As NetworkInterface() = NetworkInterface.GetAllNetworkInterfaces()
 
         ' Checked after the adapters are read. The message reports whether any adapter is up, and
@@ -153,8 +158,10 @@ Public Class frmpingnet
 
             ResultList.Items.Add("Endereço: " + objRespostaPing.Address.ToString())
             ResultList.Items.Add("tempo: " + objRespostaPing.RoundtripTime.ToString())
-            ResultList.Items.Add("ttl: " + objRespostaPing.Options.Ttl.ToString())
-            ResultList.Items.Add("fragmentation: " + objRespostaPing.Options.DontFragment.ToString())
+            If objRespostaPing.Options IsNot Nothing Then
+                ResultList.Items.Add("ttl: " + objRespostaPing.Options.Ttl.ToString())
+                ResultList.Items.Add("fragmentation: " + objRespostaPing.Options.DontFragment.ToString())
+            End If
             ResultList.Items.Add("tamanho do buffer: " + objRespostaPing.Buffer.Length.ToString())
 
         Else
@@ -201,8 +208,9 @@ Public Class frmpingnet
 
     Private Sub NetworkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NetworkButton.Click
         ' AddressChangedCallback lists the adapters in ResultList whenever a network address
-        ' changes. It is subscribed before the On Error line, so it stays subscribed even when the
-        ' ping fails.
+        ' changes, until the form closes. It is subscribed once, before the On Error line, so it
+        ' stays subscribed even when the ping fails.
+        RemoveHandler NetworkChange.NetworkAddressChanged, AddressOf AddressChangedCallback
         AddHandler NetworkChange.NetworkAddressChanged, AddressOf AddressChangedCallback
         On Error GoTo com_erro
         ResultList.Items.Clear()
@@ -221,8 +229,10 @@ Public Class frmpingnet
 
             ResultList.Items.Add("Endereço: " + objRespostaPing.Address.ToString())
             ResultList.Items.Add("tempo: " + objRespostaPing.RoundtripTime.ToString())
-            ResultList.Items.Add("ttl: " + objRespostaPing.Options.Ttl.ToString())
-            ResultList.Items.Add("fragmentation: " + objRespostaPing.Options.DontFragment.ToString())
+            If objRespostaPing.Options IsNot Nothing Then
+                ResultList.Items.Add("ttl: " + objRespostaPing.Options.Ttl.ToString())
+                ResultList.Items.Add("fragmentation: " + objRespostaPing.Options.DontFragment.ToString())
+            End If
             ResultList.Items.Add("tamanho do buffer: " + objRespostaPing.Buffer.Length.ToString())
             ' Shown only on a successful reply; failures go through com_erro.
             MsgBox("The most recent action is done ", MsgBoxStyle.Information, "PC Control")

@@ -120,8 +120,7 @@ Namespace PC_Control.pccontrolDataSetTableAdapters
             Me.commands = New Global.System.Data.OleDb.OleDbCommand(0) {}
             Me.commands(0) = New Global.System.Data.OleDb.OleDbCommand()
             Me.commands(0).Connection = Me.Connection
-            Me.commands(0).CommandText = "SELECT * FROM [conte] WHERE (([id_utente] = ?) AND ([nome] = ?) AND ([cognome] = "& _ 
-                "?) AND ([user] = ?) AND ([pass] = ?) AND ([email] = ?) AND ([foto] = ?))"
+            Me.commands(0).CommandText = "SELECT * FROM [conte]"
             Me.commands(0).CommandType = Global.System.Data.CommandType.Text
         End Sub
         
