@@ -554,8 +554,7 @@ Partial Public Class Formum
             End If
         ElseIf AutoStartCheckBox.Checked And SecondRadioButton.Checked Then
             If ModeComboBox.Text = StringTable.GetString(10771) Then
-                ' Critical (16) + Question (32) = 48, which is the value of Exclamation. So this
-                ' box and the one for 25348 show the exclamation icon, while the rest of this
+                ' This box and the one for 25348 show the question icon, while the rest of this
                 ' group shows Information.
                 If MsgBox(StringTable.GetString(37780), MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     Try
