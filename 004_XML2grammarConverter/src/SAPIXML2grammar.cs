@@ -102,7 +102,7 @@ namespace XML2grammarConverter
                                     tw_v.WriteLine("#" + rule_child[j].Attributes.Item(0).Value.ToUpper() + "_L");
                             }
                             else
-                            { //list withot attribute
+                            { //list without attribute
                                 string list_Name = "L" + l_count++ + "_L";
                                 rule_Content[i] = rule_Content[i] + " " + list_Name;
                                 tw_v.WriteLine("#" + list_Name);
@@ -142,15 +142,15 @@ namespace XML2grammarConverter
                 {
                     string[] contents = rule_Content[i].Split(' ');
 
-                    string content_rensorted = "";
+                    string content_reversed = "";
 
                     // Tokens are emitted in reverse order of collection. The leading space on each
                     // appended token makes contents[0] empty, so that empty piece ends up last.
                     for (int j = contents.Length-1; j >= 0; j--)
                     {
-                        content_rensorted = content_rensorted + " " + contents[j];
+                        content_reversed = content_reversed + " " + contents[j];
                     }
-                    tw_g.WriteLine(rule_Name[i].ToUpper() + " :" + content_rensorted.ToUpper());
+                    tw_g.WriteLine(rule_Name[i].ToUpper() + " :" + content_reversed.ToUpper());
                 }
             }
 
