@@ -33,7 +33,7 @@ namespace GarleDex
             //将C#类型转换为Native类型
             int retVal = Module1.gen_dfa(Util.string2Char(grammar), Util.string2Char(voca), Util.string2Char(dfaOut), Util.string2Char(tempFile));
             // The native call reports success as any nonzero value.
-            repVal = (retVal != 0) ? true : false;
+            repVal = retVal != 0;
 
             // The path is relative, so it resolves against the current working directory at call
             // time.
@@ -45,7 +45,7 @@ namespace GarleDex
             }
 
 
-            return repVal ? true : false;
+            return repVal;
         }
 
 

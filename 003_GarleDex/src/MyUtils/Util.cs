@@ -18,11 +18,9 @@ namespace MyUtils
             int i;
             sbyte* a;
             int len;
-            sbyte* p;
 
 
-            int tempLen = s.Length;
-            len = int.Parse(tempLen.ToString());
+            len = s.Length;
             // One extra byte holds the terminator, so a string of length 5 needs 6 bytes.
             a = (sbyte*)Module1.malloc((uint)len + 1); //与C#不同，C往往需要显示的分配空间
 
@@ -34,9 +32,7 @@ namespace MyUtils
             }
 
             *(a + len) = (sbyte)'\0'; //字符结束符
-            p = a;
-
-            return p;
+            return a;
         }
     }
 
