@@ -215,7 +215,7 @@ Public Class Form1
         Dim texto As String
 
 
-        texto = result.getUterrance
+        texto = result.getUtterance
 
         ' Square brackets and parentheses are removed so the utterance can be compared with the
         ' SR constants. For example, "[abc]" becomes "abc".

@@ -329,7 +329,7 @@ Public Class Form1Tests
                 Assert.True(WaitFor(Function() Lines(form).EndsWith("joker" & vbLf)), Lines(form))
 
                 form.Close()
-                GarleDex.SREngine.OnRecognition = Sub(r) heard.Add(r.getUterrance())
+                GarleDex.SREngine.OnRecognition = Sub(r) heard.Add(r.getUtterance())
                 Say("paypal")
 
                 Assert.False(WaitFor(Function() heard.Count > 0, 2))

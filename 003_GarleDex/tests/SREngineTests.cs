@@ -103,7 +103,7 @@ namespace GarleDex.Tests
                 Assert.True(ready.Wait(5000));
             lock (results)
             {
-                Assert.Equal(new[] { "abrir navegador", "verde claro", "fechar janela" }, results.ConvertAll(r => r.getUterrance()));
+                Assert.Equal(new[] { "abrir navegador", "verde claro", "fechar janela" }, results.ConvertAll(r => r.getUtterance()));
                 Assert.All(results, r => Assert.InRange(r.getConfidence(), 0f, 1f));
             }
         }

@@ -9,7 +9,7 @@ namespace GarleDex
         /// Holds the whole recognized sentence as one string; words from different streams are not
         /// separated.
         /// </summary>
-        private string uterrance;
+        private string utterance;
         /// <summary>
         /// Expected between 0.0 and 1.0 per the accessor's documentation.
         /// </summary>
@@ -18,11 +18,11 @@ namespace GarleDex
         /// <summary>
         /// 识别结果类的构造函数
         /// </summary>
-        /// <param name="uterrance">语句数组,可以有多个word(目前不同streaming之间的word不分开)</param>
+        /// <param name="utterance">语句数组,可以有多个word(目前不同streaming之间的word不分开)</param>
         /// <param name="confidence">与识别结果的相似度数组</param>
-        public RecoResult(string uterrance, float confidence)
+        public RecoResult(string utterance, float confidence)
         {
-            this.uterrance = uterrance;
+            this.utterance = utterance;
             this.confidence = confidence;
         }
 
@@ -35,9 +35,9 @@ namespace GarleDex
         /// 获取识别word的词汇数组
         /// </summary>
         /// <returns>返回string类型</returns>
-        public string getUterrance()
+        public string getUtterance()
         {
-            return uterrance;
+            return utterance;
         }
 
 
