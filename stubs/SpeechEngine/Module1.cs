@@ -231,7 +231,7 @@ public static unsafe class Module1
     /// Loads a dictionary ("category [output] phones" a line) into winfo and, unless dinfo is null,
     /// an automaton written by gen_dfa into dinfo. False when a file is missing or malformed.
     /// </summary>
-    public static bool en(WORD_INFO* winfo, DFA_INFO* dinfo, sbyte* dictFile, sbyte* dfaFile, __recogprocess__* proc)
+    public static bool read_dict_and_dfa(WORD_INFO* winfo, DFA_INFO* dinfo, sbyte* dictFile, sbyte* dfaFile, __recogprocess__* proc)
     {
         Dictionary<int, List<Word>> words = new Dictionary<int, List<Word>>();
         Dfa dfa = new Dfa();

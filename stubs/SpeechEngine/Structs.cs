@@ -10,7 +10,7 @@ public enum LmType
     LM_DFA_GRAMMAR = 2
 }
 
-/// <summary>Result of loading a dictionary and an automaton (en, mapped to 1 or 0).</summary>
+/// <summary>Result of loading a dictionary and an automaton (read_dict_and_dfa, mapped to 1 or 0).</summary>
 public enum ReadFileRetVal
 {
     READFILE_SUCCESS = 1

@@ -179,7 +179,7 @@ namespace GarleDex
                     tmpDfaInfo = Module1.dfa_info_new();
                     // The boolean result is mapped to 1 or 0 and then compared with the success
                     // code.
-                    ret = (byte)((Module1.en(tmpWInfo, tmpDfaInfo, dictFile_tmp,
+                    ret = (byte)((Module1.read_dict_and_dfa(tmpWInfo, tmpDfaInfo, dictFile_tmp,
                                                 dfaFile_tmp, proc) == true) ? 1 : 0);
                     if (ret != (int)ReadFileRetVal.READFILE_SUCCESS)
                     {
@@ -195,7 +195,7 @@ namespace GarleDex
                     tmpWInfo = Module1.word_info_new();
                     // Probabilistic models need only the dictionary, so no dfa is passed or kept.
                     tmpDfaInfo = null;
-                    ret = (byte)((Module1.en(tmpWInfo, null, dictFile_tmp, null, proc) == true) ? 1 : 0);
+                    ret = (byte)((Module1.read_dict_and_dfa(tmpWInfo, null, dictFile_tmp, null, proc) == true) ? 1 : 0);
                     if (ret != (int)ReadFileRetVal.READFILE_SUCCESS)
                     {
                         Module1.word_info_free(tmpWInfo);
