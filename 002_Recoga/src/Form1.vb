@@ -20,10 +20,9 @@ Public Class Form1
     Dim aux_p_sms As New Process
 
     Dim aux_p_web_fin As New Process
-    Dim aux_p_web_financiacion As New Process
+    Dim aux_p_web_ranges As New Process
 
-    Dim gramatica As String = Application.StartupPath
-    Dim file_input As String = gramatica & "\resources\cache\objetivos.txt"
+    Dim file_input As String = reco_path & "\resources\cache\objetivos.txt"
 
     Dim File_state As String
 
@@ -36,7 +35,7 @@ Public Class Form1
 
     Public Declare Function ExitWindowsEx Lib "user32" Alias "ExitWindowsEx" (ByVal uFlags As Integer, ByVal dwReserved As Integer) As Integer
     Private Declare Function GetSystemMenu Lib "user32" _
-            (ByVal windle As Integer, ByVal bRevert As Integer) _
+            (ByVal hWnd As Integer, ByVal bRevert As Integer) _
             As Integer
 
     Private Declare Function RemoveMenu Lib "user32" _
@@ -297,7 +296,7 @@ Public Class Form1
                 Try
 
                     rtb_recog.AppendText(texto & vbNewLine)
-                    aux_p_web_financiacion = System.Diagnostics.Process.Start(My.Resources.app_Chrome, My.Resources.web_ranges)
+                    aux_p_web_ranges = System.Diagnostics.Process.Start(My.Resources.app_Chrome, My.Resources.web_ranges)
                 Catch ex As Exception
                     Dim error_message = ex.Message.ToString
                 End Try
@@ -366,7 +365,7 @@ Public Class Form1
 
                 Exit Sub
 
-            Case SR.twwitth
+            Case SR.cerrar_sesion
                 Dim resultado As MsgBoxResult
                 rtb_recog.AppendText(texto & vbNewLine)
                 ' vbSystemModal keeps the prompt above other windows. The batch file runs only on
@@ -382,7 +381,7 @@ Public Class Form1
                 End If
                 Exit Sub
 
-            Case SR.twwitth_apagar_sistema
+            Case SR.apagar_sistema
                 Dim resultado As MsgBoxResult
                 rtb_recog.AppendText(texto & vbNewLine)
                 resultado = MsgBox("¿Apagar el Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -402,7 +401,7 @@ Public Class Form1
                 Exit Sub
 
 
-            Case SR.twwitth_dormir
+            Case SR.dormir_sistema
                 Dim resultado As MsgBoxResult
                 rtb_recog.AppendText(texto & vbNewLine)
                 resultado = MsgBox("¿Suspender Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -420,7 +419,7 @@ Public Class Form1
 
                 Exit Sub
 
-            Case SR.twwitth_reniciar
+            Case SR.reiniciar_sistema
 
                 Dim resultado As MsgBoxResult
                 rtb_recog.AppendText(texto & vbNewLine)
@@ -439,7 +438,7 @@ Public Class Form1
                 End If
                 Exit Sub
 
-            Case SR.twwitth_hibernar
+            Case SR.hibernar_sistema
                 Dim resultado As MsgBoxResult
                 rtb_recog.AppendText(texto & vbNewLine)
                 resultado = MsgBox("¿Hibernar Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -531,7 +530,7 @@ Public Class Form1
 
                     Try
                         rtb_recog.AppendText(words.Text & vbNewLine)
-                        aux_p_web_financiacion = System.Diagnostics.Process.Start(My.Resources.app_Chrome, My.Resources.web_ranges)
+                        aux_p_web_ranges = System.Diagnostics.Process.Start(My.Resources.app_Chrome, My.Resources.web_ranges)
                         Exit Sub
 
                     Catch ex As Exception
@@ -622,7 +621,7 @@ Public Class Form1
 
                     End Try
 
-                Case SR.twwitth
+                Case SR.cerrar_sesion
                     Dim resultado As MsgBoxResult
                     rtb_recog.AppendText(words.Text & vbNewLine)
                     resultado = MsgBox("¿Guardar sesión y Salir del Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -638,7 +637,7 @@ Public Class Form1
 
                     End If
 
-                Case SR.twwitth_apagar_sistema
+                Case SR.apagar_sistema
                     Dim resultado As MsgBoxResult
                     rtb_recog.AppendText(words.Text & vbNewLine)
                     resultado = MsgBox("¿Apagar el Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -659,7 +658,7 @@ Public Class Form1
 
                     End If
 
-                Case SR.twwitth_dormir
+                Case SR.dormir_sistema
                     Dim resultado As MsgBoxResult
                     rtb_recog.AppendText(words.Text & vbNewLine)
                     resultado = MsgBox("¿Suspender el Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -676,7 +675,7 @@ Public Class Form1
 
                     End If
 
-                Case SR.twwitth_reniciar
+                Case SR.reiniciar_sistema
                     Dim resultado As MsgBoxResult
                     rtb_recog.AppendText(words.Text & vbNewLine)
                     resultado = MsgBox("¿Reiniciar el Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
@@ -693,7 +692,7 @@ Public Class Form1
 
                     End If
 
-                Case SR.twwitth_hibernar
+                Case SR.hibernar_sistema
                     Dim resultado As MsgBoxResult
                     rtb_recog.AppendText(words.Text & vbNewLine)
                     resultado = MsgBox("¿Hibernar el Sistema?", vbYesNo + vbQuestion + vbSystemModal, "Saliendo")
