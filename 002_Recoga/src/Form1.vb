@@ -58,11 +58,10 @@ Public Class Form1
         ' file() has to run first because File_state decides which engine starts below and whether
         ' the translated texts are applied.
         file()
-        Dim res As Integer
 
         ' With Close removed from the system menu, the title bar close button and Alt+F4 stop
         ' working, so the form has to be closed another way.
-        res = RemoveXButton(Me.Handle)
+        RemoveXButton(Me.Handle)
 
         ' The value "2" selects System.Speech with a dictation grammar. Any other content,
         ' including a failed read that leaves File_state as Nothing, selects LAPS. ReadAllText
@@ -84,7 +83,7 @@ Public Class Form1
                 rtb_recog.AppendText("Base .Net Inicializado")
 
             Catch ex As Exception
-                Dim result As MsgBoxResult = MsgBox("Abriendo archivo Gramática" & ex.Message.ToString)
+                MsgBox("Abriendo archivo Gramática" & ex.Message)
             End Try
         Else
 
@@ -96,7 +95,7 @@ Public Class Form1
                 recognizer.startRecognition()
                 rtb_recog.AppendText("Base Laps Inicializado")
             Catch ex As Exception
-                MsgBox("Error inicializar LAPS " & ex.Message.ToString)
+                MsgBox("Error inicializar LAPS " & ex.Message)
             End Try
         End If
 
@@ -106,10 +105,9 @@ Public Class Form1
     ''' Returns RemoveMenu's result, which is nonzero on success.
     ''' </summary>
     Public Function RemoveXButton(ByVal iHWND As Integer) As Integer
-        Dim iStyle As Integer, iRetVal As Integer
+        Dim iStyle As Integer
         iStyle = GetSystemMenu(iHWND, 0)
-        iRetVal = RemoveMenu(iStyle, SC_CLOSE, MF_BYCOMMAND)
-        Return iRetVal
+        Return RemoveMenu(iStyle, SC_CLOSE, MF_BYCOMMAND)
     End Function
 
     Private Sub Form1_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -124,7 +122,7 @@ Public Class Form1
 
 
         Catch ex As Exception
-            Dim result As MsgBoxResult = MsgBox("Error al salir de la aplicación:" & ex.Message)
+            MsgBox("Error al salir de la aplicación:" & ex.Message)
         End Try
     End Sub
 
@@ -144,7 +142,7 @@ Public Class Form1
             End If
 
         Catch ex As Exception
-            Dim result As MsgBoxResult = MsgBox("Abriendo archivo" & ex.Message)
+            MsgBox("Abriendo archivo" & ex.Message)
         End Try
 
     End Sub
@@ -184,7 +182,7 @@ Public Class Form1
             Label16.Text = My.Resources.Label16
 
         Catch ex As Exception
-            Dim result As MsgBoxResult = MsgBox("Abriendo archivo" & ex.Message)
+            MsgBox("Abriendo archivo" & ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -250,7 +248,6 @@ Public Class Form1
                     ' The returned Process is kept so the matching close command can Kill it.
                     aux_p_navegador_pcr = System.Diagnostics.Process.Start(My.Resources.app_NavegadorPCrobot)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
             Case SR.Navegador_PCR_CLOSE
@@ -261,7 +258,6 @@ Public Class Form1
                     ' command comes before the open command. The catch swallows it.
                     aux_p_navegador_pcr.Kill()
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
 
                 Exit Sub
@@ -272,7 +268,6 @@ Public Class Form1
                     rtb_recog.AppendText(texto & vbNewLine)
                     aux_p_pc_suit = System.Diagnostics.Process.Start(My.Resources.app_PCSuitpad)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
 
@@ -286,7 +281,6 @@ Public Class Form1
                     ' in Chrome whatever the default browser is.
                     aux_p_web_fin = System.Diagnostics.Process.Start(My.Resources.app_Chrome, My.Resources.web_financiacion)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
 
                 Exit Sub
@@ -298,7 +292,6 @@ Public Class Form1
                     rtb_recog.AppendText(texto & vbNewLine)
                     aux_p_web_ranges = System.Diagnostics.Process.Start(My.Resources.app_Chrome, My.Resources.web_ranges)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
 
 
@@ -311,7 +304,6 @@ Public Class Form1
                     aux_p_personal = System.Diagnostics.Process.Start(My.Resources.app_Windows_Explorer_personal)
 
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
             Case SR.Outlook_365
@@ -321,7 +313,6 @@ Public Class Form1
                     ' it.
                     aux_p_tareas = System.Diagnostics.Process.Start(My.Resources.web_office365_tareas)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
             Case SR.Regularizaine
@@ -331,7 +322,6 @@ Public Class Form1
 
                     aux_p_regularizaine = System.Diagnostics.Process.Start(My.Resources.web_leiaap)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
             Case SR.twitter
@@ -340,7 +330,6 @@ Public Class Form1
                     rtb_recog.AppendText(texto & vbNewLine)
                     aux_p_twitter = System.Diagnostics.Process.Start(My.Resources.web_twitter)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
             Case SR.Nucleo_activo
@@ -349,7 +338,6 @@ Public Class Form1
                     rtb_recog.AppendText(texto & vbNewLine)
                     aux_p_programador = System.Diagnostics.Process.Start(My.Resources.app_Chrome_programador)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
                 Exit Sub
 
@@ -360,7 +348,6 @@ Public Class Form1
                     rtb_recog.AppendText(texto & vbNewLine)
                     aux_p_sms = System.Diagnostics.Process.Start(My.Resources.web_sms)
                 Catch ex As Exception
-                    Dim error_message = ex.Message.ToString
                 End Try
 
                 Exit Sub
@@ -374,9 +361,8 @@ Public Class Form1
                 If resultado = MsgBoxResult.Yes Then
                     Try
                         recognizer.stopRecognition()
-                        Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
+                        System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
                     Catch ex As Exception
-                        Dim error_message = ex.Message.ToString
                     End Try
                 End If
                 Exit Sub
@@ -389,11 +375,9 @@ Public Class Form1
                     Try
                         recognizer.stopRecognition()
 
-                        Dim res As Integer
-                        res = ExitWindowsEx(EWX_LOGOFF, 0)
+                        ExitWindowsEx(EWX_LOGOFF, 0)
 
                     Catch ex As Exception
-                        Dim error_message = ex.Message.ToString
                     End Try
 
 
@@ -409,9 +393,8 @@ Public Class Form1
 
                     Try
                         recognizer.stopRecognition()
-                        Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_Dormir.bat")
+                        System.Diagnostics.Process.Start("BRdc_Dormir.bat")
                     Catch ex As Exception
-                        Dim error_message = ex.Message.ToString
                     End Try
 
 
@@ -429,10 +412,9 @@ Public Class Form1
 
                     Try
                         ' Both batch files are started without waiting, so they run side by side.
-                        Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_Reiniciar.bat")
+                        System.Diagnostics.Process.Start("BRdc_Reiniciar.bat")
                         System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
                     Catch ex As Exception
-                        Dim error_message = ex.Message.ToString
                     End Try
 
                 End If
@@ -445,9 +427,8 @@ Public Class Form1
 
                 If resultado = MsgBoxResult.Yes Then
                     Try
-                        Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_Hibernar.bat")
+                        System.Diagnostics.Process.Start("BRdc_Hibernar.bat")
                     Catch ex As Exception
-                        Dim error_message = ex.Message.ToString
                     End Try
 
                 End If
@@ -481,7 +462,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -494,7 +474,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -507,7 +486,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -521,7 +499,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -535,7 +512,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -549,7 +525,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -562,7 +537,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -575,7 +549,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -589,7 +562,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -602,7 +574,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -616,7 +587,6 @@ Public Class Form1
 
                     Catch ex As Exception
 
-                        Dim error_message = ex.Message.ToString
 
 
                     End Try
@@ -631,7 +601,6 @@ Public Class Form1
                             _recognizer.RecognizeAsyncStop()
                             System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
                         Catch ex As Exception
-                            Dim error_message = ex.Message.ToString
                             Exit Sub
                         End Try
 
@@ -646,12 +615,10 @@ Public Class Form1
                         Try
                             _recognizer.RecognizeAsyncStop()
 
-                            Dim res As Integer
-                            res = ExitWindowsEx(EWX_LOGOFF, 0)
+                            ExitWindowsEx(EWX_LOGOFF, 0)
 
 
                         Catch ex As Exception
-                            Dim error_message = ex.Message.ToString
                             Exit Sub
                         End Try
 
@@ -667,9 +634,8 @@ Public Class Form1
 
                         Try
                             _recognizer.RecognizeAsyncStop()
-                            Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_Dormir.bat")
+                            System.Diagnostics.Process.Start("BRdc_Dormir.bat")
                         Catch ex As Exception
-                            Dim error_message = ex.Message.ToString
                             Exit Sub
                         End Try
 
@@ -683,10 +649,9 @@ Public Class Form1
                     If resultado = MsgBoxResult.Yes Then
 
                         Try
-                            Dim proceso As Process = System.Diagnostics.Process.Start("BRdc_Reiniciar.bat")
-                            Dim cierre As Process = System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
+                            System.Diagnostics.Process.Start("BRdc_Reiniciar.bat")
+                            System.Diagnostics.Process.Start("BRdc_SesingClose.bat")
                         Catch ex As Exception
-                            Dim error_message = ex.Message.ToString
                             Exit Sub
                         End Try
 
@@ -702,7 +667,6 @@ Public Class Form1
                             System.Diagnostics.Process.Start("BRdc_Hibernar.bat")
 
                         Catch ex As Exception
-                            Dim error_message = ex.Message.ToString
                             Exit Sub
                         End Try
 
