@@ -27,7 +27,7 @@ Namespace Resources
         Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("PC_Control.rs", GetType(ExecuteFormStrings).Assembly)
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Resources.ExecuteFormStrings", GetType(ExecuteFormStrings).Assembly)
                     resourceMan = temp
                 End If
                 Return resourceMan

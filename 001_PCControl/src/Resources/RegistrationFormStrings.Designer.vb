@@ -27,7 +27,7 @@ Namespace Resources
         Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("PC_Control.cmp", GetType(RegistrationFormStrings).Assembly)
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Resources.RegistrationFormStrings", GetType(RegistrationFormStrings).Assembly)
                     resourceMan = temp
                 End If
                 Return resourceMan

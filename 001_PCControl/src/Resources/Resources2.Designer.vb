@@ -24,7 +24,7 @@ Namespace Resources
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
-                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("A.Resources", GetType(Resources2).Assembly)
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Resources.Resources2", GetType(Resources2).Assembly)
                     resourceMan = temp
                 End If
                 Return resourceMan
