@@ -96,7 +96,7 @@ Namespace PC_Control.pccontrolDataSetTableAdapters
             Me.Adapter = New Global.System.Data.OleDb.OleDbDataAdapter()
             Dim tableMapping As Global.System.Data.Common.DataTableMapping = New Global.System.Data.Common.DataTableMapping()
             tableMapping.SourceTable = "Table"
-            tableMapping.DataSetTable = "conte"
+            tableMapping.DataSetTable = "contela"
             tableMapping.ColumnMappings.Add("id_utente", "id_utente")
             tableMapping.ColumnMappings.Add("nome", "nome")
             tableMapping.ColumnMappings.Add("cognome", "cognome")

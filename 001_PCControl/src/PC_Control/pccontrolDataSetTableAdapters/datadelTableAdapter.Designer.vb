@@ -106,13 +106,13 @@ Namespace PC_Control.pccontrolDataSetTableAdapters
                 "= ?))"
             Me.Adapter.DeleteCommand.CommandType = Global.System.Data.CommandType.Text
             Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_delid", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "delid", Global.System.Data.DataRowVersion.Original, false, Nothing))
-            Dim param As Global.System.Data.OleDb.OleDbParameter = Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("IsNull_deldia", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("IsNull_deldia", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Original, true, Nothing))
             Me.Adapter.DeleteCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_deldia", Global.System.Data.OleDb.OleDbType.[Date], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Original, false, Nothing))
             Me.Adapter.InsertCommand = New Global.System.Data.OleDb.OleDbCommand()
             Me.Adapter.InsertCommand.Connection = Me.Connection
             Me.Adapter.InsertCommand.CommandText = "INSERT INTO datadel(deldia) VALUES (?)"
             Me.Adapter.InsertCommand.CommandType = Global.System.Data.CommandType.Text
-            Dim param1 As Global.System.Data.OleDb.OleDbParameter = Me.Adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("deldia", Global.System.Data.OleDb.OleDbType.[Date], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Current, false, Nothing))
+            Me.Adapter.InsertCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("deldia", Global.System.Data.OleDb.OleDbType.[Date], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Current, false, Nothing))
             Me.Adapter.UpdateCommand = New Global.System.Data.OleDb.OleDbCommand()
             Me.Adapter.UpdateCommand.Connection = Me.Connection
             Me.Adapter.UpdateCommand.CommandText = "UPDATE datadel SET deldia = ? WHERE (delid = ?) AND ((? = 1 AND deldia IS NULL) "& _ 
@@ -120,7 +120,7 @@ Namespace PC_Control.pccontrolDataSetTableAdapters
             Me.Adapter.UpdateCommand.CommandType = Global.System.Data.CommandType.Text
             Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("deldia", Global.System.Data.OleDb.OleDbType.[Date], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Current, false, Nothing))
             Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_delid", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "delid", Global.System.Data.DataRowVersion.Original, false, Nothing))
-            Dim param2 As Global.System.Data.OleDb.OleDbParameter = Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("IsNull_deldia", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Original, true, Nothing))
+            Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("IsNull_deldia", Global.System.Data.OleDb.OleDbType.[Integer], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Original, true, Nothing))
             Me.Adapter.UpdateCommand.Parameters.Add(New Global.System.Data.OleDb.OleDbParameter("Original_deldia", Global.System.Data.OleDb.OleDbType.[Date], 0, Global.System.Data.ParameterDirection.Input, CType(0,Byte), CType(0,Byte), "deldia", Global.System.Data.DataRowVersion.Original, false, Nothing))
         End Sub
         
