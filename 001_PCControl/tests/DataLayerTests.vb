@@ -7,7 +7,7 @@ Public Class DataLayerTests
     Implements IDisposable
 
     ' pccontrolConnectionString, as My.Settings gives it to the TableAdapters.
-    Private Const Settings As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=|DataDirectory|\pccontrol.mdb"
+    Private Const AdapterConnectionString As String = "Provider=Microsoft.ACE.OLEDB.12.0;Data Source=|DataDirectory|\pccontrol.mdb"
     Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "pccontrol-data-" & Guid.NewGuid().ToString("N"))
 
     Public Sub New()
@@ -82,7 +82,7 @@ Public Class DataLayerTests
         Assert.Equal(DataRowState.Unchanged, data.agenda.Rows(0).RowState)
 
         ' Someone else changed the row since it was read: the adapter refuses to overwrite it.
-        Using connection As DbConnection = Connect(Settings)
+        Using connection As DbConnection = Connect(AdapterConnectionString)
             Command(connection, "UPDATE [agenda] SET [hora] = ?", "10").ExecuteNonQuery()
         End Using
         data.agenda.Rows(0)("tarefa") = "Programa"
@@ -100,7 +100,7 @@ Public Class DataLayerTests
         Assert.Equal({"8", "10", "9"}, data.conagenda.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("HORAAGEND"))))
 
         ' EliminarPassados: the first row, then the delete by its DataSeguInt (text from a text box).
-        Using connection As DbConnection = Connect(Settings)
+        Using connection As DbConnection = Connect(AdapterConnectionString)
             Dim first As String
             Using reader As DbDataReader = Command(connection, "select * from conagenda").ExecuteReader()
                 reader.Read()
@@ -127,7 +127,7 @@ Public Class DataLayerTests
 
     <Fact>
     Public Sub ContelaFillsWithEveryAccount()
-        Using connection As DbConnection = Connect(Settings)
+        Using connection As DbConnection = Connect(AdapterConnectionString)
             Command(connection, "insert into conte (id_utente, nome) values (?, ?)", "1", "Ana").ExecuteNonQuery()
         End Using
         Dim accounts As pccontrolDataSet.contelaDataTable = New contelaTableAdapter().GetData()
