@@ -48,7 +48,7 @@ Public NotInheritable Class AboutBox1
     Private Sub WebsiteLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles WebsiteLink.LinkClicked
         ' A failed browser start is caught, leaving the dialog open.
         Try
-            Dim browser As System.Diagnostics.Process = System.Diagnostics.Process.Start("http://www.brightwater-studio.example/", "")
+            System.Diagnostics.Process.Start("http://www.brightwater-studio.example/", "")
         Catch ex As Exception
 
         End Try

@@ -19,7 +19,7 @@ Public Class frmLog
             End If
 
         Catch ex As Exception
-            Dim rsltMsgBox As MsgBoxResult = MsgBox("Erro:" + ex.Message)
+            MsgBox("Erro:" + ex.Message)
         End Try
     End Sub
     Private Sub IdiomaPT()
@@ -30,7 +30,7 @@ Public Class frmLog
             Me.Text = "Dados Acesso"
 
         Catch ex As Exception
-            Dim rsltMsgBox As MsgBoxResult = MsgBox("Erro 12639:" & ex.Message)
+            MsgBox("Erro 12639:" & ex.Message)
         End Try
     End Sub
     Public Sub AbrirBD()
@@ -41,8 +41,7 @@ Public Class frmLog
         cn.Close()
     End Sub
     Public Sub tocaltera()
-        Dim AbrirSom = Application.StartupPath
-        My.Computer.Audio.Play(AbrirSom + "\altera.wav")
+        My.Computer.Audio.Play(Application.StartupPath + "\altera.wav")
     End Sub
     Public Sub AlteraRegisto(ByVal nova As String)
         nova = NewPasswordBox.Text
@@ -59,7 +58,7 @@ Public Class frmLog
         If langX = "pt" Then
             MessageBox.Show(Global.Resources.Language.pass_alterada, Global.Resources.Language.info, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
-            Dim dialog = MessageBox.Show("Password has been changed.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            MessageBox.Show("Password has been changed.", "Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
         End If
         Me.Close()
         MainWindow.Refresh()
@@ -82,9 +81,9 @@ Public Class frmLog
 
         If velhaPW = String.Empty Or novaPW = String.Empty Or Confirma = String.Empty Then
             If langX = "pt" Then
-                Dim dialog = MessageBox.Show(Global.Resources.Language.empty_fields, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(Global.Resources.Language.empty_fields, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
-                Dim dialog = MessageBox.Show("One or more text fields are empty, all fields should be completed.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("One or more text fields are empty, all fields should be completed.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
             CurrentPasswordBox.Focus()
 
@@ -93,13 +92,13 @@ Public Class frmLog
                 MessageBox.Show(Global.Resources.Language.invalid_pass, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
             Else
-                Dim dialog = MessageBox.Show("Password is invalid.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("Password is invalid.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
             CurrentPasswordBox.Focus()
 
         ElseIf Confirma <> (novaPW) Then
             If langX = "pt" Then
-                Dim dialog = MessageBox.Show(Global.Resources.Language.invalid_confirm_pass, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(Global.Resources.Language.invalid_confirm_pass, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
                 MessageBox.Show("Confirm Password and New Password fields don't match.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
@@ -107,9 +106,9 @@ Public Class frmLog
 
         ElseIf novaPW = velhaPW Or Confirma = velhaPW Then
             If langX = "pt" Then
-                Dim dialog = MessageBox.Show(Global.Resources.Language.confirm_pass_warning, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show(Global.Resources.Language.confirm_pass_warning, Global.Resources.Language.warning, MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Else
-                Dim dialog = MessageBox.Show("Confirm Password can't be the same as the New Password.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                MessageBox.Show("Confirm Password can't be the same as the New Password.", "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
             NewPasswordBox.Focus()
 
@@ -118,10 +117,10 @@ Public Class frmLog
                 AlteraRegisto(novaPW)
 
             Catch ex As OleDbException
-                Dim rsltMsgBox As DialogResult = MessageBox.Show(ex.Message, "Database Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "Database Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Catch ex As Exception
-                Dim rsltMsgBox As DialogResult = MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Finally
                 If cn.State = ConnectionState.Open Then
                     FecharBD()

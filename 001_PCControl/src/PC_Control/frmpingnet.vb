@@ -287,7 +287,7 @@ Public Class frmpingnet
     Private Sub ThirdActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdActionButton.Click
         Try
 
-            Dim proc As Process = Process.Start("http://www.microsoft.com/pt-br/support")
+            Process.Start("http://www.microsoft.com/pt-br/support")
         Catch
         End Try
 
@@ -297,7 +297,7 @@ Public Class frmpingnet
     Private Sub SecondActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondActionButton.Click
         Try
 
-            Dim proc As Process = Process.Start("http://h17007.www1.hp.com/us/en/index.aspx?jumpid=m_hphome&dnr=1")
+            Process.Start("http://h17007.www1.hp.com/us/en/index.aspx?jumpid=m_hphome&dnr=1")
         Catch
         End Try
 
@@ -307,7 +307,7 @@ Public Class frmpingnet
     Private Sub FirstActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstActionButton.Click
         Try
 
-            Dim proc As Process = Process.Start("http://google.com.br")
+            Process.Start("http://google.com.br")
         Catch
         End Try
 
@@ -324,10 +324,9 @@ Public Class frmpingnet
         Else
 
             Try
-                Dim proc As New Process
                 ' -d skips reverse name lookup for each hop. WaitForExit blocks this form for at
                 ' most 15000 ms (15 s), and the trace keeps running in its own window after that.
-                proc = Process.Start("TRACERT.exe", "-d " + IpTextBox.Text)
+                Dim proc As Process = Process.Start("TRACERT.exe", "-d " + IpTextBox.Text)
                 proc.WaitForExit(15000)
 
 

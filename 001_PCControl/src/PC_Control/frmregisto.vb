@@ -58,7 +58,7 @@ Public Class frmregisto
     Public Function RemoveXButton(ByVal iHWND As Integer) As Integer
         Dim hMenu As Integer
         hMenu = GetSystemMenu(iHWND, 0)
-        RemoveXButton = RemoveMenu(hMenu, &HF060, 0)
+        RemoveXButton = RemoveMenu(hMenu, SC_CLOSE, MF_BYCOMMAND)
     End Function
     Private Sub RegisterTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RegisterTimer.Tick
         RegisterTimer.Enabled = False

@@ -65,7 +65,7 @@ Public Class frmregisto2
         'remove the X button on the form
         Dim hMenu As Integer
         hMenu = GetSystemMenu(iHWND, 0)
-        Return RemoveMenu(hMenu, SC_CLOSE, 0&)
+        Return RemoveMenu(hMenu, SC_CLOSE, MF_BYCOMMAND)
     End Function
 
 
