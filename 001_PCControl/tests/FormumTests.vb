@@ -79,7 +79,7 @@ Public Class FormumTests
 
     ' The agenda as the start loads it into the grid, through the window's own adapter.
     Private Sub FillAgenda()
-        CType(Ctl("AgendaTableAdapter2"), agendaTableAdapter).Fill(CType(Ctl("AgendaDataSet"), pccontrolDataSet).agenda)
+        CType(Ctl("AgendaTableAdapter"), agendaTableAdapter).Fill(CType(Ctl("AgendaDataSet"), pccontrolDataSet).agenda)
     End Sub
 
     ' A minute later today, about an hour ahead (past 23:58 the test waits for the next day).

@@ -11,11 +11,6 @@ Partial Public Class Formum
     Friend WithEvents RowHeaderGrid As System.Windows.Forms.DataGridView
     Friend WithEvents AgendaDataSet As PC_Control.pccontrolDataSet
     Friend WithEvents MainBindingSource As System.Windows.Forms.BindingSource
-    ''' <summary>
-    ''' Despite the name, this field has the agendaTableAdapter type. The field named
-    ''' AgendaTableAdapter has the conagendaTableAdapter type, so go by the type, not the name.
-    ''' </summary>
-    Friend WithEvents AgendaTableAdapter2 As PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
     Friend WithEvents DatePicker As System.Windows.Forms.DateTimePicker
     ''' <summary>
     ''' A BindingNavigator moves only the BindingSource it is assigned to. Changing that assignment

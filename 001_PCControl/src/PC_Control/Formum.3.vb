@@ -81,8 +81,8 @@ Partial Public Class Formum
                 Confirmavalidade()
             End If
             ' Each adapter is pointed at the shared connection before its Fill.
-            AgendaTableAdapter2.Connection = _dbConnection
-            Dim agendaRows As Integer = AgendaTableAdapter2.Fill(AgendaDataSet.agenda)
+            AgendaTableAdapter.Connection = _dbConnection
+            Dim agendaRows As Integer = AgendaTableAdapter.Fill(AgendaDataSet.agenda)
             TempoAdapter.Connection = _dbConnection
             Dim vdd As Integer = TempoAdapter.Fill(AgendaDataSet.tempo)
             With Me
@@ -110,8 +110,8 @@ Partial Public Class Formum
                 PlayGreetingByHour()
             End If
             Resources.ProjectHelpers.Forms.MainMenu.Hide()
-            AgendaTableAdapter.Connection = _dbConnection
-            AgendaTableAdapter.Fill(AgendaDataSet.conagenda)
+            ConagendaTableAdapter.Connection = _dbConnection
+            ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
             ' Every Fill above uses the connection opened by AbrirBD, so they must all stay
             ' between AbrirBD and this close.
             FecharBD()

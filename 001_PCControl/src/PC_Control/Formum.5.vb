@@ -112,7 +112,7 @@ Partial Public Class Formum
 
                 ' Refilling before each read, and in every Catch, keeps the bound dataset in step
                 ' with rows deleted on earlier passes.
-                Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                 AbrirBD()
                 Sql = "select * from conagenda"
                 _command = New OleDb.OleDbCommand(Sql, _dbConnection)
@@ -140,7 +140,7 @@ Partial Public Class Formum
                 FecharBD()
 
             Catch ex As Exception
-                Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                 If _dbConnection.State = ConnectionState.Open Then
                     FecharBD()
                 End If
@@ -171,7 +171,7 @@ Partial Public Class Formum
                     Continue Do
                 Catch ex As Exception
 
-                    Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                    Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                     If _dbConnection.State = ConnectionState.Open Then
 
                         FecharBD()
@@ -197,7 +197,7 @@ Partial Public Class Formum
                         Continue Do
                     Catch ex As Exception
 
-                        Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                        Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                         If _dbConnection.State = ConnectionState.Open Then
 
                             FecharBD()
@@ -222,7 +222,7 @@ Partial Public Class Formum
                         Continue Do
                     Catch ex As Exception
 
-                        Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                        Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                         If _dbConnection.State = ConnectionState.Open Then
 
                             FecharBD()

@@ -9,7 +9,7 @@ Partial Public Class Formum
     Public Sub ExecutarAgenda()
         ' The dataset is refreshed first so the bound controls reflect the stored agenda before
         ' the checks below.
-        Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+        Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
 
         Dim segundoslivres As Integer
 

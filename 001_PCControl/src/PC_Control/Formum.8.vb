@@ -210,7 +210,7 @@ Partial Public Class Formum
 
                         ' The list is reloaded so it shows the stored entry. AddNew then moves the
                         ' form to a fresh blank row, and the Id box is cleared.
-                        Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                        Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                         Me.SecondBindingSource.AddNew()
                         IdTextBox.Text = ""
 
@@ -275,8 +275,8 @@ Partial Public Class Formum
 
                         ' The insert path sets the adapter's connection to _dbConnection before
                         ' the fill and calls FecharBD after it. The update path does neither.
-                        AgendaTableAdapter.Connection = _dbConnection
-                        Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                        ConagendaTableAdapter.Connection = _dbConnection
+                        Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                         Me.SecondBindingSource.AddNew()
                         IdTextBox.Text = ""
                         FecharBD()
@@ -340,7 +340,7 @@ Partial Public Class Formum
                     Else
                         MsgBox(Resources.StringTable.GetString(29256), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                     End If
-                    Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                    Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                     Me.SecondBindingSource.AddNew()
                     IdTextBox.Text = ""
 
@@ -395,8 +395,8 @@ Partial Public Class Formum
                     End If
 
 
-                    AgendaTableAdapter.Connection = _dbConnection
-                    Me.AgendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
+                    ConagendaTableAdapter.Connection = _dbConnection
+                    Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
                     Me.SecondBindingSource.AddNew()
                     IdTextBox.Text = ""
                     FecharBD()

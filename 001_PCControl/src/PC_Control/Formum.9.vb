@@ -36,7 +36,7 @@ Partial Public Class Formum
                         Dim qtreg As Integer = _command.ExecuteNonQuery
 
                         'Carregar o DataGridView da agenda
-                        Dim qtagenda = AgendaTableAdapter.Fill(AgendaDataSet.conagenda)
+                        Dim qtagenda = ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
 
                         'Cria uma linha vazia no final
                         SecondBindingSource.AddNew()
@@ -73,7 +73,7 @@ Partial Public Class Formum
                         Dim qtreg As Integer = _command.ExecuteNonQuery
 
                         'Carregar o DataGridView da agenda
-                        Dim qtagenda = AgendaTableAdapter.Fill(AgendaDataSet.conagenda)
+                        Dim qtagenda = ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
 
                         'Cria uma linha vazia no final
                         Dim copiou = SecondBindingSource.AddNew()

@@ -128,8 +128,8 @@ Partial Class Formum
         Me.ClockTimer = New System.Windows.Forms.Timer(Me._components)
         Me.RefreshTimer = New System.Windows.Forms.Timer(Me._components)
         Me.AlertTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.AgendaTableAdapter2 = New PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
-        Me.AgendaTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.conagendaTableAdapter
+        Me.AgendaTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
+        Me.ConagendaTableAdapter = New PC_Control.pccontrolDataSetTableAdapters.conagendaTableAdapter
         Me.TempoAdapter = New PC_Control.pccontrolDataSetTableAdapters.tempoTableAdapter
         Me.TrayIcon2 = New System.Windows.Forms.NotifyIcon(Me._components)
         Me.CheckTimer = New System.Windows.Forms.Timer(Me._components)
@@ -1214,13 +1214,13 @@ Partial Class Formum
         '
         Me.AlertTimer.Interval = 60000
         '
-        'AgendaTableAdapter2
-        '
-        Me.AgendaTableAdapter2.ClearBeforeFill = True
-        '
         'AgendaTableAdapter
         '
         Me.AgendaTableAdapter.ClearBeforeFill = True
+        '
+        'ConagendaTableAdapter
+        '
+        Me.ConagendaTableAdapter.ClearBeforeFill = True
         '
         'TempoAdapter
         '

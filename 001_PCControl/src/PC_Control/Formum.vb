@@ -59,7 +59,7 @@ Partial Public Class Formum
     Friend WithEvents dgum As System.Windows.Forms.DataGridView
     Friend WithEvents PccontrolDataSet As PC_Control.pccontrolDataSet
     Friend WithEvents AgendaBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents AgendaTableAdapter As PC_Control.pccontrolDataSetTableAdapters.conagendaTableAdapter
+    Friend WithEvents AgendaTableAdapter As PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
     Friend WithEvents txtdia As System.Windows.Forms.DateTimePicker
     Friend WithEvents AgendaBindingNavigator As System.Windows.Forms.BindingNavigator
     Friend WithEvents BindingNavigatorAddNewItem As System.Windows.Forms.ToolStripButton
