@@ -6,10 +6,10 @@ Partial Public Class Formum
     Friend WithEvents ScheduleBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents TempoAdapter As PC_Control.pccontrolDataSetTableAdapters.tempoTableAdapter
     Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TaskColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents TimeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents DescriptionColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents PlaceColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents HourColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MinuteColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem

@@ -80,10 +80,10 @@ Partial Class Formum
         Me.TitleLabel = New System.Windows.Forms.Label
         Me.CloseButton = New System.Windows.Forms.Button
         Me.RowHeaderGrid = New System.Windows.Forms.DataGridView
+        Me.TaskColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.TimeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.DescriptionColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.PlaceColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.HourColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.MinuteColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DatePicker = New System.Windows.Forms.DateTimePicker
         Me.RecordNavigator = New System.Windows.Forms.BindingNavigator(Me._components)
         Me.FirstToolButton = New System.Windows.Forms.ToolStripButton
@@ -771,7 +771,7 @@ Partial Class Formum
         Me.RowHeaderGrid.AutoGenerateColumns = False
         Me.RowHeaderGrid.BackgroundColor = System.Drawing.Color.AliceBlue
         Me.RowHeaderGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.RowHeaderGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateColumn, Me.TimeColumn, Me.DescriptionColumn, Me.PlaceColumn})
+        Me.RowHeaderGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TaskColumn, Me.DateColumn, Me.HourColumn, Me.MinuteColumn})
         Me.RowHeaderGrid.DataSource = Me.SecondBindingSource
         Me.RowHeaderGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.RowHeaderGrid.Location = New System.Drawing.Point(237, 149)
@@ -781,53 +781,53 @@ Partial Class Formum
         Me.RowHeaderGrid.Size = New System.Drawing.Size(255, 167)
         Me.RowHeaderGrid.TabIndex = 16
         '
-        'DateColumn
+        'TaskColumn
         '
-        Me.DateColumn.DataPropertyName = "tarefa"
+        Me.TaskColumn.DataPropertyName = "tarefa"
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.AliceBlue
         DataGridViewCellStyle4.NullValue = Nothing
-        Me.DateColumn.DefaultCellStyle = DataGridViewCellStyle4
-        Me.DateColumn.HeaderText = "Laboratório"
-        Me.DateColumn.MaxInputLength = 30
-        Me.DateColumn.Name = "DateColumn"
-        Me.DateColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.DateColumn.Width = 68
+        Me.TaskColumn.DefaultCellStyle = DataGridViewCellStyle4
+        Me.TaskColumn.HeaderText = "Laboratório"
+        Me.TaskColumn.MaxInputLength = 30
+        Me.TaskColumn.Name = "TaskColumn"
+        Me.TaskColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.TaskColumn.Width = 68
         '
-        'TimeColumn
+        'DateColumn
         '
-        Me.TimeColumn.DataPropertyName = "data"
+        Me.DateColumn.DataPropertyName = "data"
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.AliceBlue
-        Me.TimeColumn.DefaultCellStyle = DataGridViewCellStyle1
-        Me.TimeColumn.HeaderText = "Título"
-        Me.TimeColumn.MaxInputLength = 18
-        Me.TimeColumn.Name = "title"
-        Me.TimeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.TimeColumn.Width = 64
+        Me.DateColumn.DefaultCellStyle = DataGridViewCellStyle1
+        Me.DateColumn.HeaderText = "Título"
+        Me.DateColumn.MaxInputLength = 18
+        Me.DateColumn.Name = "title"
+        Me.DateColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.DateColumn.Width = 64
         '
-        'DescriptionColumn
+        'HourColumn
         '
-        Me.DescriptionColumn.DataPropertyName = "hora"
+        Me.HourColumn.DataPropertyName = "hora"
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.AliceBlue
-        Me.DescriptionColumn.DefaultCellStyle = DataGridViewCellStyle2
-        Me.DescriptionColumn.HeaderText = "Dia"
-        Me.DescriptionColumn.MaxInputLength = 2
-        Me.DescriptionColumn.Name = "dia"
-        Me.DescriptionColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.DescriptionColumn.Width = 32
+        Me.HourColumn.DefaultCellStyle = DataGridViewCellStyle2
+        Me.HourColumn.HeaderText = "Dia"
+        Me.HourColumn.MaxInputLength = 2
+        Me.HourColumn.Name = "dia"
+        Me.HourColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.HourColumn.Width = 32
         '
-        'PlaceColumn
+        'MinuteColumn
         '
-        Me.PlaceColumn.DataPropertyName = "minuto"
+        Me.MinuteColumn.DataPropertyName = "minuto"
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle3.BackColor = System.Drawing.Color.AliceBlue
-        Me.PlaceColumn.DefaultCellStyle = DataGridViewCellStyle3
-        Me.PlaceColumn.HeaderText = "Hora"
-        Me.PlaceColumn.MaxInputLength = 2
-        Me.PlaceColumn.Name = "PlaceColumn"
-        Me.PlaceColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.PlaceColumn.Width = 31
+        Me.MinuteColumn.DefaultCellStyle = DataGridViewCellStyle3
+        Me.MinuteColumn.HeaderText = "Hora"
+        Me.MinuteColumn.MaxInputLength = 2
+        Me.MinuteColumn.Name = "MinuteColumn"
+        Me.MinuteColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.MinuteColumn.Width = 31
         '
         'DatePicker
         '
