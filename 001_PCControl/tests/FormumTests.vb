@@ -167,12 +167,12 @@ Public Class FormumTests
         adapter.Insert("Programa", "10", "00", Now.Date.AddDays(-1), Nothing)
         adapter.Insert("Bloquear", "10", "00", Now.Date.AddDays(1), Nothing)
         adapter.Fill(CType(GetType(Formum).GetProperty("AgendaDataSet", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(_form), pccontrolDataSet).agenda)
-        Dim restart As ToolStripMenuItem = Ctl("AboutMenuItem")
+        Dim restart As ToolStripMenuItem = Ctl("RestartAgendaMenuItem")
         restart.Enabled = True
         restart.PerformClick()
         Assert.Equal(_form.MinimumSize, _form.Size)
         Assert.True(CType(Ctl("LoadProgressBar"), ProgressBar).Visible)
-        Assert.False(CType(Ctl("ExitMenuItem"), ToolStripMenuItem).Enabled)
+        Assert.False(CType(Ctl("OpenAgendaMenuItem"), ToolStripMenuItem).Enabled)
         Assert.False(CType(Ctl("ClockTimer"), Timer).Enabled)
         Dim data As New pccontrolDataSet()
         Assert.Equal(1, adapter.Fill(data.agenda))
@@ -193,7 +193,7 @@ Public Class FormumTests
         Dim clock As Timer = Ctl("ClockTimer")
         CType(Ctl("BrowseButton"), Button).PerformClick()
         Dim most As Integer = MinutesTo(due)
-        CType(Ctl("AboutMenuItem"), ToolStripMenuItem).PerformClick()
+        CType(Ctl("RestartAgendaMenuItem"), ToolStripMenuItem).PerformClick()
         Dim left As Integer = CInt(input.Text)
         Assert.InRange(left, MinutesTo(due), most)
         Assert.True(clock.Enabled)
@@ -201,7 +201,7 @@ Public Class FormumTests
         Assert.Equal("Encerrar", CType(Ctl("ModeComboBox"), ComboBox).Text)
         Assert.False(CType(Ctl("ModeComboBox"), ComboBox).Enabled)
         Assert.False(CType(Ctl("ApplyButton"), Button).Enabled)
-        Assert.False(CType(Ctl("AboutMenuItem"), ToolStripMenuItem).Enabled)
+        Assert.False(CType(Ctl("RestartAgendaMenuItem"), ToolStripMenuItem).Enabled)
         Assert.True(CType(Ctl("CancelButton"), Button).Enabled)
         Dim data As New pccontrolDataSet()
         Assert.Equal(1, adapter.Fill(data.agenda))
@@ -218,7 +218,7 @@ Public Class FormumTests
         adapter.Insert("Programa", "10", "05", Today.AddDays(1), Nothing)
         FillAgenda()
         CType(Ctl("BrowseButton"), Button).PerformClick()
-        CType(Ctl("AboutMenuItem"), ToolStripMenuItem).PerformClick()
+        CType(Ctl("RestartAgendaMenuItem"), ToolStripMenuItem).PerformClick()
         Dim reminder As Reminder = Application.OpenForms.OfType(Of Reminder)().Single()
         Assert.Equal(Today.AddDays(1) & " às 10 minuto(s): 5 ", reminder.Controls(0).Text)
         Assert.True(CType(Ctl("ClockTimer"), Timer).Enabled)
@@ -261,7 +261,7 @@ Public Class FormumTests
         Dim id As TextBox = Ctl("IdTextBox")
         id.Text = data.agenda.Rows(0)("id").ToString()
         SetField("_currentState", "Administrador")
-        Dim delete As Button = Ctl("Button17")
+        Dim delete As Button = Ctl("DeleteEntryButton")
         Answer(DialogResult.No)
         delete.PerformClick()
         Assert.Equal(1, adapter.Fill(data.agenda))
@@ -277,7 +277,7 @@ Public Class FormumTests
         Dim forms As Object = GetType(Formum).Assembly.GetType("My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim mainWindow As FieldInfo = forms.GetType().GetField("m_Formum")
         mainWindow.SetValue(forms, _form)
-        CType(Ctl("Button10"), Button).PerformClick()
+        CType(Ctl("ArchiveButton"), Button).PerformClick()
         Dim archive As frmarquivo = Application.OpenForms.OfType(Of frmarquivo)().Single()
         Assert.True(archive.Visible)
         Assert.False(_form.Visible)
@@ -290,7 +290,7 @@ Public Class FormumTests
     <Fact>
     Public Sub TheDescriptionButtonOpensTheUsersDescriptionFile()
         ' Its folder (C:\USUARIOS\DESCRIÇÃO\<user>) is not on this machine: the start is refused.
-        Assert.Throws(Of System.ComponentModel.Win32Exception)(Sub() CType(Ctl("Button2"), Button).PerformClick())
+        Assert.Throws(Of System.ComponentModel.Win32Exception)(Sub() CType(Ctl("DescriptionButton"), Button).PerformClick())
     End Sub
 
     <Fact>
@@ -298,10 +298,10 @@ Public Class FormumTests
         Dim picker As DateTimePicker = Ctl("DatePicker")
         CType(Ctl("ToolsMenuItem"), ToolStripMenuItem).PerformClick()
         Assert.Equal(_form.MaximumSize, _form.Size)
-        Assert.False(CType(Ctl("ActionButton"), Button).Enabled)
+        Assert.False(CType(Ctl("SaveAgendaButton"), Button).Enabled)
         picker.Checked = True
         picker.Value = Now.AddDays(1)
-        Assert.True(CType(Ctl("ActionButton"), Button).Enabled)
+        Assert.True(CType(Ctl("SaveAgendaButton"), Button).Enabled)
         CType(Ctl("StartButton"), Button).PerformClick()
         Assert.Equal(_form.MinimumSize, _form.Size)
         Assert.True(CType(Ctl("BrowseButton"), Button).Visible)
@@ -317,12 +317,12 @@ Public Class FormumTests
         CType(Ctl("BrowseButton"), Button).PerformClick()
         Assert.Equal(_form.MaximumSize, _form.Size)
         Assert.Equal(Now.Date, CType(Ctl("DatePicker"), DateTimePicker).Value.Date)
-        Assert.True(CType(Ctl("AboutMenuItem"), ToolStripMenuItem).Enabled)
+        Assert.True(CType(Ctl("RestartAgendaMenuItem"), ToolStripMenuItem).Enabled)
     End Sub
 
     <Fact>
     Public Sub TheVoiceProgramStartsAndEndsFromItsMenu()
-        Dim item As ToolStripMenuItem = Ctl("PrintMenuItem")
+        Dim item As ToolStripMenuItem = Ctl("VoiceProgramMenuItem")
         item.PerformClick()
         Dim voice As Process = GetField("_runningProcess")
         Assert.True(item.Checked)
@@ -382,12 +382,12 @@ Public Class FormumTests
 
     <Fact>
     Public Sub ThePasswordPanelOpensAndCancels()
-        Dim panel As Panel = Ctl("MainPanel")
-        Dim note As TextBox = Ctl("NoteTextBox")
-        CType(Ctl("ThirdMenuItem"), ToolStripMenuItem).PerformClick()
+        Dim panel As Panel = Ctl("PasswordPanel")
+        Dim note As TextBox = Ctl("PasswordTextBox")
+        CType(Ctl("LoginMenuItem"), ToolStripMenuItem).PerformClick()
         Assert.True(panel.Visible)
         note.Text = "x"
-        CType(Ctl("SecondButton"), Button).PerformClick()
+        CType(Ctl("PasswordCancelButton"), Button).PerformClick()
         Assert.False(panel.Visible)
         Assert.Equal("", note.Text)
     End Sub

@@ -6,24 +6,24 @@ Partial Public Class Formum
     ''' Passing through Maximized before Show keeps a form that was minimized to the tray from
     ''' reappearing minimized; it then settles at Normal size.
     ''' </summary>
-    Private Sub ShowFromTray(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NotifyIcon1.MouseDoubleClick
+    Private Sub ShowFromTray(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrayIcon.MouseDoubleClick
         Me.WindowState = FormWindowState.Maximized
         Me.Show()
         Me.WindowState = FormWindowState.Normal
 
     End Sub
 
-    Private Sub ShowPasswordPrompt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IncluirToolStripMenuItem.Click
-        MainPanel.Visible = True
-        NoteTextBox.Text = ""
-        NoteTextBox.Focus()
+    Private Sub ShowPasswordPrompt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginMenuItem.Click
+        PasswordPanel.Visible = True
+        PasswordTextBox.Text = ""
+        PasswordTextBox.Focus()
     End Sub
 
-    Private Sub ToggleRecognition(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintMenuItem.Click
+    Private Sub ToggleRecognition(ByVal sender As Object, ByVal e As System.EventArgs) Handles VoiceProgramMenuItem.Click
         ' An Indeterminate check state matches neither branch, so the click does nothing.
-        If PrintMenuItem.CheckState = CheckState.Unchecked Then
+        If VoiceProgramMenuItem.CheckState = CheckState.Unchecked Then
             abre_recog()
-        ElseIf PrintMenuItem.CheckState = CheckState.Checked Then
+        ElseIf VoiceProgramMenuItem.CheckState = CheckState.Checked Then
             fecha_recog()
         End If
     End Sub

@@ -1021,10 +1021,10 @@ Partial Public Class Formum
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(10936) Then
                 If MsgBox(StringTable.GetString(37224), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
-                    ' BackupTimer is enabled before the MsgBox, because that box blocks this
+                    ' MessageTimer is enabled before the MsgBox, because that box blocks this
                     ' handler until it is dismissed. A Windows Forms timer keeps ticking while a
                     ' modal box is open, since its message loop still runs.
-                    BackupTimer.Enabled = True
+                    MessageTimer.Enabled = True
                     Dim aviso() As String = New String() {StringTable.GetString(26028)}
                     ' PatchMsgBox is given a one-element array just before the MsgBox call below.
                     ' Keep the two calls together and in this order.
@@ -1039,7 +1039,7 @@ Partial Public Class Formum
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(25586) Then
                 If MsgBox(StringTable.GetString(37315), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
-                    BackupTimer.Enabled = True
+                    MessageTimer.Enabled = True
                     Dim aviso() As String = New String() {StringTable.GetString(26028)}
                     Galdelor.PatchMsgBox(aviso)
                     MsgBox(AttachmentTextBox.Text, MsgBoxStyle.Information, StringTable.GetString(5308))

@@ -23,16 +23,16 @@ Partial Public Class Formum
         FecharBD()
         _reader.Close()
 
-        If Me.NoteTextBox.Text = R Then
-            MainPanel.Visible = False
-            NoteTextBox.Text = ""
+        If Me.PasswordTextBox.Text = R Then
+            PasswordPanel.Visible = False
+            PasswordTextBox.Text = ""
             My.Forms.MainMenu.Show()
             tocaentra()
             Me.Hide()
         Else
             MsgBox(StringTable.GetString(40474), MsgBoxStyle.Critical, StringTable.GetString(5308))
-            NoteTextBox.Text = ""
-            NoteTextBox.Focus()
+            PasswordTextBox.Text = ""
+            PasswordTextBox.Focus()
         End If
         Exit Sub
 
@@ -46,9 +46,9 @@ Vacilou:
 
     End Sub
 
-    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
-        MainPanel.Visible = False
-        NoteTextBox.Text = ""
+    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasswordCancelButton.Click
+        PasswordPanel.Visible = False
+        PasswordTextBox.Text = ""
     End Sub
 
 End Class

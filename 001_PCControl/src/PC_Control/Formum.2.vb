@@ -6,8 +6,8 @@ Partial Public Class Formum
     ''' Each field is declared WithEvents so a Handles clause can bind to it. Assigning a new
     ''' control to a field moves those handlers from the old instance to the new one.
     ''' </summary>
-    Friend WithEvents FirstMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SecondMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SuggestionsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RowHeaderGrid As System.Windows.Forms.DataGridView
     Friend WithEvents AgendaDataSet As PC_Control.pccontrolDataSet
     Friend WithEvents MainBindingSource As System.Windows.Forms.BindingSource
@@ -38,17 +38,17 @@ Partial Public Class Formum
     Friend WithEvents ThirteenthToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FifthToolSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FourteenthToolButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents FirstTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CurrentIdTextBox As System.Windows.Forms.TextBox
     Friend WithEvents IdTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DateTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents FourthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents HourTextBox As System.Windows.Forms.TextBox
     ''' <summary>
     ''' A MaskedTextBox validates input against its Mask. Changing the mask changes what text the
     ''' bound column receives.
     ''' </summary>
-    Friend WithEvents FirstMaskedTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents HourMaskedTextBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents MinuteMaskedTextBox As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents FifthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents MinuteTextBox As System.Windows.Forms.TextBox
     ''' <summary>
     ''' Each BindingSource keeps its own current position. Moving this one does not move
     ''' MainBindingSource, and the reverse also holds.
@@ -57,14 +57,14 @@ Partial Public Class Formum
     Friend WithEvents AttachmentTextBox As System.Windows.Forms.TextBox
     Friend WithEvents FirstButton As System.Windows.Forms.Button
     Friend WithEvents FileOpenDialog As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents ThirdMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FourthMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents FifthMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LoginMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PingNetMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpContentsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SixthMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SeventhMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents MainPanel As System.Windows.Forms.Panel
-    Friend WithEvents SecondButton As System.Windows.Forms.Button
-    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents PasswordPanel As System.Windows.Forms.Panel
+    Friend WithEvents PasswordCancelButton As System.Windows.Forms.Button
+    Friend WithEvents LoginButton As System.Windows.Forms.Button
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
 End Class
 End Namespace

@@ -2,7 +2,7 @@ Namespace PC_Control
 Partial Public Class Formum
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents NoteTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PasswordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ScheduleBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents TempoAdapter As PC_Control.pccontrolDataSetTableAdapters.tempoTableAdapter
     Friend WithEvents SearchTextBox As System.Windows.Forms.TextBox
@@ -14,25 +14,25 @@ Partial Public Class Formum
     Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RestartAgendaMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClockTimer As System.Windows.Forms.Timer
     Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
     Friend WithEvents AlertTimer As System.Windows.Forms.Timer
     Friend WithEvents ReportMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TrayIcon2 As System.Windows.Forms.NotifyIcon
     Friend WithEvents CheckTimer As System.Windows.Forms.Timer
-    Friend WithEvents BackupTimer As System.Windows.Forms.Timer
-    Friend WithEvents ExportMenuItem As ToolStripMenuItem
-    Friend WithEvents PrintMenuItem As ToolStripMenuItem
+    Friend WithEvents MessageTimer As System.Windows.Forms.Timer
+    Friend WithEvents VoiceRecognitionMenuItem As ToolStripMenuItem
+    Friend WithEvents VoiceProgramMenuItem As ToolStripMenuItem
     Friend WithEvents RecogMenuItem As ToolStripMenuItem
-    Friend WithEvents ContactMenuItem As ToolStripMenuItem
+    Friend WithEvents TrayVoiceProgramMenuItem As ToolStripMenuItem
     Friend WithEvents WelcomeMenuItem As ToolStripMenuItem
     Friend WithEvents LogoutMenuItem As ToolStripMenuItem
     Friend WithEvents ImportMenuItem As ToolStripMenuItem
     Friend WithEvents ExitMenuItem2 As ToolStripMenuItem
-    Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
-    Friend WithEvents DateLabel As System.Windows.Forms.Label
-    Friend WithEvents TimeLabel As System.Windows.Forms.Label
+    Friend WithEvents DayLabel As System.Windows.Forms.Label
+    Friend WithEvents HourLabel As System.Windows.Forms.Label
+    Friend WithEvents MinuteLabel As System.Windows.Forms.Label
     Friend WithEvents AltTrayIcon As System.Windows.Forms.NotifyIcon
 
     Private Sub HandleFormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

@@ -121,16 +121,16 @@ Partial Public Class Formum
                 _reader.Read()
                 DateTextBox.Text = Trim(_reader("DATAAGEND"))
                 IdTextBox.Text = Trim(_reader("DATASEGUINT"))
-                FourthTextBox.Text = Trim(_reader("HORAAGEND"))
-                FifthTextBox.Text = Trim(_reader("MINUAGEND"))
+                HourTextBox.Text = Trim(_reader("HORAAGEND"))
+                MinuteTextBox.Text = Trim(_reader("MINUAGEND"))
 
                 ' The DATASEGUINT value is kept here because the delete below matches on it.
                 bobo = IdTextBox.Text
 
                 ' Text that CDate or CInt cannot convert throws, which ends the method.
                 tempdata = CDate(DateTextBox.Text)
-                temphora = CInt(FourthTextBox.Text)
-                tempmin = CInt(FifthTextBox.Text)
+                temphora = CInt(HourTextBox.Text)
+                tempmin = CInt(MinuteTextBox.Text)
 
                 ' The time is compared to the minute. Seconds are ignored.
                 _lastDate = Now.Date

@@ -15,7 +15,7 @@ Partial Public Class Formum
 
         ' With no entry loaded, the position moves to the last record and the ID is cleared before
         ' any database access.
-        If FirstTextBox.Text = "" Or FirstTextBox.Text = "" Then
+        If CurrentIdTextBox.Text = "" Or CurrentIdTextBox.Text = "" Then
             SecondBindingSource.MoveLast()
             IdTextBox.Text = ""
             Exit Sub
@@ -40,14 +40,14 @@ Partial Public Class Formum
             ' throws and control passes to the Catch block.
             DateTextBox.Text = Trim(_reader("data"))
             IdTextBox.Text = Trim(_reader("Serie"))
-            FourthTextBox.Text = Trim(_reader("Hora"))
-            FifthTextBox.Text = Trim(_reader("checkerror"))
+            HourTextBox.Text = Trim(_reader("Hora"))
+            MinuteTextBox.Text = Trim(_reader("checkerror"))
             serie = IdTextBox.Text
             ' These implicit conversions throw on text that is not a date or a number. That also
             ' ends in the Catch block.
             data = DateTextBox.Text
-            checkhora = FourthTextBox.Text
-            checkmin = FifthTextBox.Text
+            checkhora = HourTextBox.Text
+            checkmin = MinuteTextBox.Text
             ' The current date, hour and minute are captured once here, and every comparison below
             ' uses these values.
             _lastDate = Now.Date
@@ -96,7 +96,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -114,7 +114,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -132,7 +132,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -148,12 +148,12 @@ Partial Public Class Formum
                 ElseIf ModeComboBox.Text = "Bloquear" Or ModeComboBox.Text = "kunci" Then
                     If RowHeaderGrid.Rows.Count > 1 Then
                         ' The next entry is read by moving the binding source forward and taking
-                        ' its ID from FirstTextBox. This only runs when the grid has more than one
+                        ' its ID from CurrentIdTextBox. This only runs when the grid has more than one
                         ' row.
                         SecondBindingSource.MoveNext()
 
                         Dim posiii As Integer
-                        posiii = FirstTextBox.Text
+                        posiii = CurrentIdTextBox.Text
                         Sql = "SELECT * FROM Agenda WHERE ID=" & posiii
 
                         AbrirBD()
@@ -193,7 +193,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -211,7 +211,7 @@ Partial Public Class Formum
                         SecondBindingSource.MoveNext()
 
                         Dim posiii As Integer
-                        posiii = FirstTextBox.Text
+                        posiii = CurrentIdTextBox.Text
                         Sql = "SELECT * FROM Agenda WHERE ID=" & posiii
 
                         AbrirBD()
@@ -247,7 +247,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -265,7 +265,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -287,7 +287,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -305,7 +305,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -323,7 +323,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True
@@ -341,7 +341,7 @@ Partial Public Class Formum
                     ClockTimer.Enabled = True
                     CopyMenuItem.Enabled = False
                     PasteMenuItem.Enabled = True
-                    AboutMenuItem.Enabled = False
+                    RestartAgendaMenuItem.Enabled = False
                     ApplyButton.Enabled = False
                     CancelButton.Enabled = True
                     LoadProgressBar.Visible = True

@@ -54,16 +54,16 @@ Partial Public Class Formum
     ''' </summary>
     Private Sub HandleOptionCheckedChanged(sender As System.Object, e As System.EventArgs) Handles DatePicker.ValueChanged
         If DatePicker.Checked = True Then
-            ActionButton.Enabled = True
+            SaveAgendaButton.Enabled = True
         ElseIf DatePicker.Checked = False Then
-            ActionButton.Enabled = False
+            SaveAgendaButton.Enabled = False
         End If
     End Sub
 
     ''' <summary>
     ''' Passes the original sender and args on unchanged.
     ''' </summary>
-    Private Sub RelayEvent(sender As System.Object, e As System.EventArgs) Handles recogAltCheckBox.Click
+    Private Sub RelayEvent(sender As System.Object, e As System.EventArgs) Handles TrayVoiceProgramMenuItem.Click
         Me.ToggleRecognition(sender, e)
     End Sub
 
@@ -71,7 +71,7 @@ Partial Public Class Formum
     ''' Process.Start hands the resource string to the shell, which opens it with its associated
     ''' program.
     ''' </summary>
-    Private Sub OpenExternalProcess(sender As System.Object, e As System.EventArgs) Handles HelpButton.Click
+    Private Sub OpenExternalProcess(sender As System.Object, e As System.EventArgs) Handles HelpContentsMenuItem.Click
         Dim mioj As New Process
         Dim proceso As Process = Process.Start(StringTable.GetString(26121))
     End Sub
@@ -120,7 +120,7 @@ Partial Public Class Formum
     ''' <summary>
     ''' Unlike the close button, this path tests the input text rather than the progress bar.
     ''' </summary>
-    Private Sub HandleFormResize(sender As System.Object, e As System.EventArgs) Handles footerPanel.Click
+    Private Sub HandleFormResize(sender As System.Object, e As System.EventArgs) Handles ExitMenuItem.Click
         If Me.Size = Me.MaximumSize Then
             Me.SwitchToEditMode(sender, e)
         End If
@@ -156,12 +156,12 @@ Partial Public Class Formum
         End If
     End Sub
 
-    Private Sub HandleHideClick(sender As System.Object, e As System.EventArgs) Handles HideButton.Click, MinimizeButton.Click
+    Private Sub HandleHideClick(sender As System.Object, e As System.EventArgs) Handles TrayHideMenuItem.Click, MinimizeButton.Click
         ' Hide keeps the form and the child process alive.
         Me.Hide()
     End Sub
 
-    Private Sub ShowMainWindow(sender As System.Object, e As System.EventArgs) Handles listPanel.Click, HomeButton.Click
+    Private Sub ShowMainWindow(sender As System.Object, e As System.EventArgs) Handles AboutMenuItem.Click, TrayAboutMenuItem.Click
         ' Uses the My.Forms default instance, so repeated clicks show the same window.
         My.Forms.HelpWindow.Show()
     End Sub

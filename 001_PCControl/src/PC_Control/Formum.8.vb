@@ -6,12 +6,12 @@ Partial Public Class Formum
     ''' Both the save button and the tool button run this handler. The checks run in order, and the
     ''' first one that fails shows a message and exits, so nothing is stored until all of them pass.
     ''' </summary>
-    Private Sub SaveAgendaEntry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAgendaButton.Click, SaveAgendaToolButton.Click
+    Private Sub SaveAgendaEntry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAgendaButton.Click, SaveChangesButton.Click
         Try
             ' The picker's text is converted implicitly, so the conversion follows the current
             ' culture. If it fails, the exception goes to the general Catch.
             Dim dataa As Date = DatePicker.Text
-            Dim horaa As String = FirstMaskedTextBox.Text
+            Dim horaa As String = HourMaskedTextBox.Text
             Dim minutoo As String = MinuteMaskedTextBox.Text
 
             ' The clock is read once so every check below compares against the same moment. The
@@ -42,7 +42,7 @@ Partial Public Class Formum
             ' This must stay before the CDbl calls below. An incomplete mask can leave the hour or
             ' minute text empty, and CDbl throws on empty text, which lands in the general Catch
             ' instead of showing a prompt.
-            a = ((ModeComboBox.Text = "" Or FirstMaskedTextBox.MaskCompleted = False Or MinuteMaskedTextBox.MaskCompleted = False))
+            a = ((ModeComboBox.Text = "" Or HourMaskedTextBox.MaskCompleted = False Or MinuteMaskedTextBox.MaskCompleted = False))
 
             If a Then
 
@@ -115,7 +115,7 @@ Partial Public Class Formum
 
             ' The lower bound is checked numerically through CDbl. The upper bound compares the
             ' text with string 27740 as text, not as a number.
-            b = (CDbl(FirstMaskedTextBox.Text) < 0 Or FirstMaskedTextBox.Text > Resources.StringTable.GetString(27740))
+            b = (CDbl(HourMaskedTextBox.Text) < 0 Or HourMaskedTextBox.Text > Resources.StringTable.GetString(27740))
             If b Then
                 c = _currentState = Resources.StringTable.GetString(7131)
                 If c Then
@@ -168,7 +168,7 @@ Partial Public Class Formum
 
             ' Hour and minute both equal to string 18142 are refused, and focus moves to the
             ' minutes.
-            b = (FirstMaskedTextBox.Text = Resources.StringTable.GetString(18142) And MinuteMaskedTextBox.Text = Resources.StringTable.GetString(18142))
+            b = (HourMaskedTextBox.Text = Resources.StringTable.GetString(18142) And MinuteMaskedTextBox.Text = Resources.StringTable.GetString(18142))
             If b Then
                 c = _currentState = Resources.StringTable.GetString(7131)
                 If c Then
@@ -224,7 +224,7 @@ Partial Public Class Formum
                             If _currentState = Resources.StringTable.GetString(7131) Then
                                 ' Yes runs EliminarPassados and then ExecutarAgenda, switches to
                                 ' edit mode, and leaves CancelButton as the only one of these
-                                ' controls enabled. No re-enables AboutMenuItem and ends here.
+                                ' controls enabled. No re-enables RestartAgendaMenuItem and ends here.
                                 If MsgBox(Resources.StringTable.GetString(29295), MsgBoxStyle.Information + MsgBoxStyle.YesNo, Resources.StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                                     EliminarPassados()
                                     ExecutarAgenda()
@@ -237,7 +237,7 @@ Partial Public Class Formum
                                     CancelButton.Enabled = True
                                     InputTextBox.Enabled = False
                                 Else
-                                    AboutMenuItem.Enabled = True
+                                    RestartAgendaMenuItem.Enabled = True
                                     Exit Sub
                                 End If
                             Else
@@ -255,7 +255,7 @@ Partial Public Class Formum
                                     CancelButton.Enabled = True
                                     InputTextBox.Enabled = False
                                 Else
-                                    AboutMenuItem.Enabled = True
+                                    RestartAgendaMenuItem.Enabled = True
                                     Exit Sub
 
                                 End If
@@ -300,7 +300,7 @@ Partial Public Class Formum
                                     CancelButton.Enabled = True
                                     InputTextBox.Enabled = False
                                 Else
-                                    AboutMenuItem.Enabled = True
+                                    RestartAgendaMenuItem.Enabled = True
                                     Exit Sub
                                 End If
                             Else
@@ -319,7 +319,7 @@ Partial Public Class Formum
                                     CancelButton.Enabled = True
                                     InputTextBox.Enabled = False
                                 Else
-                                    AboutMenuItem.Enabled = True
+                                    RestartAgendaMenuItem.Enabled = True
                                     Exit Sub
                                 End If
                             End If
@@ -360,7 +360,7 @@ Partial Public Class Formum
                                 CancelButton.Enabled = True
                                 InputTextBox.Enabled = False
                             Else
-                                AboutMenuItem.Enabled = True
+                                RestartAgendaMenuItem.Enabled = True
                                 Exit Sub
 
                             End If
@@ -378,7 +378,7 @@ Partial Public Class Formum
                                 CancelButton.Enabled = True
                                 InputTextBox.Enabled = False
                             Else
-                                AboutMenuItem.Enabled = True
+                                RestartAgendaMenuItem.Enabled = True
 
                                 Exit Sub
                             End If
@@ -417,7 +417,7 @@ Partial Public Class Formum
                                 CancelButton.Enabled = True
                                 InputTextBox.Enabled = False
                             Else
-                                AboutMenuItem.Enabled = True
+                                RestartAgendaMenuItem.Enabled = True
                                 Exit Sub
                             End If
                         Else
@@ -436,7 +436,7 @@ Partial Public Class Formum
                                 CancelButton.Enabled = True
                                 InputTextBox.Enabled = False
                             Else
-                                AboutMenuItem.Enabled = True
+                                RestartAgendaMenuItem.Enabled = True
                                 Exit Sub
                             End If
                         End If

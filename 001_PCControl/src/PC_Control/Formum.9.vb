@@ -7,7 +7,7 @@ Partial Public Class Formum
     ''' Deletes the agenda entry whose Id is shown, after a yes/no confirmation. The Administrador
     ''' and other branches run the same steps and differ only in their message texts.
     ''' </summary>
-    Private Sub SaveRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click, Button5.Click
+    Private Sub SaveRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteEntryButton.Click, Button5.Click
         ' An empty Id means no entry is selected, so only a warning is shown and nothing is
         ' deleted.
         If IdTextBox.Text = "" Then
@@ -47,7 +47,7 @@ Partial Public Class Formum
 
                         'Desativação do botão apagar na Agenda
                         If RowHeaderGrid.RowCount < 2 Then
-                            AboutMenuItem.Enabled = False
+                            RestartAgendaMenuItem.Enabled = False
                         End If
 
                         Dim eliminado = MsgBox(atr_ver_ag_eli, vbInformation, tit_ver_ag)
@@ -82,7 +82,7 @@ Partial Public Class Formum
 
                         'Desativação do botão apagar na Agenda
                         If RowHeaderGrid.RowCount < 2 Then
-                            AboutMenuItem.Enabled = False
+                            RestartAgendaMenuItem.Enabled = False
                         End If
 
                         Dim eliminado1 = MsgBox(supp_ver_ag_eli, vbInformation, tit_ver_ag)
@@ -111,7 +111,7 @@ Partial Public Class Formum
         DatePicker.Checked = False
         InputTextBox.Enabled = False
         InputTextBox.Text = ""
-        ActionButton.Enabled = False
+        SaveAgendaButton.Enabled = False
 
         'Agenda
         SecondBindingSource.MoveLast()
@@ -121,14 +121,14 @@ Partial Public Class Formum
         AutoStartCheckBox.Checked = False
         AutoStartCheckBox.Enabled = False
 
-        If FirstTextBox.Text = "" Then
+        If CurrentIdTextBox.Text = "" Then
             Dim colocou1 = SecondBindingSource.AddNew()
         End If
 
         ' Running the agenda stays enabled only while at least one entry exists besides the blank
         ' row.
         If RowHeaderGrid.Rows.Count > 1 Then
-            AboutMenuItem.Enabled = True
+            RestartAgendaMenuItem.Enabled = True
         End If
     End Sub
 
@@ -165,16 +165,16 @@ Partial Public Class Formum
         End If
     End Sub
 
-    Private Sub ShowPrimaryFormAndHide(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+    Private Sub ShowPrimaryFormAndHide(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchiveButton.Click
         Form3.Show()
         Me.Hide()
     End Sub
 
-    Private Sub ShowSecondaryForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub ShowSecondaryForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PingNetMenuItem.Click
         Form4.Show()
     End Sub
 
-    Private Sub LaunchDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub LaunchDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionButton.Click
         Dim myProcess As New Diagnostics.Process
         If _currentState = "Administrador" Then
             myProcess = System.Diagnostics.Process.Start("C:\USUARIOS\DESCRIÇÃO\" & My.User.Name & "\grupo.txt")
@@ -188,18 +188,18 @@ Partial Public Class Formum
     ''' Showing the window and then setting Normal brings back a hidden or minimized window at its
     ''' normal size.
     ''' </summary>
-    Private Sub ShowMaximizedThenNormal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub ShowMaximizedThenNormal(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrayShowMenuItem.Click
         Me.WindowState = FormWindowState.Maximized
         Me.Show()
         Me.WindowState = FormWindowState.Normal
         Me.HelpMenuItem2.Visible = True
-        Me.TrayExitMenuItem.Visible = True
+        Me.TrayAboutMenuItem.Visible = True
         Me.TrayHideMenuItem.Visible = True
 
     End Sub
 
     'Verificar online
-    Private Sub CheckForUpdates(sender As Object, e As EventArgs) Handles Button18.Click
+    Private Sub CheckForUpdates(sender As Object, e As EventArgs) Handles SettingsMenuItem.Click
         Dim Response As String
         Dim versãoatual As String = My.Application.Info.Version.ToString
 
@@ -350,7 +350,7 @@ Partial Public Class Formum
         End Try
     End Sub
 
-    Private Sub ShowAgendaView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutMenuItem.Click
+    Private Sub ShowAgendaView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestartAgendaMenuItem.Click
         ' Past entries are removed before ExecutarAgenda runs the remaining ones.
         If RowHeaderGrid.RowCount > 1 Then
             EliminarPassados()
@@ -360,9 +360,9 @@ Partial Public Class Formum
             LoadProgressBar.Visible = True
             CancelButton.Enabled = True
             ExecutarAgenda()
-            ExitMenuItem.Enabled = False
+            OpenAgendaMenuItem.Enabled = False
         Else
-            ExitMenuItem.Enabled = False
+            OpenAgendaMenuItem.Enabled = False
         End If
     End Sub
 

@@ -81,7 +81,7 @@ Partial Public Class Formum
         CopyMenuItem.Enabled = True
         PasteMenuItem.Enabled = False
         CancelButton.Enabled = False
-        AboutMenuItem.Enabled = True
+        RestartAgendaMenuItem.Enabled = True
         BrowseButton.Visible = True
         ToolsMenuItem.Enabled = True
         ModeComboBox.Enabled = True
@@ -128,12 +128,12 @@ Partial Public Class Formum
     ''' </summary>
     Public Sub abre_recog()
         _runningProcess = Process.Start(RecogaPath)
-        PrintMenuItem.Checked = True
+        VoiceProgramMenuItem.Checked = True
     End Sub
 
     Public Sub fecha_recog()
         If _runningProcess IsNot Nothing AndAlso Not _runningProcess.HasExited Then _runningProcess.Kill()
-        PrintMenuItem.Checked = False
+        VoiceProgramMenuItem.Checked = False
     End Sub
 
     ''' <summary>

@@ -13,9 +13,9 @@ Partial Class Formum
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
-        Me.StatusLabel2 = New System.Windows.Forms.Label
-        Me.DateLabel = New System.Windows.Forms.Label
-        Me.TimeLabel = New System.Windows.Forms.Label
+        Me.DayLabel = New System.Windows.Forms.Label
+        Me.HourLabel = New System.Windows.Forms.Label
+        Me.MinuteLabel = New System.Windows.Forms.Label
         Me.ModeComboBox = New System.Windows.Forms.ComboBox
         Me.SecondBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.AgendaDataSet = New PC_Control.pccontrolDataSet
@@ -33,36 +33,36 @@ Partial Class Formum
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.RestartAgendaMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.OpenAgendaMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.OptionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpAboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FourthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ThirdMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PingNetMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.LoginMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ReportMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExportMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoiceRecognitionMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.VoiceProgramMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.RecogMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.WelcomeMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LogoutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ImportMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FifthMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FirstMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.SecondMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpContentsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.SuggestionsMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SettingsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SixthMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.SeventhMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TrayIcon = New System.Windows.Forms.NotifyIcon(Me._components)
         Me.TrayContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.TrayShowMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ContactMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrayVoiceProgramMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.TrayExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrayAboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TrayHideMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ProgressTimer = New System.Windows.Forms.Timer(Me._components)
@@ -70,13 +70,13 @@ Partial Class Formum
         Me.InputTextBox = New System.Windows.Forms.TextBox
         Me.ValueLabel = New System.Windows.Forms.Label
         Me.AutoSaveTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.RefreshButton = New System.Windows.Forms.Button
+        Me.SaveChangesButton = New System.Windows.Forms.Button
         Me.HelpToolTip = New System.Windows.Forms.ToolTip(Me._components)
         Me.BrowseButton = New System.Windows.Forms.Button
         Me.StartButton = New System.Windows.Forms.Button
         Me.FirstButton = New System.Windows.Forms.Button
         Me.InfoLabel = New System.Windows.Forms.Label
-        Me.ActionButton = New System.Windows.Forms.Button
+        Me.SaveAgendaButton = New System.Windows.Forms.Button
         Me.TitleLabel = New System.Windows.Forms.Label
         Me.CloseButton = New System.Windows.Forms.Button
         Me.RowHeaderGrid = New System.Windows.Forms.DataGridView
@@ -108,20 +108,20 @@ Partial Class Formum
         Me.ThirteenthToolButton = New System.Windows.Forms.ToolStripButton
         Me.FifthToolSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.FourteenthToolButton = New System.Windows.Forms.ToolStripButton
-        Me.FirstTextBox = New System.Windows.Forms.TextBox
+        Me.CurrentIdTextBox = New System.Windows.Forms.TextBox
         Me.IdTextBox = New System.Windows.Forms.TextBox
         Me.DateTextBox = New System.Windows.Forms.TextBox
-        Me.FourthTextBox = New System.Windows.Forms.TextBox
-        Me.FirstMaskedTextBox = New System.Windows.Forms.MaskedTextBox
+        Me.HourTextBox = New System.Windows.Forms.TextBox
+        Me.HourMaskedTextBox = New System.Windows.Forms.MaskedTextBox
         Me.MinuteMaskedTextBox = New System.Windows.Forms.MaskedTextBox
-        Me.FifthTextBox = New System.Windows.Forms.TextBox
+        Me.MinuteTextBox = New System.Windows.Forms.TextBox
         Me.AttachmentTextBox = New System.Windows.Forms.TextBox
         Me.FileOpenDialog = New System.Windows.Forms.OpenFileDialog
-        Me.MainPanel = New System.Windows.Forms.Panel
-        Me.SecondButton = New System.Windows.Forms.Button
-        Me.ThirdButton = New System.Windows.Forms.Button
+        Me.PasswordPanel = New System.Windows.Forms.Panel
+        Me.PasswordCancelButton = New System.Windows.Forms.Button
+        Me.LoginButton = New System.Windows.Forms.Button
         Me.StatusLabel = New System.Windows.Forms.Label
-        Me.NoteTextBox = New System.Windows.Forms.TextBox
+        Me.PasswordTextBox = New System.Windows.Forms.TextBox
         Me.SearchTextBox = New System.Windows.Forms.TextBox
         Me.ScheduleBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.NameTextBox = New System.Windows.Forms.TextBox
@@ -133,7 +133,7 @@ Partial Class Formum
         Me.TempoAdapter = New PC_Control.pccontrolDataSetTableAdapters.tempoTableAdapter
         Me.TrayIcon2 = New System.Windows.Forms.NotifyIcon(Me._components)
         Me.CheckTimer = New System.Windows.Forms.Timer(Me._components)
-        Me.BackupTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.MessageTimer = New System.Windows.Forms.Timer(Me._components)
         Me.AltTrayIcon = New System.Windows.Forms.NotifyIcon(Me._components)
         Dim Label1 As System.Windows.Forms.Label
         Dim Label7 As System.Windows.Forms.Label = New System.Windows.Forms.Label
@@ -147,7 +147,7 @@ Partial Class Formum
         CType(Me.RecordNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.RecordNavigator.SuspendLayout()
         CType(Me.MainBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.MainPanel.SuspendLayout()
+        Me.PasswordPanel.SuspendLayout()
         CType(Me.ScheduleBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -169,36 +169,36 @@ Partial Class Formum
         Label1.TabIndex = 76
         Label1.Text = "Exec.:"
         '
-        'StatusLabel2
+        'DayLabel
         '
-        Me.StatusLabel2.AutoSize = True
-        Me.StatusLabel2.Image = CType(resources.GetObject("StatusLabel2.Image"), System.Drawing.Image)
-        Me.StatusLabel2.Location = New System.Drawing.Point(234, 47)
-        Me.StatusLabel2.Name = "StatusLabel2"
-        Me.StatusLabel2.Size = New System.Drawing.Size(84, 13)
-        Me.StatusLabel2.TabIndex = 31
-        Me.StatusLabel2.Text = "Pcs da Rede"
+        Me.DayLabel.AutoSize = True
+        Me.DayLabel.Image = CType(resources.GetObject("DayLabel.Image"), System.Drawing.Image)
+        Me.DayLabel.Location = New System.Drawing.Point(234, 47)
+        Me.DayLabel.Name = "DayLabel"
+        Me.DayLabel.Size = New System.Drawing.Size(84, 13)
+        Me.DayLabel.TabIndex = 31
+        Me.DayLabel.Text = "Pcs da Rede"
         '
-        'DateLabel
+        'HourLabel
         '
-        Me.DateLabel.AutoSize = True
-        Me.DateLabel.Image = CType(resources.GetObject("DateLabel.Image"), System.Drawing.Image)
-        Me.DateLabel.Location = New System.Drawing.Point(234, 75)
-        Me.DateLabel.Name = "DateLabel"
-        Me.DateLabel.Size = New System.Drawing.Size(120, 13)
-        Me.DateLabel.TabIndex = 32
-        Me.DateLabel.Text = "Pcs Selecionados"
+        Me.HourLabel.AutoSize = True
+        Me.HourLabel.Image = CType(resources.GetObject("HourLabel.Image"), System.Drawing.Image)
+        Me.HourLabel.Location = New System.Drawing.Point(234, 75)
+        Me.HourLabel.Name = "HourLabel"
+        Me.HourLabel.Size = New System.Drawing.Size(120, 13)
+        Me.HourLabel.TabIndex = 32
+        Me.HourLabel.Text = "Pcs Selecionados"
         '
-        'TimeLabel
+        'MinuteLabel
         '
-        Me.TimeLabel.AutoSize = True
-        Me.TimeLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TimeLabel.Image = CType(resources.GetObject("TimeLabel.Image"), System.Drawing.Image)
-        Me.TimeLabel.Location = New System.Drawing.Point(414, 74)
-        Me.TimeLabel.Name = "TimeLabel"
-        Me.TimeLabel.Size = New System.Drawing.Size(34, 15)
-        Me.TimeLabel.TabIndex = 43
-        Me.TimeLabel.Text = "Aula"
+        Me.MinuteLabel.AutoSize = True
+        Me.MinuteLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.MinuteLabel.Image = CType(resources.GetObject("MinuteLabel.Image"), System.Drawing.Image)
+        Me.MinuteLabel.Location = New System.Drawing.Point(414, 74)
+        Me.MinuteLabel.Name = "MinuteLabel"
+        Me.MinuteLabel.Size = New System.Drawing.Size(34, 15)
+        Me.MinuteLabel.TabIndex = 43
+        Me.MinuteLabel.Text = "Aula"
         '
         'ModeComboBox
         '
@@ -345,7 +345,7 @@ Partial Class Formum
         'MainMenu
         '
         Me.MainMenu.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.HelpMenuItem, Me.ViewMenuItem})
+        Me.MainMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.ToolsMenu, Me.HelpMenu})
         Me.MainMenu.Location = New System.Drawing.Point(0, 0)
         Me.MainMenu.Name = "MainMenu"
         Me.MainMenu.Size = New System.Drawing.Size(499, 24)
@@ -354,7 +354,7 @@ Partial Class Formum
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem, Me.AboutMenuItem, Me.ExitMenuItem, Me.MenuSeparator, Me.OptionsMenuItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CopyMenuItem, Me.PasteMenuItem, Me.RestartAgendaMenuItem, Me.OpenAgendaMenuItem, Me.MenuSeparator, Me.ExitMenuItem})
         Me.FileMenuItem.Name = "FileMenuItem"
         Me.FileMenuItem.Size = New System.Drawing.Size(61, 20)
         Me.FileMenuItem.Text = "Arquivo"
@@ -376,24 +376,24 @@ Partial Class Formum
         Me.PasteMenuItem.Size = New System.Drawing.Size(201, 22)
         Me.PasteMenuItem.Text = "Desligar"
         '
-        'AboutMenuItem
+        'RestartAgendaMenuItem
         '
-        Me.AboutMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.AboutMenuItem.Enabled = False
-        Me.AboutMenuItem.Image = CType(resources.GetObject("AboutMenuItem.Image"), System.Drawing.Image)
-        Me.AboutMenuItem.Name = "AboutMenuItem"
-        Me.AboutMenuItem.Size = New System.Drawing.Size(201, 22)
-        Me.AboutMenuItem.Text = "Reiniciar"
+        Me.RestartAgendaMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.RestartAgendaMenuItem.Enabled = False
+        Me.RestartAgendaMenuItem.Image = CType(resources.GetObject("RestartAgendaMenuItem.Image"), System.Drawing.Image)
+        Me.RestartAgendaMenuItem.Name = "RestartAgendaMenuItem"
+        Me.RestartAgendaMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.RestartAgendaMenuItem.Text = "Reiniciar"
         '
-        'ExitMenuItem
+        'OpenAgendaMenuItem
         '
-        Me.ExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.ExitMenuItem.Image = CType(resources.GetObject("ExitMenuItem.Image"), System.Drawing.Image)
-        Me.ExitMenuItem.Name = "ExitMenuItem"
-        Me.ExitMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.ExitMenuItem.Size = New System.Drawing.Size(201, 22)
-        Me.ExitMenuItem.Text = "Abrir Agenda"
-        Me.ExitMenuItem.ToolTipText = "Clique para selecionar os laboratórios das aulas e para conectar com a impressora" & _
+        Me.OpenAgendaMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.OpenAgendaMenuItem.Image = CType(resources.GetObject("OpenAgendaMenuItem.Image"), System.Drawing.Image)
+        Me.OpenAgendaMenuItem.Name = "OpenAgendaMenuItem"
+        Me.OpenAgendaMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.OpenAgendaMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.OpenAgendaMenuItem.Text = "Abrir Agenda"
+        Me.OpenAgendaMenuItem.ToolTipText = "Clique para selecionar os laboratórios das aulas e para conectar com a impressora" & _
             "."
         '
         'MenuSeparator
@@ -402,23 +402,23 @@ Partial Class Formum
         Me.MenuSeparator.Name = "MenuSeparator"
         Me.MenuSeparator.Size = New System.Drawing.Size(198, 6)
         '
-        'OptionsMenuItem
+        'ExitMenuItem
         '
-        Me.OptionsMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.OptionsMenuItem.ForeColor = System.Drawing.Color.Navy
-        Me.OptionsMenuItem.Image = CType(resources.GetObject("OptionsMenuItem.Image"), System.Drawing.Image)
-        Me.OptionsMenuItem.Name = "OptionsMenuItem"
-        Me.OptionsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.OptionsMenuItem.Size = New System.Drawing.Size(201, 22)
-        Me.OptionsMenuItem.Text = "Sair"
-        Me.OptionsMenuItem.ToolTipText = "Sair do Programa"
+        Me.ExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ExitMenuItem.ForeColor = System.Drawing.Color.Navy
+        Me.ExitMenuItem.Image = CType(resources.GetObject("ExitMenuItem.Image"), System.Drawing.Image)
+        Me.ExitMenuItem.Name = "ExitMenuItem"
+        Me.ExitMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.ExitMenuItem.Size = New System.Drawing.Size(201, 22)
+        Me.ExitMenuItem.Text = "Sair"
+        Me.ExitMenuItem.ToolTipText = "Sair do Programa"
         '
-        'HelpMenuItem
+        'ToolsMenu
         '
-        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsMenuItem, Me.HelpAboutMenuItem, Me.FourthMenuItem, Me.ThirdMenuItem, Me.ReportMenuItem, Me.ExportMenuItem, Me.WelcomeMenuItem, Me.LogoutMenuItem})
-        Me.HelpMenuItem.Name = "HelpMenuItem"
-        Me.HelpMenuItem.Size = New System.Drawing.Size(84, 20)
-        Me.HelpMenuItem.Text = "Ferramentas"
+        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsMenuItem, Me.HelpAboutMenuItem, Me.PingNetMenuItem, Me.LoginMenuItem, Me.ReportMenuItem, Me.VoiceRecognitionMenuItem, Me.WelcomeMenuItem, Me.LogoutMenuItem})
+        Me.ToolsMenu.Name = "ToolsMenu"
+        Me.ToolsMenu.Size = New System.Drawing.Size(84, 20)
+        Me.ToolsMenu.Text = "Ferramentas"
         '
         'ToolsMenuItem
         '
@@ -439,23 +439,23 @@ Partial Class Formum
         Me.HelpAboutMenuItem.Size = New System.Drawing.Size(215, 22)
         Me.HelpAboutMenuItem.Text = "Desbloquear Seleção"
         '
-        'FourthMenuItem
+        'PingNetMenuItem
         '
-        Me.FourthMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.FourthMenuItem.Image = CType(resources.GetObject("FourthMenuItem.Image"), System.Drawing.Image)
-        Me.FourthMenuItem.Name = "FourthMenuItem"
-        Me.FourthMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.FourthMenuItem.Size = New System.Drawing.Size(215, 22)
-        Me.FourthMenuItem.Text = "Novo Item (Agenda)"
+        Me.PingNetMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.PingNetMenuItem.Image = CType(resources.GetObject("PingNetMenuItem.Image"), System.Drawing.Image)
+        Me.PingNetMenuItem.Name = "PingNetMenuItem"
+        Me.PingNetMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.PingNetMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.PingNetMenuItem.Text = "Novo Item (Agenda)"
         '
-        'ThirdMenuItem
+        'LoginMenuItem
         '
-        Me.ThirdMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.ThirdMenuItem.Image = CType(resources.GetObject("ThirdMenuItem.Image"), System.Drawing.Image)
-        Me.ThirdMenuItem.Name = "ThirdMenuItem"
-        Me.ThirdMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.ThirdMenuItem.Size = New System.Drawing.Size(215, 22)
-        Me.ThirdMenuItem.Text = "Visualizar Agenda"
+        Me.LoginMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.LoginMenuItem.Image = CType(resources.GetObject("LoginMenuItem.Image"), System.Drawing.Image)
+        Me.LoginMenuItem.Name = "LoginMenuItem"
+        Me.LoginMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.LoginMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.LoginMenuItem.Text = "Visualizar Agenda"
         '
         'ReportMenuItem
         '
@@ -465,20 +465,20 @@ Partial Class Formum
         Me.ReportMenuItem.Size = New System.Drawing.Size(215, 22)
         Me.ReportMenuItem.Text = "Controle de Áudio (Padrão)"
         '
-        'ExportMenuItem
+        'VoiceRecognitionMenuItem
         '
-        Me.ExportMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.ExportMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrintMenuItem, Me.RecogMenuItem})
-        Me.ExportMenuItem.Name = "ExportMenuItem"
-        Me.ExportMenuItem.Size = New System.Drawing.Size(215, 22)
-        Me.ExportMenuItem.Text = "Reconhecimento de Voz"
-        Me.ExportMenuItem.ToolTipText = "Controle os computadores por comandos de voz."
+        Me.VoiceRecognitionMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.VoiceRecognitionMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.VoiceProgramMenuItem, Me.RecogMenuItem})
+        Me.VoiceRecognitionMenuItem.Name = "VoiceRecognitionMenuItem"
+        Me.VoiceRecognitionMenuItem.Size = New System.Drawing.Size(215, 22)
+        Me.VoiceRecognitionMenuItem.Text = "Reconhecimento de Voz"
+        Me.VoiceRecognitionMenuItem.ToolTipText = "Controle os computadores por comandos de voz."
         '
-        'PrintMenuItem
+        'VoiceProgramMenuItem
         '
-        Me.PrintMenuItem.Name = "PrintMenuItem"
-        Me.PrintMenuItem.Size = New System.Drawing.Size(265, 22)
-        Me.PrintMenuItem.Text = "Controle de Áudio"
+        Me.VoiceProgramMenuItem.Name = "VoiceProgramMenuItem"
+        Me.VoiceProgramMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.VoiceProgramMenuItem.Text = "Controle de Áudio"
         '
         'RecogMenuItem
         '
@@ -516,39 +516,39 @@ Partial Class Formum
         Me.ExitMenuItem2.Size = New System.Drawing.Size(128, 22)
         Me.ExitMenuItem2.Text = "Segurança"
         '
-        'ViewMenuItem
+        'HelpMenu
         '
-        Me.ViewMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FifthMenuItem, Me.FirstMenuItem, Me.SecondMenuItem, Me.SettingsMenuItem, Me.SixthMenuItem, Me.SeventhMenuItem})
-        Me.ViewMenuItem.Name = "ViewMenuItem"
-        Me.ViewMenuItem.Size = New System.Drawing.Size(60, 20)
-        Me.ViewMenuItem.Text = "Ajuda"
+        Me.HelpMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpContentsMenuItem, Me.SuggestionsMenuItem, Me.AboutMenuItem, Me.SettingsMenuItem, Me.SixthMenuItem, Me.SeventhMenuItem})
+        Me.HelpMenu.Name = "HelpMenu"
+        Me.HelpMenu.Size = New System.Drawing.Size(60, 20)
+        Me.HelpMenu.Text = "Ajuda"
         '
-        'FifthMenuItem
+        'HelpContentsMenuItem
         '
-        Me.FifthMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.FifthMenuItem.Image = CType(resources.GetObject("FifthMenuItem.Image"), System.Drawing.Image)
-        Me.FifthMenuItem.Name = "FifthMenuItem"
-        Me.FifthMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
-        Me.FifthMenuItem.Size = New System.Drawing.Size(193, 22)
-        Me.FifthMenuItem.Text = "Ajuda"
+        Me.HelpContentsMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.HelpContentsMenuItem.Image = CType(resources.GetObject("HelpContentsMenuItem.Image"), System.Drawing.Image)
+        Me.HelpContentsMenuItem.Name = "HelpContentsMenuItem"
+        Me.HelpContentsMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.HelpContentsMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.HelpContentsMenuItem.Text = "Ajuda"
         '
-        'FirstMenuItem
+        'SuggestionsMenuItem
         '
-        Me.FirstMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.FirstMenuItem.Image = CType(resources.GetObject("FirstMenuItem.Image"), System.Drawing.Image)
-        Me.FirstMenuItem.Name = "FirstMenuItem"
-        Me.FirstMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
-        Me.FirstMenuItem.Size = New System.Drawing.Size(193, 22)
-        Me.FirstMenuItem.Text = "Envio de Sugestões"
+        Me.SuggestionsMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.SuggestionsMenuItem.Image = CType(resources.GetObject("SuggestionsMenuItem.Image"), System.Drawing.Image)
+        Me.SuggestionsMenuItem.Name = "SuggestionsMenuItem"
+        Me.SuggestionsMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
+        Me.SuggestionsMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.SuggestionsMenuItem.Text = "Envio de Sugestões"
         '
-        'SecondMenuItem
+        'AboutMenuItem
         '
-        Me.SecondMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.SecondMenuItem.Image = CType(resources.GetObject("SecondMenuItem.Image"), System.Drawing.Image)
-        Me.SecondMenuItem.Name = "SecondMenuItem"
-        Me.SecondMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.SecondMenuItem.Size = New System.Drawing.Size(193, 22)
-        Me.SecondMenuItem.Text = "Sobre"
+        Me.AboutMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.AboutMenuItem.Image = CType(resources.GetObject("AboutMenuItem.Image"), System.Drawing.Image)
+        Me.AboutMenuItem.Name = "AboutMenuItem"
+        Me.AboutMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.AboutMenuItem.Size = New System.Drawing.Size(193, 22)
+        Me.AboutMenuItem.Text = "Sobre"
         '
         'SettingsMenuItem
         '
@@ -586,7 +586,7 @@ Partial Class Formum
         '
         Me.TrayContextMenu.AccessibleDescription = Global.Resources.MainFormStrings.cbum_Items10
         Me.TrayContextMenu.AccessibleName = Global.Resources.MainFormStrings.cbum_Items10
-        Me.TrayContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrayShowMenuItem, Me.ContactMenuItem, Me.HelpMenuItem2, Me.TrayExitMenuItem, Me.TrayHideMenuItem, Me.OpenMenuItem})
+        Me.TrayContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrayShowMenuItem, Me.TrayVoiceProgramMenuItem, Me.HelpMenuItem2, Me.TrayAboutMenuItem, Me.TrayHideMenuItem, Me.OpenMenuItem})
         Me.TrayContextMenu.Name = "TrayContextMenu"
         Me.TrayContextMenu.Size = New System.Drawing.Size(266, 136)
         Me.TrayContextMenu.Text = "TrayIcon"
@@ -600,13 +600,13 @@ Partial Class Formum
         Me.TrayShowMenuItem.Size = New System.Drawing.Size(265, 22)
         Me.TrayShowMenuItem.Text = "Abrir Agenda"
         '
-        'ContactMenuItem
+        'TrayVoiceProgramMenuItem
         '
-        Me.ContactMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.ContactMenuItem.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.ContactMenuItem.Name = "ContactMenuItem"
-        Me.ContactMenuItem.Size = New System.Drawing.Size(265, 22)
-        Me.ContactMenuItem.Text = "Controle de Áudio"
+        Me.TrayVoiceProgramMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.TrayVoiceProgramMenuItem.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.TrayVoiceProgramMenuItem.Name = "TrayVoiceProgramMenuItem"
+        Me.TrayVoiceProgramMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.TrayVoiceProgramMenuItem.Text = "Controle de Áudio"
         '
         'HelpMenuItem2
         '
@@ -617,14 +617,14 @@ Partial Class Formum
         Me.HelpMenuItem2.Size = New System.Drawing.Size(265, 22)
         Me.HelpMenuItem2.Text = "Ajuda"
         '
-        'TrayExitMenuItem
+        'TrayAboutMenuItem
         '
-        Me.TrayExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.TrayExitMenuItem.BackgroundImage = CType(resources.GetObject("TrayExitMenuItem.BackgroundImage"), System.Drawing.Image)
-        Me.TrayExitMenuItem.Image = CType(resources.GetObject("TrayExitMenuItem.Image"), System.Drawing.Image)
-        Me.TrayExitMenuItem.Name = "TrayExitMenuItem"
-        Me.TrayExitMenuItem.Size = New System.Drawing.Size(265, 22)
-        Me.TrayExitMenuItem.Text = "Sobre"
+        Me.TrayAboutMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.TrayAboutMenuItem.BackgroundImage = CType(resources.GetObject("TrayAboutMenuItem.BackgroundImage"), System.Drawing.Image)
+        Me.TrayAboutMenuItem.Image = CType(resources.GetObject("TrayAboutMenuItem.Image"), System.Drawing.Image)
+        Me.TrayAboutMenuItem.Name = "TrayAboutMenuItem"
+        Me.TrayAboutMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.TrayAboutMenuItem.Text = "Sobre"
         '
         'TrayHideMenuItem
         '
@@ -672,16 +672,16 @@ Partial Class Formum
         Me.ValueLabel.TabIndex = 13
         Me.ValueLabel.Text = "Senha de Segurança"
         '
-        'RefreshButton
+        'SaveChangesButton
         '
-        Me.RefreshButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.RefreshButton.Location = New System.Drawing.Point(11, 263)
-        Me.RefreshButton.Name = "RefreshButton"
-        Me.RefreshButton.Size = New System.Drawing.Size(201, 26)
-        Me.RefreshButton.TabIndex = 8
-        Me.RefreshButton.Text = "Salvar Alterações"
-        Me.HelpToolTip.SetToolTip(Me.RefreshButton, "Clique para salvar suas alterações")
-        Me.RefreshButton.UseVisualStyleBackColor = True
+        Me.SaveChangesButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.SaveChangesButton.Location = New System.Drawing.Point(11, 263)
+        Me.SaveChangesButton.Name = "SaveChangesButton"
+        Me.SaveChangesButton.Size = New System.Drawing.Size(201, 26)
+        Me.SaveChangesButton.TabIndex = 8
+        Me.SaveChangesButton.Text = "Salvar Alterações"
+        Me.HelpToolTip.SetToolTip(Me.SaveChangesButton, "Clique para salvar suas alterações")
+        Me.SaveChangesButton.UseVisualStyleBackColor = True
         '
         'BrowseButton
         '
@@ -731,16 +731,16 @@ Partial Class Formum
         Me.InfoLabel.TabIndex = 10
         Me.InfoLabel.Text = "Programação"
         '
-        'ActionButton
+        'SaveAgendaButton
         '
-        Me.ActionButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ActionButton.Enabled = False
-        Me.ActionButton.Location = New System.Drawing.Point(237, 97)
-        Me.ActionButton.Name = "ActionButton"
-        Me.ActionButton.Size = New System.Drawing.Size(105, 26)
-        Me.ActionButton.TabIndex = 14
-        Me.ActionButton.Text = "Adicionar Aula"
-        Me.ActionButton.UseVisualStyleBackColor = True
+        Me.SaveAgendaButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.SaveAgendaButton.Enabled = False
+        Me.SaveAgendaButton.Location = New System.Drawing.Point(237, 97)
+        Me.SaveAgendaButton.Name = "SaveAgendaButton"
+        Me.SaveAgendaButton.Size = New System.Drawing.Size(105, 26)
+        Me.SaveAgendaButton.TabIndex = 14
+        Me.SaveAgendaButton.Text = "Adicionar Aula"
+        Me.SaveAgendaButton.UseVisualStyleBackColor = True
         '
         'TitleLabel
         '
@@ -1034,16 +1034,16 @@ Partial Class Formum
         Me.FourteenthToolButton.Size = New System.Drawing.Size(23, 22)
         Me.FourteenthToolButton.Text = "Help"
         '
-        'FirstTextBox
+        'CurrentIdTextBox
         '
-        Me.FirstTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "id", True))
-        Me.FirstTextBox.Enabled = False
-        Me.FirstTextBox.Location = New System.Drawing.Point(245, 265)
-        Me.FirstTextBox.MaxLength = 3
-        Me.FirstTextBox.Name = "FirstTextBox"
-        Me.FirstTextBox.Size = New System.Drawing.Size(50, 20)
-        Me.FirstTextBox.TabIndex = 37
-        Me.FirstTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.CurrentIdTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "id", True))
+        Me.CurrentIdTextBox.Enabled = False
+        Me.CurrentIdTextBox.Location = New System.Drawing.Point(245, 265)
+        Me.CurrentIdTextBox.MaxLength = 3
+        Me.CurrentIdTextBox.Name = "CurrentIdTextBox"
+        Me.CurrentIdTextBox.Size = New System.Drawing.Size(50, 20)
+        Me.CurrentIdTextBox.TabIndex = 37
+        Me.CurrentIdTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'IdTextBox
         '
@@ -1063,25 +1063,25 @@ Partial Class Formum
         Me.DateTextBox.Size = New System.Drawing.Size(66, 18)
         Me.DateTextBox.TabIndex = 40
         '
-        'FourthTextBox
+        'HourTextBox
         '
-        Me.FourthTextBox.Enabled = False
-        Me.FourthTextBox.Location = New System.Drawing.Point(415, 267)
-        Me.FourthTextBox.Multiline = True
-        Me.FourthTextBox.Name = "FourthTextBox"
-        Me.FourthTextBox.Size = New System.Drawing.Size(30, 18)
-        Me.FourthTextBox.TabIndex = 41
+        Me.HourTextBox.Enabled = False
+        Me.HourTextBox.Location = New System.Drawing.Point(415, 267)
+        Me.HourTextBox.Multiline = True
+        Me.HourTextBox.Name = "HourTextBox"
+        Me.HourTextBox.Size = New System.Drawing.Size(30, 18)
+        Me.HourTextBox.TabIndex = 41
         '
-        'FirstMaskedTextBox
+        'HourMaskedTextBox
         '
-        Me.FirstMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.FirstMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "hora", True))
-        Me.FirstMaskedTextBox.Location = New System.Drawing.Point(370, 72)
-        Me.FirstMaskedTextBox.Mask = "00:00"
-        Me.FirstMaskedTextBox.Name = "FirstMaskedTextBox"
-        Me.FirstMaskedTextBox.Size = New System.Drawing.Size(38, 20)
-        Me.FirstMaskedTextBox.TabIndex = 12
-        Me.FirstMaskedTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.HourMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.HourMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "hora", True))
+        Me.HourMaskedTextBox.Location = New System.Drawing.Point(370, 72)
+        Me.HourMaskedTextBox.Mask = "00:00"
+        Me.HourMaskedTextBox.Name = "HourMaskedTextBox"
+        Me.HourMaskedTextBox.Size = New System.Drawing.Size(38, 20)
+        Me.HourMaskedTextBox.TabIndex = 12
+        Me.HourMaskedTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'MinuteMaskedTextBox
         '
@@ -1094,14 +1094,14 @@ Partial Class Formum
         Me.MinuteMaskedTextBox.TabIndex = 13
         Me.MinuteMaskedTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
-        'FifthTextBox
+        'MinuteTextBox
         '
-        Me.FifthTextBox.Enabled = False
-        Me.FifthTextBox.Location = New System.Drawing.Point(451, 267)
-        Me.FifthTextBox.Multiline = True
-        Me.FifthTextBox.Name = "FifthTextBox"
-        Me.FifthTextBox.Size = New System.Drawing.Size(30, 18)
-        Me.FifthTextBox.TabIndex = 44
+        Me.MinuteTextBox.Enabled = False
+        Me.MinuteTextBox.Location = New System.Drawing.Point(451, 267)
+        Me.MinuteTextBox.Multiline = True
+        Me.MinuteTextBox.Name = "MinuteTextBox"
+        Me.MinuteTextBox.Size = New System.Drawing.Size(30, 18)
+        Me.MinuteTextBox.TabIndex = 44
         '
         'AttachmentTextBox
         '
@@ -1118,47 +1118,47 @@ Partial Class Formum
         '
         Me.FileOpenDialog.FileName = "arquivo.xml"
         '
-        'MainPanel
+        'PasswordPanel
         '
-        Me.MainPanel.BackColor = System.Drawing.SystemColors.InactiveCaption
-        Me.MainPanel.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.MainPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.MainPanel.Controls.Add(Me.SecondButton)
-        Me.MainPanel.Controls.Add(Me.ThirdButton)
-        Me.MainPanel.Controls.Add(Me.StatusLabel)
-        Me.MainPanel.Controls.Add(Me.NoteTextBox)
-        Me.MainPanel.Location = New System.Drawing.Point(81, 23)
-        Me.MainPanel.Name = "MainPanel"
-        Me.MainPanel.Size = New System.Drawing.Size(150, 79)
-        Me.MainPanel.TabIndex = 75
-        Me.MainPanel.Visible = False
+        Me.PasswordPanel.BackColor = System.Drawing.SystemColors.InactiveCaption
+        Me.PasswordPanel.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.PasswordPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.PasswordPanel.Controls.Add(Me.PasswordCancelButton)
+        Me.PasswordPanel.Controls.Add(Me.LoginButton)
+        Me.PasswordPanel.Controls.Add(Me.StatusLabel)
+        Me.PasswordPanel.Controls.Add(Me.PasswordTextBox)
+        Me.PasswordPanel.Location = New System.Drawing.Point(81, 23)
+        Me.PasswordPanel.Name = "PasswordPanel"
+        Me.PasswordPanel.Size = New System.Drawing.Size(150, 79)
+        Me.PasswordPanel.TabIndex = 75
+        Me.PasswordPanel.Visible = False
         '
-        'SecondButton
+        'PasswordCancelButton
         '
-        Me.SecondButton.BackColor = System.Drawing.Color.SkyBlue
-        Me.SecondButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.SecondButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.SecondButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Cyan
-        Me.SecondButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.SecondButton.Location = New System.Drawing.Point(93, 47)
-        Me.SecondButton.Name = "SecondButton"
-        Me.SecondButton.Size = New System.Drawing.Size(50, 22)
-        Me.SecondButton.TabIndex = 12
-        Me.SecondButton.Text = "&Cancelar"
-        Me.SecondButton.UseVisualStyleBackColor = False
+        Me.PasswordCancelButton.BackColor = System.Drawing.Color.SkyBlue
+        Me.PasswordCancelButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PasswordCancelButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.PasswordCancelButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Cyan
+        Me.PasswordCancelButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.PasswordCancelButton.Location = New System.Drawing.Point(93, 47)
+        Me.PasswordCancelButton.Name = "PasswordCancelButton"
+        Me.PasswordCancelButton.Size = New System.Drawing.Size(50, 22)
+        Me.PasswordCancelButton.TabIndex = 12
+        Me.PasswordCancelButton.Text = "&Cancelar"
+        Me.PasswordCancelButton.UseVisualStyleBackColor = False
         '
-        'ThirdButton
+        'LoginButton
         '
-        Me.ThirdButton.BackColor = System.Drawing.Color.SkyBlue
-        Me.ThirdButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ThirdButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Cyan
-        Me.ThirdButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.ThirdButton.Location = New System.Drawing.Point(56, 47)
-        Me.ThirdButton.Name = "ThirdButton"
-        Me.ThirdButton.Size = New System.Drawing.Size(31, 22)
-        Me.ThirdButton.TabIndex = 11
-        Me.ThirdButton.Text = "&OK"
-        Me.ThirdButton.UseVisualStyleBackColor = False
+        Me.LoginButton.BackColor = System.Drawing.Color.SkyBlue
+        Me.LoginButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.LoginButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Cyan
+        Me.LoginButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.LoginButton.Location = New System.Drawing.Point(56, 47)
+        Me.LoginButton.Name = "LoginButton"
+        Me.LoginButton.Size = New System.Drawing.Size(31, 22)
+        Me.LoginButton.TabIndex = 11
+        Me.LoginButton.Text = "&OK"
+        Me.LoginButton.UseVisualStyleBackColor = False
         '
         'StatusLabel
         '
@@ -1170,15 +1170,15 @@ Partial Class Formum
         Me.StatusLabel.TabIndex = 10
         Me.StatusLabel.Text = "Senha de Segurança"
         '
-        'NoteTextBox
+        'PasswordTextBox
         '
-        Me.NoteTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.NoteTextBox.Location = New System.Drawing.Point(6, 21)
-        Me.NoteTextBox.MaxLength = 100
-        Me.NoteTextBox.Name = "NoteTextBox"
-        Me.NoteTextBox.Size = New System.Drawing.Size(137, 20)
-        Me.NoteTextBox.TabIndex = 0
-        Me.NoteTextBox.UseSystemPasswordChar = True
+        Me.PasswordTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.PasswordTextBox.Location = New System.Drawing.Point(6, 21)
+        Me.PasswordTextBox.MaxLength = 100
+        Me.PasswordTextBox.Name = "PasswordTextBox"
+        Me.PasswordTextBox.Size = New System.Drawing.Size(137, 20)
+        Me.PasswordTextBox.TabIndex = 0
+        Me.PasswordTextBox.UseSystemPasswordChar = True
         '
         'SearchTextBox
         '
@@ -1239,9 +1239,9 @@ Partial Class Formum
         '
         Me.CheckTimer.Interval = 6000
         '
-        'BackupTimer
+        'MessageTimer
         '
-        Me.BackupTimer.Interval = 1000
+        Me.MessageTimer.Interval = 1000
         '
         'AltTrayIcon
         '
@@ -1262,28 +1262,28 @@ Partial Class Formum
         Me.Controls.Add(Me.RowHeaderGrid)
         Me.Controls.Add(Me.AttachmentTextBox)
         Me.Controls.Add(Me.FirstButton)
-        Me.Controls.Add(Me.FifthTextBox)
-        Me.Controls.Add(Me.FourthTextBox)
+        Me.Controls.Add(Me.MinuteTextBox)
+        Me.Controls.Add(Me.HourTextBox)
         Me.Controls.Add(Me.DateTextBox)
-        Me.Controls.Add(Me.MainPanel)
+        Me.Controls.Add(Me.PasswordPanel)
         Me.Controls.Add(Me.IdTextBox)
         Me.Controls.Add(Me.RecordNavigator)
-        Me.Controls.Add(Me.FirstTextBox)
+        Me.Controls.Add(Me.CurrentIdTextBox)
         Me.Controls.Add(Me.ValueLabel)
         Me.Controls.Add(Me.InfoLabel)
-        Me.Controls.Add(Me.DateLabel)
-        Me.Controls.Add(Me.TimeLabel)
+        Me.Controls.Add(Me.HourLabel)
+        Me.Controls.Add(Me.MinuteLabel)
         Me.Controls.Add(Me.MinuteMaskedTextBox)
-        Me.Controls.Add(Me.StatusLabel2)
+        Me.Controls.Add(Me.DayLabel)
         Me.Controls.Add(Me.TitleLabel)
-        Me.Controls.Add(Me.FirstMaskedTextBox)
+        Me.Controls.Add(Me.HourMaskedTextBox)
         Me.Controls.Add(Me.CloseButton)
-        Me.Controls.Add(Me.ActionButton)
+        Me.Controls.Add(Me.SaveAgendaButton)
         Me.Controls.Add(Me.BrowseButton)
         Me.Controls.Add(Me.StartButton)
         Me.Controls.Add(Me.InputTextBox)
         Me.Controls.Add(Me.LoadProgressBar)
-        Me.Controls.Add(Me.RefreshButton)
+        Me.Controls.Add(Me.SaveChangesButton)
         Me.Controls.Add(Me.AutoStartCheckBox)
         Me.Controls.Add(Me.SettingsGroupBox)
         Me.Controls.Add(Me.StatusLabel3)
@@ -1318,8 +1318,8 @@ Partial Class Formum
         Me.RecordNavigator.ResumeLayout(False)
         Me.RecordNavigator.PerformLayout()
         CType(Me.MainBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.MainPanel.ResumeLayout(False)
-        Me.MainPanel.PerformLayout()
+        Me.PasswordPanel.ResumeLayout(False)
+        Me.PasswordPanel.PerformLayout()
         CType(Me.ScheduleBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
