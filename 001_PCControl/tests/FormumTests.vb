@@ -12,7 +12,7 @@ Public Class FormumTests
     Private ReadOnly _folder As String = Path.Combine(Path.GetTempPath(), "pccontrol-formum-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _form As Formum
 
-    ' Focus leaving the empty minutes box reads the hidden strings (HandleInputTextChanged); the
+    ' Focus leaving the empty minutes box reads the hidden strings (HandleInputLostFocus); the
     ' message loop hands that to this handler instead of an error dialog.
     Shared Sub New()
         AddHandler Application.ThreadException, Sub(sender, e) Assert.IsType(Of TypeInitializationException)(e.Exception)
@@ -367,7 +367,7 @@ Public Class FormumTests
     Public Sub TheHelpPageShipsWhereTheHelpItemOpensIt()
         ' CriarFile's folder: the program's own (here the runner's), where the build copies the page.
         SetField("_baseDirectory", Path.GetDirectoryName(New Uri(GetType(Formum).Assembly.CodeBase).LocalPath) & Path.DirectorySeparatorChar)
-        ' The path as OpenDataDirectory builds it; MONO_IOMAP=all reads its backslash.
+        ' The path as OpenHelpPage builds it; MONO_IOMAP=all reads its backslash.
         Assert.Contains("<title>Ajuda</title>", File.ReadAllText(GetField("_baseDirectory") + "Help\Index.html"))
     End Sub
 

@@ -56,7 +56,7 @@ Partial Public Class Formum
 
     End Sub
 
-    Private Sub ToggleWarningMode(ByVal sender As Object, ByVal e As System.EventArgs) Handles WelcomeMenuItem.Click
+    Private Sub ToggleWelcomeMessage(ByVal sender As Object, ByVal e As System.EventArgs) Handles WelcomeMenuItem.Click
 
         ' This only flips the check mark; the message depends solely on _currentState.
         If WelcomeMenuItem.Checked = True Then

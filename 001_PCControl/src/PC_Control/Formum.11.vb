@@ -394,12 +394,12 @@ Partial Public Class Formum
                     ' The only difference from the immediate branch further down is the first
                     ' argument: 4 here, 0 there. Close follows at once, without checking the
                     ' return value.
-                    ExitWindowsEx(4, 0)
+                    ExitWindowsEx(EWX_FORCE, 0)
                     Close()
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(25325) Then
                 If MsgBox(StringTable.GetString(38949), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
-                    ExitWindowsEx(4, 0)
+                    ExitWindowsEx(EWX_FORCE, 0)
                     Close()
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(10771) Then
@@ -805,12 +805,12 @@ Partial Public Class Formum
                 If MsgBox(StringTable.GetString(35869), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     ' Same call as the EnableCheckBox path, but with 0 as the first argument
                     ' instead of 4.
-                    ExitWindowsEx(0, 0)
+                    ExitWindowsEx(EWX_LOGOFF, 0)
                     Close()
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(25325) Then
                 If MsgBox(StringTable.GetString(35932), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
-                    ExitWindowsEx(0, 0)
+                    ExitWindowsEx(EWX_LOGOFF, 0)
                     Close()
                 End If
             ElseIf ModeComboBox.Text = StringTable.GetString(10771) Then
@@ -1028,7 +1028,7 @@ Partial Public Class Formum
                     Dim aviso() As String = New String() {StringTable.GetString(26028)}
                     ' PatchMsgBox is given a one-element array just before the MsgBox call below.
                     ' Keep the two calls together and in this order.
-                    Galdelor.PatchMsgBox(aviso)
+                    MsgBoxButtonLabels.PatchMsgBox(aviso)
                     ' The user's attachment text itself is the message body. EliminarPassados and
                     ' ExecutarAgenda run only after this box is closed.
                     MsgBox(AttachmentTextBox.Text, MsgBoxStyle.Information, StringTable.GetString(5308))
@@ -1041,7 +1041,7 @@ Partial Public Class Formum
                 If MsgBox(StringTable.GetString(37315), MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.SystemModal, StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                     MessageTimer.Enabled = True
                     Dim aviso() As String = New String() {StringTable.GetString(26028)}
-                    Galdelor.PatchMsgBox(aviso)
+                    MsgBoxButtonLabels.PatchMsgBox(aviso)
                     MsgBox(AttachmentTextBox.Text, MsgBoxStyle.Information, StringTable.GetString(5308))
                     ApplyButton.Enabled = True
                     CancelButton.Enabled = False

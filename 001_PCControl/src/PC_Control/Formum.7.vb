@@ -29,7 +29,7 @@ Partial Public Class Formum
     ''' Same rules as the key-up handler, applied again when focus leaves, so text changed without a
     ''' key release still updates the controls.
     ''' </summary>
-    Private Sub HandleInputTextChanged(sender As System.Object, e As System.EventArgs) Handles InputTextBox.LostFocus
+    Private Sub HandleInputLostFocus(sender As System.Object, e As System.EventArgs) Handles InputTextBox.LostFocus
         If InputTextBox.Text.Length > 0 Then
             AutoStartCheckBox.Enabled = False
             AutoStartCheckBox.Checked = False
@@ -52,7 +52,7 @@ Partial Public Class Formum
     ''' <summary>
     ''' Action button is enabled only while the date picker's check box is ticked.
     ''' </summary>
-    Private Sub HandleOptionCheckedChanged(sender As System.Object, e As System.EventArgs) Handles DatePicker.ValueChanged
+    Private Sub HandleDatePickerValueChanged(sender As System.Object, e As System.EventArgs) Handles DatePicker.ValueChanged
         If DatePicker.Checked = True Then
             SaveAgendaButton.Enabled = True
         ElseIf DatePicker.Checked = False Then
@@ -120,7 +120,7 @@ Partial Public Class Formum
     ''' <summary>
     ''' Unlike the close button, this path tests the input text rather than the progress bar.
     ''' </summary>
-    Private Sub HandleFormResize(sender As System.Object, e As System.EventArgs) Handles ExitMenuItem.Click
+    Private Sub ConfirmAndExit(sender As System.Object, e As System.EventArgs) Handles ExitMenuItem.Click
         If Me.Size = Me.MaximumSize Then
             Me.SwitchToEditMode(sender, e)
         End If
@@ -161,7 +161,7 @@ Partial Public Class Formum
         Me.Hide()
     End Sub
 
-    Private Sub ShowMainWindow(sender As System.Object, e As System.EventArgs) Handles AboutMenuItem.Click, TrayAboutMenuItem.Click
+    Private Sub ShowAboutBox(sender As System.Object, e As System.EventArgs) Handles AboutMenuItem.Click, TrayAboutMenuItem.Click
         ' Uses the My.Forms default instance, so repeated clicks show the same window.
         My.Forms.HelpWindow.Show()
     End Sub

@@ -7,7 +7,7 @@ Partial Public Class Formum
     ''' Deletes the agenda entry whose Id is shown, after a yes/no confirmation. The Administrador
     ''' and other branches run the same steps and differ only in their message texts.
     ''' </summary>
-    Private Sub SaveRegistration(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteEntryButton.Click, Button5.Click
+    Private Sub DeleteAgendaEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteEntryButton.Click, Button5.Click
         ' An empty Id means no entry is selected, so only a warning is shown and nothing is
         ' deleted.
         If IdTextBox.Text = "" Then
@@ -165,16 +165,16 @@ Partial Public Class Formum
         End If
     End Sub
 
-    Private Sub ShowPrimaryFormAndHide(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchiveButton.Click
+    Private Sub ShowArchive(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArchiveButton.Click
         Form3.Show()
         Me.Hide()
     End Sub
 
-    Private Sub ShowSecondaryForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PingNetMenuItem.Click
+    Private Sub ShowPingNet(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PingNetMenuItem.Click
         Form4.Show()
     End Sub
 
-    Private Sub LaunchDocument(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionButton.Click
+    Private Sub OpenDescriptionFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionButton.Click
         Dim myProcess As New Diagnostics.Process
         If _currentState = "Administrador" Then
             myProcess = System.Diagnostics.Process.Start("C:\USUARIOS\DESCRIÇÃO\" & My.User.Name & "\grupo.txt")
@@ -330,7 +330,7 @@ Partial Public Class Formum
     End Sub
 
 
-    Private Sub OpenDataFolder(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+    Private Sub OpenHelpFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         Try
             Dim myProcess As New Diagnostics.Process
             ' _baseDirectory must end with a path separator, for example C:\App\ +
@@ -341,7 +341,7 @@ Partial Public Class Formum
         End Try
     End Sub
 
-    Private Sub OpenDataDirectory(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem2.Click
+    Private Sub OpenHelpPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem2.Click
         Try
             Dim myProcess As New Diagnostics.Process
             myProcess = System.Diagnostics.Process.Start(_baseDirectory + "Help\Index.html")
@@ -350,7 +350,7 @@ Partial Public Class Formum
         End Try
     End Sub
 
-    Private Sub ShowAgendaView(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestartAgendaMenuItem.Click
+    Private Sub RestartAgenda(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestartAgendaMenuItem.Click
         ' Past entries are removed before ExecutarAgenda runs the remaining ones.
         If RowHeaderGrid.RowCount > 1 Then
             EliminarPassados()
@@ -366,7 +366,7 @@ Partial Public Class Formum
         End If
     End Sub
 
-    Private Sub ShowDialogForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+    Private Sub ShowPasswordChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ' ShowDialog blocks until Form2 closes. The result is not used.
         Dim RESPONDER As DialogResult = Form2.ShowDialog
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class Formum
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Deletes the agenda entry whose DataSeguInt follows; SaveRegistration appends the number.
+    ''' Deletes the agenda entry whose DataSeguInt follows; DeleteAgendaEntry appends the number.
     ''' </summary>
     Private Sql11 As String = "delete from CONAGENDA where DataSeguInt = "
 

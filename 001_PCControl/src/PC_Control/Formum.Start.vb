@@ -150,7 +150,7 @@ Partial Public Class Formum
     ''' </summary>
     Public Function RemoveXButton(ByVal iHWND As Integer) As Integer
         Dim hMenu As Integer = GetSystemMenu(iHWND, 0)
-        Return RemoveMenu(hMenu, CInt(ScClose), CInt(MfByCommand))
+        Return RemoveMenu(hMenu, ScClose, MfByCommand)
     End Function
 
     Public Sub AbrirBD()

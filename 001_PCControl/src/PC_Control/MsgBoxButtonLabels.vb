@@ -6,7 +6,7 @@ Namespace PC_Control
 ''' on the UI thread that runs once the dialog is being shown.
 ''' </summary>
 ''' <remarks>A Timer was not used because it steals a windows message.</remarks>
-Public Class Galdelor
+Public Class MsgBoxButtonLabels
 
     Private Delegate Sub ThreadCallback(ByVal tid As Integer)
     Private Delegate Function WindowEnumProc(ByVal hWnd As IntPtr, ByVal lp As IntPtr) As Boolean
