@@ -54,7 +54,7 @@ Partial Public Class Formum
             CriarFile()
         Catch ex As Exception
             ' A failure here is only reported; loading continues.
-            Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(18714) & ex.Message)
+            MsgBox(Resources.StringTable.GetString(18714) & ex.Message)
         End Try
 
         Try
@@ -69,7 +69,7 @@ Partial Public Class Formum
             LeUtiliza()
             DiaFile()
             VerificaRegisto_Ocupado()
-            Dim m As Integer = RemoveXButton(CInt(Me.Handle))
+            RemoveXButton(CInt(Me.Handle))
             AbrirBD()
             ActualizaDatadel(sttemp)
             ' Both prefixes lead to the same two validity calls.
@@ -82,9 +82,9 @@ Partial Public Class Formum
             End If
             ' Each adapter is pointed at the shared connection before its Fill.
             AgendaTableAdapter.Connection = _dbConnection
-            Dim agendaRows As Integer = AgendaTableAdapter.Fill(AgendaDataSet.agenda)
+            AgendaTableAdapter.Fill(AgendaDataSet.agenda)
             TempoAdapter.Connection = _dbConnection
-            Dim vdd As Integer = TempoAdapter.Fill(AgendaDataSet.tempo)
+            TempoAdapter.Fill(AgendaDataSet.tempo)
             With Me
                 .Size = .MinimumSize
             End With
@@ -118,7 +118,7 @@ Partial Public Class Formum
             EliminarPassados()
             ' IdTextBox is cleared after the new row is added, so the test after ExecutarAgenda
             ' sees only a value set from here on.
-            Dim newRow = SecondBindingSource.AddNew()
+            SecondBindingSource.AddNew()
             IdTextBox.Text = ""
             ExecutarAgenda()
             ' Application.Restart reruns this whole load sequence, including the administrator
@@ -128,7 +128,7 @@ Partial Public Class Formum
             End If
         Catch ex As Exception
             ' Any failure in the load sequence shows a message and then ends the application.
-            Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(18780) & ex.Message)
+            MsgBox(Resources.StringTable.GetString(18780) & ex.Message)
             Application.Exit()
         End Try
     End Sub

@@ -164,7 +164,7 @@ Partial Public Class Formum
                     _command = New OleDb.OleDbCommand(Sql, _dbConnection)
                     _command.CommandType = CommandType.Text
                     _command.Parameters.AddWithValue("DataSeguInt", bobo)
-                    Dim intElem = _command.ExecuteNonQuery()
+                    _command.ExecuteNonQuery()
 
                     FecharBD()
                     ' The deleted row is gone, so the next pass reads the new first row.
@@ -191,7 +191,7 @@ Partial Public Class Formum
                         _command = New OleDb.OleDbCommand(Sql, _dbConnection)
                         _command.CommandType = CommandType.Text
                         _command.Parameters.AddWithValue("DataSeguInt", bobo)
-                        Dim intElem = _command.ExecuteNonQuery()
+                        _command.ExecuteNonQuery()
 
                         FecharBD()
                         Continue Do
@@ -216,7 +216,7 @@ Partial Public Class Formum
                         _command = New OleDb.OleDbCommand(Sql, _dbConnection)
                         _command.CommandType = CommandType.Text
                         _command.Parameters.AddWithValue("DataSeguInt", bobo)
-                        Dim intElem = _command.ExecuteNonQuery()
+                        _command.ExecuteNonQuery()
 
                         FecharBD()
                         Continue Do

@@ -72,8 +72,7 @@ Partial Public Class Formum
     ''' program.
     ''' </summary>
     Private Sub OpenExternalProcess(sender As System.Object, e As System.EventArgs) Handles HelpContentsMenuItem.Click
-        Dim mioj As New Process
-        Dim proceso As Process = Process.Start(StringTable.GetString(26121))
+        Process.Start(StringTable.GetString(26121))
     End Sub
 
     ''' <summary>

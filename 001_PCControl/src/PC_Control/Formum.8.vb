@@ -50,9 +50,9 @@ Partial Public Class Formum
                 ' equals string 7131. The check itself is the same either way.
                 b = (_currentState = Resources.StringTable.GetString(7131))
                 If b Then
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(26714), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(26714), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(26823), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(26823), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
                 Exit Sub
             End If
@@ -68,14 +68,14 @@ Partial Public Class Formum
 
             b = (ModeComboBox.Text = Resources.StringTable.GetString(25540) And AttachmentTextBox.Text = "")
             If b Then
-                Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27037), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                MsgBox(Resources.StringTable.GetString(27037), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 AttachmentTextBox.Focus()
                 Exit Sub
             End If
 
             b = (ModeComboBox.Text = Resources.StringTable.GetString(10904) And AttachmentTextBox.Text = "")
             If b Then
-                Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27122), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                MsgBox(Resources.StringTable.GetString(27122), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 AttachmentTextBox.Focus()
                 Exit Sub
             End If
@@ -91,9 +91,9 @@ Partial Public Class Formum
             If b = True Then
                 c = _currentState = Resources.StringTable.GetString(7131)
                 If c Then
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27324), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(27324), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27419), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(27419), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
                 AttachmentTextBox.Focus()
                 Exit Sub
@@ -108,7 +108,7 @@ Partial Public Class Formum
 
             b = (ModeComboBox.Text = Resources.StringTable.GetString(25586) And AttachmentTextBox.Text = "")
             If b Then
-                Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27633), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                MsgBox(Resources.StringTable.GetString(27633), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 AttachmentTextBox.Focus()
                 Exit Sub
             End If
@@ -121,7 +121,7 @@ Partial Public Class Formum
                 If c Then
                     MsgBox(Resources.StringTable.GetString(27745), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27822), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(27822), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
 
                 Exit Sub
@@ -133,9 +133,9 @@ Partial Public Class Formum
             If b Then
                 c = _currentState = Resources.StringTable.GetString(7131)
                 If c Then
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27893), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(27893), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(27974), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(27974), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
                 Exit Sub
             End If
@@ -146,9 +146,9 @@ Partial Public Class Formum
             If b Then
                 c = _currentState = Resources.StringTable.GetString(7131)
                 If c Then
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(28069), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(28069), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(28170), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(28170), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
                 Exit Sub
             End If
@@ -160,7 +160,7 @@ Partial Public Class Formum
                 If c Then
                     MsgBox(Resources.StringTable.GetString(28267), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(28390), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(28390), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
 
                 Exit Sub
@@ -174,7 +174,7 @@ Partial Public Class Formum
                 If c Then
                     MsgBox(Resources.StringTable.GetString(28501), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 Else
-                    Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(28653), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                    MsgBox(Resources.StringTable.GetString(28653), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                 End If
                 MinuteMaskedTextBox.Focus()
                 Exit Sub
@@ -188,9 +188,9 @@ Partial Public Class Formum
                 If a Then
                     c = _currentState = Resources.StringTable.GetString(7131)
                     If c Then
-                        Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(28839), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                        MsgBox(Resources.StringTable.GetString(28839), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                     Else
-                        Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(29031), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
+                        MsgBox(Resources.StringTable.GetString(29031), MsgBoxStyle.Exclamation, Resources.StringTable.GetString(5308))
                     End If
                     MinuteMaskedTextBox.Focus()
                     Exit Sub
@@ -203,7 +203,7 @@ Partial Public Class Formum
 
                         ActualizaAgenda(stidreg, sttarefa, stdata, sthora, stminuto, stanexo)
                         If _currentState = Resources.StringTable.GetString(7131) Then
-                            Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(29221), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
+                            MsgBox(Resources.StringTable.GetString(29221), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                         Else
                             MsgBox(Resources.StringTable.GetString(29256), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                         End If
@@ -267,7 +267,7 @@ Partial Public Class Formum
                         RegistaAgenda(sttarefa, stdata, sthora, stminuto, stanexo)
                         If _currentState = Resources.StringTable.GetString(7131) Then
 
-                            Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(29823), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
+                            MsgBox(Resources.StringTable.GetString(29823), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                         Else
                             MsgBox(Resources.StringTable.GetString(29854), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                         End If
@@ -336,7 +336,7 @@ Partial Public Class Formum
 
                     ActualizaAgenda(stidreg, sttarefa, stdata, sthora, stminuto, stanexo)
                     If _currentState = Resources.StringTable.GetString(7131) Then
-                        Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(29221), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
+                        MsgBox(Resources.StringTable.GetString(29221), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                     Else
                         MsgBox(Resources.StringTable.GetString(29256), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                     End If
@@ -389,7 +389,7 @@ Partial Public Class Formum
 
                     RegistaAgenda(sttarefa, stdata, sthora, stminuto, stanexo)
                     If _currentState = Resources.StringTable.GetString(7131) Then
-                        Dim result As MsgBoxResult = MsgBox(Resources.StringTable.GetString(29823), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
+                        MsgBox(Resources.StringTable.GetString(29823), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                     Else
                         MsgBox(Resources.StringTable.GetString(29854), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                     End If
@@ -447,7 +447,7 @@ Partial Public Class Formum
         Catch eBd As OleDb.OleDbException
             ' A database error shows its message, drops whichever item is current in
             ' SecondBindingSource and leaves the connection closed.
-            Dim result As DialogResult = MessageBox.Show(eBd.Message, Resources.StringTable.GetString(30397), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(eBd.Message, Resources.StringTable.GetString(30397), MessageBoxButtons.OK, MessageBoxIcon.Error)
             SecondBindingSource.RemoveCurrent()
             If _dbConnection.State = ConnectionState.Open Then
                 _dbConnection.Close()

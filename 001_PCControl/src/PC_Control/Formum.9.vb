@@ -12,9 +12,9 @@ Partial Public Class Formum
         ' deleted.
         If IdTextBox.Text = "" Then
             If _currentState = "Administrador" Then
-                Dim SEM_TEXTO = MsgBox(atr_ver_ag_sem_text, vbExclamation, tit_ver_ag)
+                MsgBox(atr_ver_ag_sem_text, vbExclamation, tit_ver_ag)
             Else
-                Dim SEM_TEXTO1 = MsgBox(supp_ver_ag_sem_text, vbExclamation, tit_ver_ag)
+                MsgBox(supp_ver_ag_sem_text, vbExclamation, tit_ver_ag)
             End If
 
         Else
@@ -36,7 +36,7 @@ Partial Public Class Formum
                         Dim qtreg As Integer = _command.ExecuteNonQuery
 
                         'Carregar o DataGridView da agenda
-                        Dim qtagenda = ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
+                        ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
 
                         'Cria uma linha vazia no final
                         SecondBindingSource.AddNew()
@@ -50,14 +50,14 @@ Partial Public Class Formum
                             RestartAgendaMenuItem.Enabled = False
                         End If
 
-                        Dim eliminado = MsgBox(atr_ver_ag_eli, vbInformation, tit_ver_ag)
+                        MsgBox(atr_ver_ag_eli, vbInformation, tit_ver_ag)
                     Catch ex As Exception
                         ' The error may come before AbrirBD opened the connection, so it is closed
                         ' only when open.
                         If _dbConnection.State = ConnectionState.Open Then
                             FecharBD()
                         End If
-                        Dim errou = MsgBox(ex.Message)
+                        MsgBox(ex.Message)
                     End Try
                 End If
             Else
@@ -73,10 +73,10 @@ Partial Public Class Formum
                         Dim qtreg As Integer = _command.ExecuteNonQuery
 
                         'Carregar o DataGridView da agenda
-                        Dim qtagenda = ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
+                        ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
 
                         'Cria uma linha vazia no final
-                        Dim copiou = SecondBindingSource.AddNew()
+                        SecondBindingSource.AddNew()
                         IdTextBox.Text = ""
                         FecharBD()
 
@@ -85,12 +85,12 @@ Partial Public Class Formum
                             RestartAgendaMenuItem.Enabled = False
                         End If
 
-                        Dim eliminado1 = MsgBox(supp_ver_ag_eli, vbInformation, tit_ver_ag)
+                        MsgBox(supp_ver_ag_eli, vbInformation, tit_ver_ag)
                     Catch ex As Exception
                         If _dbConnection.State = ConnectionState.Open Then
                             FecharBD()
                         End If
-                        Dim errou = MsgBox(ex.Message)
+                        MsgBox(ex.Message)
                     End Try
                 End If
             End If
@@ -122,7 +122,7 @@ Partial Public Class Formum
         AutoStartCheckBox.Enabled = False
 
         If CurrentIdTextBox.Text = "" Then
-            Dim colocou1 = SecondBindingSource.AddNew()
+            SecondBindingSource.AddNew()
         End If
 
         ' Running the agenda stays enabled only while at least one entry exists besides the blank
@@ -175,11 +175,10 @@ Partial Public Class Formum
     End Sub
 
     Private Sub OpenDescriptionFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DescriptionButton.Click
-        Dim myProcess As New Diagnostics.Process
         If _currentState = "Administrador" Then
-            myProcess = System.Diagnostics.Process.Start("C:\USUARIOS\DESCRIÇÃO\" & My.User.Name & "\grupo.txt")
+            System.Diagnostics.Process.Start("C:\USUARIOS\DESCRIÇÃO\" & My.User.Name & "\grupo.txt")
         Else
-            myProcess = System.Diagnostics.Process.Start("C:\USUARIOS\DESCRIÇÃO\" & My.User.Name & "\user.txt")
+            System.Diagnostics.Process.Start("C:\USUARIOS\DESCRIÇÃO\" & My.User.Name & "\user.txt")
         End If
 
     End Sub
@@ -229,9 +228,9 @@ Partial Public Class Formum
             WC.DownloadFile(Local, SD.FileName)
         Catch ex As Exception
             If _currentState = "Administrador" Then
-                Dim liga1 = MsgBox(liga_off_ad, vbInformation, tit_ver_ag)
+                MsgBox(liga_off_ad, vbInformation, tit_ver_ag)
             Else
-                Dim liga2 = MsgBox(liga_off, vbInformation, tit_ver_ag)
+                MsgBox(liga_off, vbInformation, tit_ver_ag)
             End If
             Exit Sub
         End Try
@@ -268,7 +267,7 @@ Partial Public Class Formum
                             My.Computer.FileSystem.DeleteFile(SD.FileName)
 
                         Catch ex As Exception
-                            Dim erro = MessageBox.Show(ex.Message, "Erro na transferência da nova versão.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(ex.Message, "Erro na transferência da nova versão.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             'Elimino o ficheiro de verificação a versão
                             My.Computer.FileSystem.DeleteFile(SD.FileName)
                         End Try
@@ -290,7 +289,7 @@ Partial Public Class Formum
                             'Elimino o ficheiro de verificação a versão
                             My.Computer.FileSystem.DeleteFile(SD.FileName)
                         Catch ex As Exception
-                            Dim erro = MessageBox.Show(ex.Message, "Erro na transferência da nova versão.", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show(ex.Message, "Erro na transferência da nova versão.", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             'Elimino o ficheiro de verificação a versão
                             My.Computer.FileSystem.DeleteFile(SD.FileName)
                         End Try
@@ -304,9 +303,9 @@ Partial Public Class Formum
                 ' Any failure here, including the delete, is ignored.
                 Try
                     If _currentState = "Administrador" Then
-                        Dim liga3 = MsgBox(liga_off_ad, vbInformation, tit_ver_ag)
+                        MsgBox(liga_off_ad, vbInformation, tit_ver_ag)
                     Else
-                        Dim liga4 = MsgBox(liga_off, vbInformation, tit_ver_ag)
+                        MsgBox(liga_off, vbInformation, tit_ver_ag)
                     End If
 
                     'Elimino o ficheiro de verificação a versão
@@ -317,9 +316,9 @@ Partial Public Class Formum
             End If
         Else
             If _currentState = "Administrador" Then
-                Dim liga5 = MsgBox(liga_off_ad, vbInformation, tit_ver_ag)
+                MsgBox(liga_off_ad, vbInformation, tit_ver_ag)
             Else
-                Dim liga6 = MsgBox(liga_off, vbInformation, tit_ver_ag)
+                MsgBox(liga_off, vbInformation, tit_ver_ag)
             End If
             'Elimino o ficheiro de verificação a versão
             My.Computer.FileSystem.DeleteFile(SD.FileName)
@@ -332,10 +331,9 @@ Partial Public Class Formum
 
     Private Sub OpenHelpFile(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         Try
-            Dim myProcess As New Diagnostics.Process
             ' _baseDirectory must end with a path separator, for example C:\App\ +
             ' Help\Index.html.
-            myProcess = System.Diagnostics.Process.Start(_baseDirectory + "Help\Index.html")
+            System.Diagnostics.Process.Start(_baseDirectory + "Help\Index.html")
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -343,10 +341,9 @@ Partial Public Class Formum
 
     Private Sub OpenHelpPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem2.Click
         Try
-            Dim myProcess As New Diagnostics.Process
-            myProcess = System.Diagnostics.Process.Start(_baseDirectory + "Help\Index.html")
+            System.Diagnostics.Process.Start(_baseDirectory + "Help\Index.html")
         Catch ex As Exception
-            Dim erro = MsgBox(ex.Message)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -368,7 +365,7 @@ Partial Public Class Formum
 
     Private Sub ShowPasswordChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ' ShowDialog blocks until Form2 closes. The result is not used.
-        Dim RESPONDER As DialogResult = Form2.ShowDialog
+        Form2.ShowDialog()
     End Sub
 
     Private Sub RestoreMainWindow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click

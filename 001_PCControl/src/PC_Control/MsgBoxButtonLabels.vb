@@ -36,7 +36,7 @@ Public Class MsgBoxButtonLabels
     ' Enumerate the windows of the MsgBox thread
     Private Shared Function CheckWindow(ByVal hWnd As IntPtr, ByVal lp As IntPtr) As Boolean
         Dim buf As New StringBuilder(256)
-        Dim length As Integer = GetClassName(hWnd, buf, buf.Capacity)
+        GetClassName(hWnd, buf, buf.Capacity)
         ' "#32770" is the standard dialog window class; any other window is skipped and
         ' enumeration continues.
         If buf.ToString <> "#32770" Then Return True
@@ -50,7 +50,7 @@ Public Class MsgBoxButtonLabels
     ' Enumerate child windows of the message box
     Private Shared Function ChildProc(ByVal hWnd As IntPtr, ByVal lp As IntPtr) As Boolean
         Dim buf As New StringBuilder(256)
-        Dim length As Integer = GetClassName(hWnd, buf, buf.Capacity)
+        GetClassName(hWnd, buf, buf.Capacity)
         ' Buttons are of the "Button" class
         If buf.ToString = "Button" And mCount <= UBound(mLabels) Then
             SetWindowText(hWnd, mLabels(mCount))
