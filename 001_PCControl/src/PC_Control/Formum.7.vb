@@ -50,7 +50,7 @@ Partial Public Class Formum
     End Sub
 
     ''' <summary>
-    ''' Action button is enabled only while the date picker's check box is ticked.
+    ''' The save button is enabled only while the date picker's check box is ticked.
     ''' </summary>
     Private Sub HandleDatePickerValueChanged(sender As System.Object, e As System.EventArgs) Handles DatePicker.ValueChanged
         If DatePicker.Checked = True Then

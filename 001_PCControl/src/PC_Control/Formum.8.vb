@@ -3,7 +3,7 @@ Partial Public Class Formum
     Inherits Form
 
     ''' <summary>
-    ''' Both the save button and the tool button run this handler. The checks run in order, and the
+    ''' Both the add and the save-changes buttons run this handler. The checks run in order, and the
     ''' first one that fails shows a message and exits, so nothing is stored until all of them pass.
     ''' </summary>
     Private Sub SaveAgendaEntry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveAgendaButton.Click, SaveChangesButton.Click
