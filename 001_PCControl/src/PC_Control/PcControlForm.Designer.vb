@@ -29,7 +29,7 @@ Partial Class PcControlForm
         Me.CountdownTimer = New System.Windows.Forms.Timer(Me._components)
         Me.OptionsGroupBox = New System.Windows.Forms.GroupBox
         Me.UseCheckBox = New System.Windows.Forms.CheckBox
-        Me.AgendaBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.ConfigBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.ConfigDataSet = New PC_Control.pccontrolDataSet
         Me.InputTextBox = New System.Windows.Forms.TextBox
         Me.DaysComboBox = New System.Windows.Forms.ComboBox
@@ -44,14 +44,14 @@ Partial Class PcControlForm
         Me.DeviceGroupBox = New System.Windows.Forms.GroupBox
         Me.CameraDestinationLabel = New System.Windows.Forms.Label
         Me.CameraCycleLabel = New System.Windows.Forms.Label
-        Me.ConfirmButton = New System.Windows.Forms.Button
+        Me.SourceFolderButton = New System.Windows.Forms.Button
         Me.PeriodTextBox = New System.Windows.Forms.TextBox
         Me.ImagesCheckBox = New System.Windows.Forms.CheckBox
         Me.AgendaTextBox = New System.Windows.Forms.TextBox
         Me.NetworkGroupBox = New System.Windows.Forms.GroupBox
         Me.ScreenDestinationLabel = New System.Windows.Forms.Label
         Me.ScreenCycleLabel = New System.Windows.Forms.Label
-        Me.CancelButton = New System.Windows.Forms.Button
+        Me.DestinationFolderButton = New System.Windows.Forms.Button
         Me.AgendaCheckBox = New System.Windows.Forms.CheckBox
         Me.PathTextBox = New System.Windows.Forms.TextBox
         Me.HostTextBox = New System.Windows.Forms.TextBox
@@ -84,7 +84,7 @@ Partial Class PcControlForm
         Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.LogsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -122,7 +122,7 @@ Partial Class PcControlForm
         Label22 = New System.Windows.Forms.Label
         Label18 = New System.Windows.Forms.Label
         Me.OptionsGroupBox.SuspendLayout()
-        CType(Me.AgendaBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ConfigBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ConfigDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.DeviceGroupBox.SuspendLayout()
         Me.NetworkGroupBox.SuspendLayout()
@@ -284,7 +284,7 @@ Partial Class PcControlForm
         '
         Me.UseCheckBox.AutoSize = True
         Me.UseCheckBox.BackgroundImage = Global.Resources.Resources2.bribelor
-        Me.UseCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, "ebootint", True))
+        Me.UseCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, "ebootint", True))
         Me.UseCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.UseCheckBox.Location = New System.Drawing.Point(6, 19)
         Me.UseCheckBox.Name = "chkebootint"
@@ -293,10 +293,10 @@ Partial Class PcControlForm
         Me.UseCheckBox.Text = "Boot Interrup."
         Me.UseCheckBox.UseVisualStyleBackColor = True
         '
-        'AgendaBindingSource
+        'ConfigBindingSource
         '
-        Me.AgendaBindingSource.DataMember = "configura"
-        Me.AgendaBindingSource.DataSource = Me.ConfigDataSet
+        Me.ConfigBindingSource.DataMember = "configura"
+        Me.ConfigBindingSource.DataSource = Me.ConfigDataSet
         '
         'ConfigDataSet
         '
@@ -306,7 +306,7 @@ Partial Class PcControlForm
         'InputTextBox
         '
         Me.InputTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.InputTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, "nome", True))
+        Me.InputTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "nome", True))
         Me.InputTextBox.Location = New System.Drawing.Point(108, 17)
         Me.InputTextBox.Name = "txtnome"
         Me.InputTextBox.Size = New System.Drawing.Size(143, 20)
@@ -316,7 +316,7 @@ Partial Class PcControlForm
         'DaysComboBox
         '
         Me.DaysComboBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.DaysComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, "tipo_ebl", True))
+        Me.DaysComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "tipo_ebl", True))
         Me.DaysComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.DaysComboBox.FormattingEnabled = True
         Me.DaysComboBox.Items.AddRange(New Object() {"A30", "A60", "A90"})
@@ -340,7 +340,7 @@ Partial Class PcControlForm
         '
         Me.ImagesOptionCheckBox.AutoSize = True
         Me.ImagesOptionCheckBox.BackgroundImage = CType(resources.GetObject("chkebtlcm.BackgroundImage"), System.Drawing.Image)
-        Me.ImagesOptionCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, Global.Resources.StringTable.GetString(46880), True))
+        Me.ImagesOptionCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, Global.Resources.StringTable.GetString(46880), True))
         Me.ImagesOptionCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.ImagesOptionCheckBox.Location = New System.Drawing.Point(6, 110)
         Me.ImagesOptionCheckBox.Name = "chkebtlcm"
@@ -376,7 +376,7 @@ Partial Class PcControlForm
         'AutoStartCheckBox
         '
         Me.AutoStartCheckBox.BackgroundImage = CType(resources.GetObject("chkebvglt.BackgroundImage"), System.Drawing.Image)
-        Me.AutoStartCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, Global.Resources.StringTable.GetString(47274), True))
+        Me.AutoStartCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, Global.Resources.StringTable.GetString(47274), True))
         Me.AutoStartCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.AutoStartCheckBox.Location = New System.Drawing.Point(126, 61)
         Me.AutoStartCheckBox.Name = "chkebvglt"
@@ -387,7 +387,7 @@ Partial Class PcControlForm
         'MuteCheckBox
         '
         Me.MuteCheckBox.BackgroundImage = CType(resources.GetObject("chkebhg.BackgroundImage"), System.Drawing.Image)
-        Me.MuteCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, Global.Resources.StringTable.GetString(47432), True))
+        Me.MuteCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, Global.Resources.StringTable.GetString(47432), True))
         Me.MuteCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.MuteCheckBox.Location = New System.Drawing.Point(126, 39)
         Me.MuteCheckBox.Name = "chkebhg"
@@ -398,7 +398,7 @@ Partial Class PcControlForm
         'LoggingCheckBox
         '
         Me.LoggingCheckBox.BackgroundImage = CType(resources.GetObject("chkebjmn.BackgroundImage"), System.Drawing.Image)
-        Me.LoggingCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, Global.Resources.StringTable.GetString(47568), True))
+        Me.LoggingCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, Global.Resources.StringTable.GetString(47568), True))
         Me.LoggingCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.LoggingCheckBox.Location = New System.Drawing.Point(6, 61)
         Me.LoggingCheckBox.Name = "chkebjmn"
@@ -409,7 +409,7 @@ Partial Class PcControlForm
         'AutoStartCheckBox2
         '
         Me.AutoStartCheckBox2.BackgroundImage = CType(resources.GetObject("chkeboc.BackgroundImage"), System.Drawing.Image)
-        Me.AutoStartCheckBox2.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, Global.Resources.StringTable.GetString(47678), True))
+        Me.AutoStartCheckBox2.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, Global.Resources.StringTable.GetString(47678), True))
         Me.AutoStartCheckBox2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.AutoStartCheckBox2.Location = New System.Drawing.Point(6, 39)
         Me.AutoStartCheckBox2.Name = "chkeboc"
@@ -422,7 +422,7 @@ Partial Class PcControlForm
         Me.DeviceGroupBox.BackgroundImage = Global.Resources.Resources2.bribelor
         Me.DeviceGroupBox.Controls.Add(Me.CameraDestinationLabel)
         Me.DeviceGroupBox.Controls.Add(Me.CameraCycleLabel)
-        Me.DeviceGroupBox.Controls.Add(Me.ConfirmButton)
+        Me.DeviceGroupBox.Controls.Add(Me.SourceFolderButton)
         Me.DeviceGroupBox.Controls.Add(Me.PeriodTextBox)
         Me.DeviceGroupBox.Controls.Add(Me.ImagesCheckBox)
         Me.DeviceGroupBox.Controls.Add(Me.AgendaTextBox)
@@ -457,22 +457,22 @@ Partial Class PcControlForm
         Me.CameraCycleLabel.TabIndex = 49
         Me.CameraCycleLabel.Text = "Tempo Arquivo"
         '
-        'ConfirmButton
+        'SourceFolderButton
         '
-        Me.ConfirmButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ConfirmButton.Enabled = False
-        Me.ConfirmButton.Image = Global.Resources.Resources2.bot_abrir
-        Me.ConfirmButton.Location = New System.Drawing.Point(221, 88)
-        Me.ConfirmButton.Name = "btnnovo_revelador"
-        Me.ConfirmButton.Size = New System.Drawing.Size(23, 20)
-        Me.ConfirmButton.TabIndex = 47
-        Me.HintToolTip.SetToolTip(Me.ConfirmButton, Global.Resources.StringTable.GetString(47949))
-        Me.ConfirmButton.UseVisualStyleBackColor = True
+        Me.SourceFolderButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.SourceFolderButton.Enabled = False
+        Me.SourceFolderButton.Image = Global.Resources.Resources2.bot_abrir
+        Me.SourceFolderButton.Location = New System.Drawing.Point(221, 88)
+        Me.SourceFolderButton.Name = "btnnovo_revelador"
+        Me.SourceFolderButton.Size = New System.Drawing.Size(23, 20)
+        Me.SourceFolderButton.TabIndex = 47
+        Me.HintToolTip.SetToolTip(Me.SourceFolderButton, Global.Resources.StringTable.GetString(47949))
+        Me.SourceFolderButton.UseVisualStyleBackColor = True
         '
         'PeriodTextBox
         '
         Me.PeriodTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.PeriodTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, "end_rv", True))
+        Me.PeriodTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_rv", True))
         Me.PeriodTextBox.Enabled = False
         Me.PeriodTextBox.Location = New System.Drawing.Point(9, 88)
         Me.PeriodTextBox.Name = "txtend_rv"
@@ -482,7 +482,7 @@ Partial Class PcControlForm
         'ImagesCheckBox
         '
         Me.ImagesCheckBox.BackgroundImage = CType(resources.GetObject("txtrevelador.BackgroundImage"), System.Drawing.Image)
-        Me.ImagesCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, "erevelador", True))
+        Me.ImagesCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, "erevelador", True))
         Me.ImagesCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.ImagesCheckBox.Location = New System.Drawing.Point(9, 45)
         Me.ImagesCheckBox.Name = "txtrevelador"
@@ -493,7 +493,7 @@ Partial Class PcControlForm
         'AgendaTextBox
         '
         Me.AgendaTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.AgendaTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, "tempoarquivo", True))
+        Me.AgendaTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "tempoarquivo", True))
         Me.AgendaTextBox.Location = New System.Drawing.Point(101, 19)
         Me.AgendaTextBox.Name = "txtemail_plan"
         Me.AgendaTextBox.Size = New System.Drawing.Size(60, 20)
@@ -505,7 +505,7 @@ Partial Class PcControlForm
         Me.NetworkGroupBox.BackgroundImage = Global.Resources.Resources2.bribelor
         Me.NetworkGroupBox.Controls.Add(Me.ScreenDestinationLabel)
         Me.NetworkGroupBox.Controls.Add(Me.ScreenCycleLabel)
-        Me.NetworkGroupBox.Controls.Add(Me.CancelButton)
+        Me.NetworkGroupBox.Controls.Add(Me.DestinationFolderButton)
         Me.NetworkGroupBox.Controls.Add(Me.AgendaCheckBox)
         Me.NetworkGroupBox.Controls.Add(Me.PathTextBox)
         Me.NetworkGroupBox.Controls.Add(Me.HostTextBox)
@@ -540,22 +540,22 @@ Partial Class PcControlForm
         Me.ScreenCycleLabel.TabIndex = 48
         Me.ScreenCycleLabel.Text = "Tempo Arquivo"
         '
-        'CancelButton
+        'DestinationFolderButton
         '
-        Me.CancelButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.CancelButton.Enabled = False
-        Me.CancelButton.Image = Global.Resources.Resources2.bot_abrir
-        Me.CancelButton.Location = New System.Drawing.Point(221, 87)
-        Me.CancelButton.Name = "btnnova_planilha"
-        Me.CancelButton.Size = New System.Drawing.Size(23, 20)
-        Me.CancelButton.TabIndex = 47
-        Me.HintToolTip.SetToolTip(Me.CancelButton, Global.Resources.StringTable.GetString(47949))
-        Me.CancelButton.UseVisualStyleBackColor = True
+        Me.DestinationFolderButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.DestinationFolderButton.Enabled = False
+        Me.DestinationFolderButton.Image = Global.Resources.Resources2.bot_abrir
+        Me.DestinationFolderButton.Location = New System.Drawing.Point(221, 87)
+        Me.DestinationFolderButton.Name = "btnnova_planilha"
+        Me.DestinationFolderButton.Size = New System.Drawing.Size(23, 20)
+        Me.DestinationFolderButton.TabIndex = 47
+        Me.HintToolTip.SetToolTip(Me.DestinationFolderButton, Global.Resources.StringTable.GetString(47949))
+        Me.DestinationFolderButton.UseVisualStyleBackColor = True
         '
         'AgendaCheckBox
         '
         Me.AgendaCheckBox.BackgroundImage = CType(resources.GetObject("chk_planilha.BackgroundImage"), System.Drawing.Image)
-        Me.AgendaCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, "eplanilha", True))
+        Me.AgendaCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, "eplanilha", True))
         Me.AgendaCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.AgendaCheckBox.Location = New System.Drawing.Point(9, 45)
         Me.AgendaCheckBox.Name = "chk_planilha"
@@ -566,7 +566,7 @@ Partial Class PcControlForm
         'PathTextBox
         '
         Me.PathTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.PathTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, "end_plan", True))
+        Me.PathTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_plan", True))
         Me.PathTextBox.Enabled = False
         Me.PathTextBox.Location = New System.Drawing.Point(9, 88)
         Me.PathTextBox.Name = "txtend_plan"
@@ -576,7 +576,7 @@ Partial Class PcControlForm
         'HostTextBox
         '
         Me.HostTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.HostTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, "end_origemplan", True))
+        Me.HostTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_origemplan", True))
         Me.HostTextBox.Location = New System.Drawing.Point(101, 19)
         Me.HostTextBox.MaxLength = 4
         Me.HostTextBox.Name = "txtcaddie_plan"
@@ -587,7 +587,7 @@ Partial Class PcControlForm
         'ConfirmExitCheckBox
         '
         Me.ConfirmExitCheckBox.BackgroundImage = Global.Resources.Resources2.bribelor
-        Me.ConfirmExitCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.AgendaBindingSource, "terms_plan", True))
+        Me.ConfirmExitCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.ConfigBindingSource, "terms_plan", True))
         Me.ConfirmExitCheckBox.Location = New System.Drawing.Point(12, 26)
         Me.ConfirmExitCheckBox.Name = "txtterms_plan"
         Me.ConfirmExitCheckBox.Size = New System.Drawing.Size(104, 24)
@@ -597,7 +597,7 @@ Partial Class PcControlForm
         'NavigatorBar
         '
         Me.NavigatorBar.AddNewItem = Me.AddButton
-        Me.NavigatorBar.BindingSource = Me.AgendaBindingSource
+        Me.NavigatorBar.BindingSource = Me.ConfigBindingSource
         Me.NavigatorBar.CountItem = Me.RecordLabel
         Me.NavigatorBar.DeleteItem = Me.DeleteButton
         Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditButton, Me.RefreshButton, Me.FirstSeparator, Me.SearchTextBox, Me.RecordLabel, Me.SecondSeparator, Me.PrintButton, Me.ExportButton, Me.ThirdSeparator, Me.AddButton, Me.HelpButton, Me.DeleteButton})
@@ -819,7 +819,7 @@ Partial Class PcControlForm
         '
         'FileMenuItem
         '
-        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsMenuItem2, Me.ExitMenuItem2, Me.ToolsMenuItem})
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolsMenuItem2, Me.LogsMenuItem, Me.ToolsMenuItem})
         Me.FileMenuItem.Name = Global.Resources.StringTable.GetString(11574)
         Me.FileMenuItem.Size = New System.Drawing.Size(61, 20)
         Me.FileMenuItem.Text = Global.Resources.StringTable.GetString(4789)
@@ -830,11 +830,11 @@ Partial Class PcControlForm
         Me.ToolsMenuItem2.Size = New System.Drawing.Size(200, 22)
         Me.ToolsMenuItem2.Text = Global.Resources.StringTable.GetString(49351)
         '
-        'ExitMenuItem2
+        'LogsMenuItem
         '
-        Me.ExitMenuItem2.Name = Global.Resources.StringTable.GetString(50648)
-        Me.ExitMenuItem2.Size = New System.Drawing.Size(200, 22)
-        Me.ExitMenuItem2.Text = "Logs√"
+        Me.LogsMenuItem.Name = Global.Resources.StringTable.GetString(50648)
+        Me.LogsMenuItem.Size = New System.Drawing.Size(200, 22)
+        Me.LogsMenuItem.Text = "Logs√"
         '
         'ToolsMenuItem
         '
@@ -916,7 +916,7 @@ Partial Class PcControlForm
         '
         'NameTextBox
         '
-        Me.NameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaBindingSource, Global.Resources.StringTable.GetString(51237), True))
+        Me.NameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, Global.Resources.StringTable.GetString(51237), True))
         Me.NameTextBox.Location = New System.Drawing.Point(65, 286)
         Me.NameTextBox.Name = Global.Resources.StringTable.GetString(51250)
         Me.NameTextBox.Size = New System.Drawing.Size(42, 20)
@@ -1072,7 +1072,7 @@ Partial Class PcControlForm
         Me.Text = "PC Control"
         Me.OptionsGroupBox.ResumeLayout(False)
         Me.OptionsGroupBox.PerformLayout()
-        CType(Me.AgendaBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ConfigBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ConfigDataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.DeviceGroupBox.ResumeLayout(False)
         Me.DeviceGroupBox.PerformLayout()

@@ -12,11 +12,11 @@ Partial Class PcControlForm
     Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
     Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AgendaAdapter As PC_Control.pccontrolDataSetTableAdapters.agendaTableAdapter
-    Friend WithEvents AgendaBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ConfigBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents AgendaCheckedBox As System.Windows.Forms.CheckBox
     Friend WithEvents ImagesCheckedBox As System.Windows.Forms.CheckBox
-    Friend WithEvents ConfirmButton As System.Windows.Forms.Button
-    Friend WithEvents CancelButton As System.Windows.Forms.Button
+    Friend WithEvents SourceFolderButton As System.Windows.Forms.Button
+    Friend WithEvents DestinationFolderButton As System.Windows.Forms.Button
     Friend WithEvents FolderDialog As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents FileMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem

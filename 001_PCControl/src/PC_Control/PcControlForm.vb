@@ -21,7 +21,7 @@ Partial Class PcControlForm
     Friend WithEvents DownloadProgressBar As System.Windows.Forms.ProgressBar
     Friend WithEvents EditButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LogsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExportButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
@@ -74,7 +74,7 @@ Partial Class PcControlForm
     End Sub
 
     ' The archive of the screens and cameras recorded, from the menu's "Logs" item.
-    Private Sub OpenArchive(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitMenuItem2.Click
+    Private Sub OpenArchive(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogsMenuItem.Click
         frmarquivo.Show()
     End Sub
 
