@@ -30,10 +30,10 @@ Partial Class AboutBox1
         Me.Warning = New System.Windows.Forms.Label()
         Me.Description = New System.Windows.Forms.TextBox()
         Me.LogoPicture = New System.Windows.Forms.PictureBox()
-        Me.ProductName = New System.Windows.Forms.Label()
+        Me.ProductNameLabel = New System.Windows.Forms.Label()
         Me.Version = New System.Windows.Forms.Label()
         Me.Copyright = New System.Windows.Forms.Label()
-        Me.CompanyName = New System.Windows.Forms.Label()
+        Me.CompanyNameLabel = New System.Windows.Forms.Label()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.WebsiteLink = New System.Windows.Forms.LinkLabel()
         Me.TableLayout.SuspendLayout()
@@ -49,10 +49,10 @@ Partial Class AboutBox1
         Me.TableLayout.Controls.Add(Me.Warning, 1, 6)
         Me.TableLayout.Controls.Add(Me.Description, 1, 4)
         Me.TableLayout.Controls.Add(Me.LogoPicture, 0, 0)
-        Me.TableLayout.Controls.Add(Me.ProductName, 1, 0)
+        Me.TableLayout.Controls.Add(Me.ProductNameLabel, 1, 0)
         Me.TableLayout.Controls.Add(Me.Version, 1, 1)
         Me.TableLayout.Controls.Add(Me.Copyright, 1, 2)
-        Me.TableLayout.Controls.Add(Me.CompanyName, 1, 3)
+        Me.TableLayout.Controls.Add(Me.CompanyNameLabel, 1, 3)
         Me.TableLayout.Controls.Add(Me.OkButton, 1, 5)
         Me.TableLayout.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayout.Location = New System.Drawing.Point(9, 9)
@@ -108,18 +108,18 @@ Partial Class AboutBox1
         Me.LogoPicture.TabIndex = 0
         Me.LogoPicture.TabStop = False
         '
-        'ProductName
+        'ProductNameLabel
         '
-        Me.ProductName.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ProductName.Image = Global.Resources.Resources2.bribelor
-        Me.ProductName.Location = New System.Drawing.Point(114, 0)
-        Me.ProductName.Margin = New System.Windows.Forms.Padding(6, 0, 3, 0)
-        Me.ProductName.MaximumSize = New System.Drawing.Size(0, 17)
-        Me.ProductName.Name = "LabelProductName"
-        Me.ProductName.Size = New System.Drawing.Size(197, 17)
-        Me.ProductName.TabIndex = 0
-        Me.ProductName.Text = "Label2"
-        Me.ProductName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.ProductNameLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ProductNameLabel.Image = Global.Resources.Resources2.bribelor
+        Me.ProductNameLabel.Location = New System.Drawing.Point(114, 0)
+        Me.ProductNameLabel.Margin = New System.Windows.Forms.Padding(6, 0, 3, 0)
+        Me.ProductNameLabel.MaximumSize = New System.Drawing.Size(0, 17)
+        Me.ProductNameLabel.Name = "LabelProductName"
+        Me.ProductNameLabel.Size = New System.Drawing.Size(197, 17)
+        Me.ProductNameLabel.TabIndex = 0
+        Me.ProductNameLabel.Text = "Label2"
+        Me.ProductNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Version
         '
@@ -147,18 +147,18 @@ Partial Class AboutBox1
         Me.Copyright.Text = "Label2"
         Me.Copyright.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'CompanyName
+        'CompanyNameLabel
         '
-        Me.CompanyName.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.CompanyName.Image = Global.Resources.Resources2.bribelor
-        Me.CompanyName.Location = New System.Drawing.Point(114, 66)
-        Me.CompanyName.Margin = New System.Windows.Forms.Padding(6, 0, 3, 0)
-        Me.CompanyName.MaximumSize = New System.Drawing.Size(0, 17)
-        Me.CompanyName.Name = "LabelCompanyName"
-        Me.CompanyName.Size = New System.Drawing.Size(197, 17)
-        Me.CompanyName.TabIndex = 0
-        Me.CompanyName.Text = "Label2"
-        Me.CompanyName.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.CompanyNameLabel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.CompanyNameLabel.Image = Global.Resources.Resources2.bribelor
+        Me.CompanyNameLabel.Location = New System.Drawing.Point(114, 66)
+        Me.CompanyNameLabel.Margin = New System.Windows.Forms.Padding(6, 0, 3, 0)
+        Me.CompanyNameLabel.MaximumSize = New System.Drawing.Size(0, 17)
+        Me.CompanyNameLabel.Name = "LabelCompanyName"
+        Me.CompanyNameLabel.Size = New System.Drawing.Size(197, 17)
+        Me.CompanyNameLabel.TabIndex = 0
+        Me.CompanyNameLabel.Text = "Label2"
+        Me.CompanyNameLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'OkButton
         '
@@ -208,10 +208,10 @@ Partial Class AboutBox1
     End Sub
     Friend WithEvents WebsiteLink As System.Windows.Forms.LinkLabel
     Friend WithEvents Description As System.Windows.Forms.TextBox
-    Friend WithEvents ProductName As System.Windows.Forms.Label
+    Friend WithEvents ProductNameLabel As System.Windows.Forms.Label
     Friend WithEvents Version As System.Windows.Forms.Label
     Friend WithEvents Copyright As System.Windows.Forms.Label
-    Friend WithEvents CompanyName As System.Windows.Forms.Label
+    Friend WithEvents CompanyNameLabel As System.Windows.Forms.Label
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents Warning As System.Windows.Forms.Label
 

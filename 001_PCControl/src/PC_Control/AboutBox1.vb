@@ -12,10 +12,10 @@ Public NotInheritable Class AboutBox1
         End If
         Me.Text = String.Format("About {0}", applicationTitle)
         ' Initialize all of the text displayed on the About Box.
-        Me.ProductName.Text = My.Application.Info.ProductName
+        Me.ProductNameLabel.Text = My.Application.Info.ProductName
         Me.Version.Text = String.Format("Version {0}", My.Application.Info.Version.ToString)
         Me.Copyright.Text = My.Application.Info.Copyright
-        Me.CompanyName.Text = My.Application.Info.CompanyName
+        Me.CompanyNameLabel.Text = My.Application.Info.CompanyName
         Me.Description.Text = My.Application.Info.Description
 
         ' The edition notice is read from the main window's EditionItem text by prefix, and every
