@@ -5,29 +5,29 @@ Partial Public Class frmarquivo
     Friend WithEvents ControlData As PC_Control.pccontrolDataSet
     Friend WithEvents ResultBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents SearchAdapter As PC_Control.pccontrolDataSetTableAdapters.pesquisaTableAdapter
-    Friend WithEvents CodeMaskedBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents StartDateText As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateText As System.Windows.Forms.MaskedTextBox
 
     ''' <summary>
-    ''' Unchecking EndDatePicker2 clears both text fields and disables EndDatePicker, so its filter
+    ''' Unchecking StartDatePicker clears both text fields and disables EndDatePicker, so its filter
     ''' can't stay set on its own. Checking re-enables it but leaves its tick as it was.
     ''' </summary>
-    Private Sub OnStartDateMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EndDatePicker2.MouseUp
+    Private Sub OnStartDateMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles StartDatePicker.MouseUp
 
-        If EndDatePicker2.Checked = False Then
+        If StartDatePicker.Checked = False Then
             EndDatePicker.Checked = False
             EndDatePicker.ShowCheckBox = False
             EndDatePicker.Enabled = False
-            CodeMaskedBox.Text = ""
+            StartDateText.Text = ""
             EndDateText.Text = ""
 
 
-        ElseIf EndDatePicker2.Checked = True Then
+        ElseIf StartDatePicker.Checked = True Then
             EndDatePicker.ShowCheckBox = True
             EndDatePicker.Enabled = True
             ' This copies the picker's formatted display text rather than its DateTime value, so
             ' the stored text follows the picker's format.
-            CodeMaskedBox.Text = EndDatePicker2.Text
+            StartDateText.Text = StartDatePicker.Text
         End If
 
         ' EndEdit has to come before Update. It moves the pending edit from the bound controls
@@ -37,16 +37,16 @@ Partial Public Class frmarquivo
 
     End Sub
 
-    Private Sub OnStartDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EndDatePicker2.ValueChanged
+    Private Sub OnStartDateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StartDatePicker.ValueChanged
 
-        If EndDatePicker2.Checked = False Then
+        If StartDatePicker.Checked = False Then
             EndDatePicker.Checked = False
-            CodeMaskedBox.Text = ""
+            StartDateText.Text = ""
             EndDateText.Text = ""
             EndDatePicker.ShowCheckBox = False
             EndDatePicker.Enabled = False
-        ElseIf EndDatePicker2.Checked = True Then
-            CodeMaskedBox.Text = EndDatePicker2.Text
+        ElseIf StartDatePicker.Checked = True Then
+            StartDateText.Text = StartDatePicker.Text
             EndDatePicker.ShowCheckBox = True
             EndDatePicker.Enabled = True
         End If
@@ -57,7 +57,7 @@ Partial Public Class frmarquivo
     End Sub
 
     ''' <summary>
-    ''' Only EndDateText changes here; EndDatePicker2 is never touched.
+    ''' Only EndDateText changes here; StartDatePicker is never touched.
     ''' </summary>
     Private Sub OnEndDateMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles EndDatePicker.MouseUp
 

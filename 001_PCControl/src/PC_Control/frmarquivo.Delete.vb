@@ -3,13 +3,13 @@ Partial Public Class frmarquivo
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Holds the text of the filter box chosen in ConfirmAndSave and is reassigned before every
+    ''' Holds the text of the filter box chosen in ConfirmAndDelete and is reassigned before every
     ''' Apaga call.
     ''' </summary>
     Private _fileName As String
     ''' <summary>
     ''' Only "Execução de programas" and "Utilização de Sites" let a delete go ahead; any other
-    ''' value ends ConfirmAndSave after the empty-grid check without a message.
+    ''' value ends ConfirmAndDelete after the empty-grid check without a message.
     ''' </summary>
     Private _accessMode As String
 
@@ -22,13 +22,13 @@ Partial Public Class frmarquivo
     Friend WithEvents ScreenNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CameraNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents KeywordTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents EndDatePicker2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents StartDatePicker As System.Windows.Forms.DateTimePicker
 
     ''' <summary>
     ''' Shared by the delete button and the delete option. The steps run in this order: refuse on an
     ''' empty grid, ask for confirmation, pick the filter text, call Apaga, then rerun the search.
     ''' </summary>
-    Private Sub ConfirmAndSave(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteButton.Click, DeleteMenu.Click
+    Private Sub ConfirmAndDelete(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteButton.Click, DeleteMenu.Click
         ' Any runtime error from here on jumps to erron, which shows the option warning and calls
         ' FecharBD.
         On Error GoTo erron
@@ -56,14 +56,14 @@ Partial Public Class frmarquivo
         End If
 
         ' The text box is chosen by the checked radio (All, First or Camera), then by whether
-        ' EndDatePicker2 and EndDatePicker are checked, giving nine combinations. Each branch must
+        ' StartDatePicker and EndDatePicker are checked, giving nine combinations. Each branch must
         ' Exit Sub, or it would fall into erron.
-        If AllRadio.Checked = True And EndDatePicker2.Checked = False Then
+        If AllRadio.Checked = True And StartDatePicker.Checked = False Then
             _fileName = TitleTextBox.Text
             Apaga()
             ApplySearchFilter(sender, e)
             Exit Sub
-        ElseIf AllRadio.Checked = True And EndDatePicker2.Checked = True Then
+        ElseIf AllRadio.Checked = True And StartDatePicker.Checked = True Then
             If EndDatePicker.Checked = False Then
                 _fileName = DetailTextBox.Text
                 Apaga()
@@ -75,12 +75,12 @@ Partial Public Class frmarquivo
                 ApplySearchFilter(sender, e)
                 Exit Sub
             End If
-        ElseIf FirstOptionRadio.Checked = True And EndDatePicker2.Checked = False Then
+        ElseIf FirstOptionRadio.Checked = True And StartDatePicker.Checked = False Then
             _fileName = ScreenNameTextBox.Text
             Apaga()
             ApplySearchFilter(sender, e)
             Exit Sub
-        ElseIf FirstOptionRadio.Checked = True And EndDatePicker2.Checked = True Then
+        ElseIf FirstOptionRadio.Checked = True And StartDatePicker.Checked = True Then
             If EndDatePicker.Checked = False Then
                 _fileName = AccountSearchTextBox.Text
                 Apaga()
@@ -92,12 +92,12 @@ Partial Public Class frmarquivo
                 ApplySearchFilter(sender, e)
                 Exit Sub
             End If
-        ElseIf CameraRadio.Checked = True And EndDatePicker2.Checked = False Then
+        ElseIf CameraRadio.Checked = True And StartDatePicker.Checked = False Then
             _fileName = CameraNameTextBox.Text
             Apaga()
             ApplySearchFilter(sender, e)
             Exit Sub
-        ElseIf CameraRadio.Checked = True And EndDatePicker2.Checked = True Then
+        ElseIf CameraRadio.Checked = True And StartDatePicker.Checked = True Then
             If EndDatePicker.Checked = False Then
                 _fileName = CameraTextBox.Text
                 Apaga()

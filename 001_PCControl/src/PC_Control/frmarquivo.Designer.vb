@@ -43,16 +43,16 @@ Partial Class frmarquivo
         Me.SearchTextBox = New System.Windows.Forms.ToolStripTextBox
         Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.SaveButton = New System.Windows.Forms.ToolStripButton
-        Me.CancelButton = New System.Windows.Forms.ToolStripButton
+        Me.MoveLastButton = New System.Windows.Forms.ToolStripButton
         Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.DeleteButton2 = New System.Windows.Forms.ToolStripButton
-        Me.ExportButton = New System.Windows.Forms.ToolStripButton
+        Me.CloseToolButton = New System.Windows.Forms.ToolStripButton
+        Me.PrintToolButton = New System.Windows.Forms.ToolStripButton
         Me.FourthSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.ToolbarCountLabel = New System.Windows.Forms.ToolStripLabel
         Me.ToolbarFilterBox = New System.Windows.Forms.ToolStripTextBox
         Me.HeightLabel = New System.Windows.Forms.ToolStripLabel
         Me.ToolbarSearchBox = New System.Windows.Forms.ToolStripTextBox
-        Me.PrintButton = New System.Windows.Forms.ToolStripButton
+        Me.SearchToolButton = New System.Windows.Forms.ToolStripButton
         Me.TitleTextBox = New System.Windows.Forms.TextBox
         Me.PrimaryBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.MenuBar = New System.Windows.Forms.MenuStrip
@@ -60,15 +60,15 @@ Partial Class frmarquivo
         Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeleteMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.CloseMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.SearchMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EndDatePicker = New System.Windows.Forms.DateTimePicker
         Me.OptionsGroupBox = New System.Windows.Forms.GroupBox
-        Me.EndDatePicker2 = New System.Windows.Forms.DateTimePicker
+        Me.StartDatePicker = New System.Windows.Forms.DateTimePicker
         Me.SearchButton = New System.Windows.Forms.Button
         Me.ExitButton = New System.Windows.Forms.Button
         Me.CameraRadio = New System.Windows.Forms.RadioButton
@@ -81,7 +81,7 @@ Partial Class frmarquivo
         Me.ResultBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.KeywordTextBox = New System.Windows.Forms.TextBox
         Me.SearchResultsSource = New System.Windows.Forms.BindingSource(Me._components)
-        Me.CodeMaskedBox = New System.Windows.Forms.MaskedTextBox
+        Me.StartDateText = New System.Windows.Forms.MaskedTextBox
         Me.EndDateText = New System.Windows.Forms.MaskedTextBox
         Me.DetailTextBox = New System.Windows.Forms.TextBox
         Me.ImagesBindingSource = New System.Windows.Forms.BindingSource(Me._components)
@@ -376,10 +376,10 @@ Partial Class frmarquivo
         Me.NavigatorBar.BackgroundImage = Global.Resources.Resources2.FileIconImage
         Me.NavigatorBar.CountItem = Me.CountLabel
         Me.NavigatorBar.DeleteItem = Nothing
-        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddButton, Me.DeleteButton, Me.FirstSeparator, Me.SearchTextBox, Me.CountLabel, Me.SecondSeparator, Me.SaveButton, Me.CancelButton, Me.ThirdSeparator, Me.DeleteButton2, Me.ExportButton, Me.FourthSeparator, Me.ToolbarCountLabel, Me.ToolbarFilterBox, Me.HeightLabel, Me.ToolbarSearchBox, Me.PrintButton})
+        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddButton, Me.DeleteButton, Me.FirstSeparator, Me.SearchTextBox, Me.CountLabel, Me.SecondSeparator, Me.SaveButton, Me.MoveLastButton, Me.ThirdSeparator, Me.CloseToolButton, Me.PrintToolButton, Me.FourthSeparator, Me.ToolbarCountLabel, Me.ToolbarFilterBox, Me.HeightLabel, Me.ToolbarSearchBox, Me.SearchToolButton})
         Me.NavigatorBar.Location = New System.Drawing.Point(0, 24)
         Me.NavigatorBar.MoveFirstItem = Me.AddButton
-        Me.NavigatorBar.MoveLastItem = Me.CancelButton
+        Me.NavigatorBar.MoveLastItem = Me.MoveLastButton
         Me.NavigatorBar.MoveNextItem = Me.SaveButton
         Me.NavigatorBar.MovePreviousItem = Me.DeleteButton
         Me.NavigatorBar.Name = "BindingNavigator1"
@@ -443,39 +443,39 @@ Partial Class frmarquivo
         Me.SaveButton.Size = New System.Drawing.Size(23, 22)
         Me.SaveButton.Text = "Mover para o próximo"
         '
-        'CancelButton
+        'MoveLastButton
         '
-        Me.CancelButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.CancelButton.Image = CType(resources.GetObject("BindingNavigatorMoveLastItem.Image"), System.Drawing.Image)
-        Me.CancelButton.Name = "BindingNavigatorMoveLastItem"
-        Me.CancelButton.RightToLeftAutoMirrorImage = True
-        Me.CancelButton.Size = New System.Drawing.Size(23, 22)
-        Me.CancelButton.Text = "Mover para o último"
+        Me.MoveLastButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MoveLastButton.Image = CType(resources.GetObject("BindingNavigatorMoveLastItem.Image"), System.Drawing.Image)
+        Me.MoveLastButton.Name = "BindingNavigatorMoveLastItem"
+        Me.MoveLastButton.RightToLeftAutoMirrorImage = True
+        Me.MoveLastButton.Size = New System.Drawing.Size(23, 22)
+        Me.MoveLastButton.Text = "Mover para o último"
         '
         'ThirdSeparator
         '
         Me.ThirdSeparator.Name = "BindingNavigatorSeparator2"
         Me.ThirdSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'DeleteButton2
+        'CloseToolButton
         '
-        Me.DeleteButton2.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.DeleteButton2.Image = CType(resources.GetObject("FecharToolStripButton.Image"), System.Drawing.Image)
-        Me.DeleteButton2.Name = "FecharToolStripButton"
-        Me.DeleteButton2.RightToLeftAutoMirrorImage = True
-        Me.DeleteButton2.Size = New System.Drawing.Size(23, 22)
-        Me.DeleteButton2.Text = "Sair"
-        Me.DeleteButton2.ToolTipText = "Fechar a Janela"
+        Me.CloseToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.CloseToolButton.Image = CType(resources.GetObject("FecharToolStripButton.Image"), System.Drawing.Image)
+        Me.CloseToolButton.Name = "FecharToolStripButton"
+        Me.CloseToolButton.RightToLeftAutoMirrorImage = True
+        Me.CloseToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.CloseToolButton.Text = "Sair"
+        Me.CloseToolButton.ToolTipText = "Fechar a Janela"
         '
-        'ExportButton
+        'PrintToolButton
         '
-        Me.ExportButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ExportButton.Image = CType(resources.GetObject("imprimirToolStripButtonBindingNavigator.Image"), System.Drawing.Image)
-        Me.ExportButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ExportButton.Name = "imprimirToolStripButtonBindingNavigator"
-        Me.ExportButton.Size = New System.Drawing.Size(23, 22)
-        Me.ExportButton.Text = "Imprimir"
-        Me.ExportButton.ToolTipText = "Imprimir"
+        Me.PrintToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.PrintToolButton.Image = CType(resources.GetObject("imprimirToolStripButtonBindingNavigator.Image"), System.Drawing.Image)
+        Me.PrintToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.PrintToolButton.Name = "imprimirToolStripButtonBindingNavigator"
+        Me.PrintToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.PrintToolButton.Text = "Imprimir"
+        Me.PrintToolButton.ToolTipText = "Imprimir"
         '
         'FourthSeparator
         '
@@ -512,15 +512,15 @@ Partial Class frmarquivo
         Me.ToolbarSearchBox.Size = New System.Drawing.Size(30, 25)
         Me.ToolbarSearchBox.Text = "0"
         '
-        'PrintButton
+        'SearchToolButton
         '
-        Me.PrintButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PrintButton.Image = CType(resources.GetObject("BindingNavigatorSeparator3.Image"), System.Drawing.Image)
-        Me.PrintButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.PrintButton.Name = "BindingNavigatorSeparator3"
-        Me.PrintButton.Size = New System.Drawing.Size(23, 22)
-        Me.PrintButton.Text = "Pesquisar"
-        Me.PrintButton.ToolTipText = "Buscar"
+        Me.SearchToolButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.SearchToolButton.Image = CType(resources.GetObject("BindingNavigatorSeparator3.Image"), System.Drawing.Image)
+        Me.SearchToolButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.SearchToolButton.Name = "BindingNavigatorSeparator3"
+        Me.SearchToolButton.Size = New System.Drawing.Size(23, 22)
+        Me.SearchToolButton.Text = "Pesquisar"
+        Me.SearchToolButton.ToolTipText = "Buscar"
         '
         'TitleTextBox
         '
@@ -538,7 +538,7 @@ Partial Class frmarquivo
         'MenuBar
         '
         Me.MenuBar.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.MenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.HelpMenuItem, Me.HelpMenuItem2})
+        Me.MenuBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenu, Me.ToolsMenu, Me.HelpMenuItem2})
         Me.MenuBar.Location = New System.Drawing.Point(0, 0)
         Me.MenuBar.Name = "MenuStrip1"
         Me.MenuBar.Size = New System.Drawing.Size(947, 24)
@@ -579,22 +579,22 @@ Partial Class frmarquivo
         Me.CloseMenu.Size = New System.Drawing.Size(230, 22)
         Me.CloseMenu.Text = "Sair"
         '
-        'HelpMenuItem
+        'ToolsMenu
         '
-        Me.HelpMenuItem.BackColor = System.Drawing.SystemColors.Control
-        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem, Me.EditMenuItem, Me.FileMenuItem})
-        Me.HelpMenuItem.Name = "PesquisaToolStripMenuItem"
-        Me.HelpMenuItem.Size = New System.Drawing.Size(84, 20)
-        Me.HelpMenuItem.Text = "Ferramentas"
+        Me.ToolsMenu.BackColor = System.Drawing.SystemColors.Control
+        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SearchMenuItem, Me.EditMenuItem, Me.FileMenuItem})
+        Me.ToolsMenu.Name = "PesquisaToolStripMenuItem"
+        Me.ToolsMenu.Size = New System.Drawing.Size(84, 20)
+        Me.ToolsMenu.Text = "Ferramentas"
         '
-        'ExitMenuItem
+        'SearchMenuItem
         '
-        Me.ExitMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.ExitMenuItem.Image = CType(resources.GetObject("PesquisarToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.ExitMenuItem.Name = "PesquisarToolStripMenuItem"
-        Me.ExitMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F12
-        Me.ExitMenuItem.Size = New System.Drawing.Size(169, 22)
-        Me.ExitMenuItem.Text = "Pesquisar"
+        Me.SearchMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.SearchMenuItem.Image = CType(resources.GetObject("PesquisarToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.SearchMenuItem.Name = "PesquisarToolStripMenuItem"
+        Me.SearchMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F12
+        Me.SearchMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.SearchMenuItem.Text = "Pesquisar"
         '
         'EditMenuItem
         '
@@ -616,19 +616,19 @@ Partial Class frmarquivo
         '
         'HelpMenuItem2
         '
-        Me.HelpMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExitMenuItem2})
+        Me.HelpMenuItem2.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpMenuItem})
         Me.HelpMenuItem2.Name = "HelpMenuItem2"
         Me.HelpMenuItem2.Size = New System.Drawing.Size(60, 20)
         Me.HelpMenuItem2.Text = "Ajuda"
         '
-        'ExitMenuItem2
+        'HelpMenuItem
         '
-        Me.ExitMenuItem2.BackColor = System.Drawing.Color.AliceBlue
-        Me.ExitMenuItem2.Image = CType(resources.GetObject("ExitMenuItem2.Image"), System.Drawing.Image)
-        Me.ExitMenuItem2.Name = "ExitMenuItem2"
-        Me.ExitMenuItem2.ShortcutKeys = System.Windows.Forms.Keys.F1
-        Me.ExitMenuItem2.Size = New System.Drawing.Size(124, 22)
-        Me.ExitMenuItem2.Text = "Ajuda"
+        Me.HelpMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.HelpMenuItem.Image = CType(resources.GetObject("HelpMenuItem.Image"), System.Drawing.Image)
+        Me.HelpMenuItem.Name = "HelpMenuItem"
+        Me.HelpMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.HelpMenuItem.Size = New System.Drawing.Size(124, 22)
+        Me.HelpMenuItem.Text = "Ajuda"
         '
         'EndDatePicker
         '
@@ -648,7 +648,7 @@ Partial Class frmarquivo
         Me.OptionsGroupBox.BackgroundImage = CType(resources.GetObject("GroupBox1.BackgroundImage"), System.Drawing.Image)
         Me.OptionsGroupBox.Controls.Add(Label5)
         Me.OptionsGroupBox.Controls.Add(Label4)
-        Me.OptionsGroupBox.Controls.Add(Me.EndDatePicker2)
+        Me.OptionsGroupBox.Controls.Add(Me.StartDatePicker)
         Me.OptionsGroupBox.Controls.Add(Me.SearchButton)
         Me.OptionsGroupBox.Controls.Add(Me.ExitButton)
         Me.OptionsGroupBox.Controls.Add(Me.EndDatePicker)
@@ -663,17 +663,17 @@ Partial Class frmarquivo
         Me.OptionsGroupBox.TabStop = False
         Me.OptionsGroupBox.Text = "Pesquisar"
         '
-        'EndDatePicker2
+        'StartDatePicker
         '
-        Me.EndDatePicker2.CalendarMonthBackground = System.Drawing.Color.AliceBlue
-        Me.EndDatePicker2.Checked = False
-        Me.EndDatePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Custom
-        Me.EndDatePicker2.Location = New System.Drawing.Point(186, 29)
-        Me.EndDatePicker2.Name = "RT2"
-        Me.EndDatePicker2.ShowCheckBox = True
-        Me.EndDatePicker2.Size = New System.Drawing.Size(116, 20)
-        Me.EndDatePicker2.TabIndex = 21
-        Me.EndDatePicker2.Value = New Date(2010, 4, 19, 0, 0, 0, 0)
+        Me.StartDatePicker.CalendarMonthBackground = System.Drawing.Color.AliceBlue
+        Me.StartDatePicker.Checked = False
+        Me.StartDatePicker.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.StartDatePicker.Location = New System.Drawing.Point(186, 29)
+        Me.StartDatePicker.Name = "RT2"
+        Me.StartDatePicker.ShowCheckBox = True
+        Me.StartDatePicker.Size = New System.Drawing.Size(116, 20)
+        Me.StartDatePicker.TabIndex = 21
+        Me.StartDatePicker.Value = New Date(2010, 4, 19, 0, 0, 0, 0)
         '
         'SearchButton
         '
@@ -784,15 +784,15 @@ Partial Class frmarquivo
         Me.SearchResultsSource.DataMember = "Enderecos"
         Me.SearchResultsSource.DataSource = Me.ControlData
         '
-        'CodeMaskedBox
+        'StartDateText
         '
-        Me.CodeMaskedBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Data", True))
-        Me.CodeMaskedBox.Location = New System.Drawing.Point(275, 223)
-        Me.CodeMaskedBox.Mask = "00/00/00"
-        Me.CodeMaskedBox.Name = "TextBox11"
-        Me.CodeMaskedBox.Size = New System.Drawing.Size(76, 20)
-        Me.CodeMaskedBox.TabIndex = 21
-        Me.CodeMaskedBox.ValidatingType = GetType(Date)
+        Me.StartDateText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Data", True))
+        Me.StartDateText.Location = New System.Drawing.Point(275, 223)
+        Me.StartDateText.Mask = "00/00/00"
+        Me.StartDateText.Name = "TextBox11"
+        Me.StartDateText.Size = New System.Drawing.Size(76, 20)
+        Me.StartDateText.TabIndex = 21
+        Me.StartDateText.ValidatingType = GetType(Date)
         '
         'EndDateText
         '
@@ -1105,7 +1105,7 @@ Partial Class frmarquivo
         Me.Controls.Add(Me.AccountSearchTextBox)
         Me.Controls.Add(Me.DetailTextBox)
         Me.Controls.Add(Me.EndDateText)
-        Me.Controls.Add(Me.CodeMaskedBox)
+        Me.Controls.Add(Me.StartDateText)
         Me.Controls.Add(Label11)
         Me.Controls.Add(Label10)
         Me.Controls.Add(Me.KeywordTextBox)

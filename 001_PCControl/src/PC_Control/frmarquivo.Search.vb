@@ -12,17 +12,17 @@ Partial Public Class frmarquivo
     Friend WithEvents SearchTextBox As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents SaveButton As System.Windows.Forms.ToolStripButton
-    Friend Shadows WithEvents CancelButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MoveLastButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ExportButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PrintToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FourthSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents PrintButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SearchToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents PrimaryBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents MenuBar As System.Windows.Forms.MenuStrip
     Friend WithEvents FileMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SearchMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OptionsGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents SearchButton As System.Windows.Forms.Button
     Friend WithEvents CameraBindingSource As System.Windows.Forms.BindingSource
@@ -43,7 +43,7 @@ Partial Public Class frmarquivo
 
     Public Sub New()
         InitializeComponent()
-        ' The archive holds the records of the sites used: the mode ConfirmAndSave asks for.
+        ' The archive holds the records of the sites used: the mode ConfirmAndDelete asks for.
         _accessMode = "Utilização de Sites"
     End Sub
 
@@ -61,10 +61,10 @@ Partial Public Class frmarquivo
     ''' Fills the archive's searches and keeps those of the days the calendars tick: from the first
     ''' calendar's day, up to the second's when it is ticked too; with none ticked, all of them.
     ''' </summary>
-    Private Sub ApplySearchFilter(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.Click, PrintButton.Click, ExitMenuItem.Click
+    Private Sub ApplySearchFilter(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchButton.Click, SearchToolButton.Click, SearchMenuItem.Click
         SearchAdapter.Fill(ControlData.pesquisa)
-        If EndDatePicker2.Checked Then
-            Dim inicio As Date = EndDatePicker2.Value.Date
+        If StartDatePicker.Checked Then
+            Dim inicio As Date = StartDatePicker.Value.Date
             Dim fim As Date = If(EndDatePicker.Checked, EndDatePicker.Value.Date, inicio)
             ScreenBindingSource.Filter = String.Format(System.Globalization.CultureInfo.InvariantCulture, _
                 "pesqdatainicial >= #{0:MM/dd/yyyy}# AND pesqdatainicial < #{1:MM/dd/yyyy}#", inicio, fim.AddDays(1))
@@ -89,7 +89,7 @@ Partial Public Class frmarquivo
     ''' Shows the print preview of the archive list and of the picture double-clicked (or of the
     ''' one the archive shows); with nothing to print, a warning.
     ''' </summary>
-    Private Sub ValidatePrintAndPreview(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click, ExportButton.Click, EditMenuItem.Click, FileMenuItem.Click
+    Private Sub ValidatePrintAndPreview(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click, PrintToolButton.Click, EditMenuItem.Click, FileMenuItem.Click
         Dim imagem As PictureBox = TryCast(sender, PictureBox)
         If imagem Is Nothing Then imagem = LogoPictureBox2
         If ResultsGrid.Rows.Count = 0 And imagem.Image Is Nothing Then
@@ -114,7 +114,7 @@ Partial Public Class frmarquivo
         If _printImage IsNot Nothing Then e.Graphics.DrawImage(_printImage, e.MarginBounds.Left, y)
     End Sub
 
-    Private Sub CloseArchive(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenu.Click, DeleteButton2.Click
+    Private Sub CloseArchive(ByVal sender As Object, ByVal e As System.EventArgs) Handles CloseMenu.Click, CloseToolButton.Click
         Me.Close()
     End Sub
 

@@ -40,11 +40,11 @@ Partial Class frmarquivo
     Friend WithEvents ImageTableAdapter As PC_Control.pccontrolDataSetTableAdapters.imagensTableAdapter
     Friend WithEvents ImageTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DeleteMenu As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeleteButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CloseToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents HelpTooltip As System.Windows.Forms.ToolTip
     Friend WithEvents ExitButton As System.Windows.Forms.Button
     Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents CodeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
