@@ -33,9 +33,9 @@ Partial Class frmpingnet
         Me.FifthActionButton = New System.Windows.Forms.Button
         Me.VersionLabel = New System.Windows.Forms.Label
         Me.DescriptionLabel = New System.Windows.Forms.Label
-        Me.NestedIpBox = New System.Windows.Forms.TextBox
+        Me.LocalIpBox = New System.Windows.Forms.TextBox
         Me.NameBox = New System.Windows.Forms.TextBox
-        Me.IpLabel = New System.Windows.Forms.Label
+        Me.ComputerNameLabel = New System.Windows.Forms.Label
         Me.ImageLabel = New System.Windows.Forms.Label
         Me.ClearAllButton = New System.Windows.Forms.Button
         Me.ClearListButton = New System.Windows.Forms.Button
@@ -136,13 +136,13 @@ Partial Class frmpingnet
         Me.DescriptionLabel.TabIndex = 35
         Me.DescriptionLabel.Text = "Name:"
         '
-        'NestedIpBox
+        'LocalIpBox
         '
-        Me.NestedIpBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.NestedIpBox.Location = New System.Drawing.Point(12, 344)
-        Me.NestedIpBox.Name = "txtIPNeste"
-        Me.NestedIpBox.Size = New System.Drawing.Size(192, 20)
-        Me.NestedIpBox.TabIndex = 34
+        Me.LocalIpBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.LocalIpBox.Location = New System.Drawing.Point(12, 344)
+        Me.LocalIpBox.Name = "txtIPNeste"
+        Me.LocalIpBox.Size = New System.Drawing.Size(192, 20)
+        Me.LocalIpBox.TabIndex = 34
         '
         'NameBox
         '
@@ -152,15 +152,15 @@ Partial Class frmpingnet
         Me.NameBox.Size = New System.Drawing.Size(192, 20)
         Me.NameBox.TabIndex = 33
         '
-        'IpLabel
+        'ComputerNameLabel
         '
-        Me.IpLabel.AutoSize = True
-        Me.IpLabel.BackColor = System.Drawing.Color.PowderBlue
-        Me.IpLabel.Location = New System.Drawing.Point(12, 302)
-        Me.IpLabel.Name = "Label3"
-        Me.IpLabel.Size = New System.Drawing.Size(90, 13)
-        Me.IpLabel.TabIndex = 32
-        Me.IpLabel.Text = "Computer name:"
+        Me.ComputerNameLabel.AutoSize = True
+        Me.ComputerNameLabel.BackColor = System.Drawing.Color.PowderBlue
+        Me.ComputerNameLabel.Location = New System.Drawing.Point(12, 302)
+        Me.ComputerNameLabel.Name = "Label3"
+        Me.ComputerNameLabel.Size = New System.Drawing.Size(90, 13)
+        Me.ComputerNameLabel.TabIndex = 32
+        Me.ComputerNameLabel.Text = "Computer name:"
         '
         'ImageLabel
         '
@@ -278,9 +278,9 @@ Partial Class frmpingnet
         Me.Controls.Add(Me.FifthActionButton)
         Me.Controls.Add(Me.VersionLabel)
         Me.Controls.Add(Me.DescriptionLabel)
-        Me.Controls.Add(Me.NestedIpBox)
+        Me.Controls.Add(Me.LocalIpBox)
         Me.Controls.Add(Me.NameBox)
-        Me.Controls.Add(Me.IpLabel)
+        Me.Controls.Add(Me.ComputerNameLabel)
         Me.Controls.Add(Me.ImageLabel)
         Me.Controls.Add(Me.ClearAllButton)
         Me.Controls.Add(Me.ClearListButton)
@@ -309,9 +309,9 @@ Partial Class frmpingnet
     Friend WithEvents FifthActionButton As System.Windows.Forms.Button
     Friend WithEvents VersionLabel As System.Windows.Forms.Label
     Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
-    Friend WithEvents NestedIpBox As System.Windows.Forms.TextBox
+    Friend WithEvents LocalIpBox As System.Windows.Forms.TextBox
     Friend WithEvents NameBox As System.Windows.Forms.TextBox
-    Friend WithEvents IpLabel As System.Windows.Forms.Label
+    Friend WithEvents ComputerNameLabel As System.Windows.Forms.Label
     Friend WithEvents ImageLabel As System.Windows.Forms.Label
     Friend WithEvents ClearAllButton As System.Windows.Forms.Button
     Friend WithEvents ClearListButton As System.Windows.Forms.Button

@@ -10,13 +10,13 @@ Public Class frmpingnet
         My.Forms.MainWindow.Show()
         RemoveHandler NetworkChange.NetworkAddressChanged, AddressOf AddressChangedCallback
     End Sub
-    Dim user As String = Application.StartupPath
+    Dim appFolder As String = Application.StartupPath
     Dim EstadoFile As String
     ''' <summary>
     ''' Built once from the startup folder when the form is created; the language file is looked up
     ''' beside the executable.
     ''' </summary>
-    Dim path As String = user + "\Language\idioma.txt"
+    Dim path As String = appFolder + "\Language\idioma.txt"
     Private Sub frmpingnet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             NameBox.Text = My.Computer.Name
@@ -53,7 +53,7 @@ Public Class frmpingnet
             FirstActionButton.Text = Global.Resources.ExecuteFormStrings.Button5
             ProviderButton.Text = Global.Resources.ExecuteFormStrings.btprovedor
             HostLabel.Text = Global.Resources.ExecuteFormStrings.Label1
-            IpLabel.Text = Global.Resources.ExecuteFormStrings.Label3
+            ComputerNameLabel.Text = Global.Resources.ExecuteFormStrings.Label3
             FifthActionButton.Text = Global.Resources.ExecuteFormStrings.Button1
             DescriptionLabel.Text = Global.Resources.ExecuteFormStrings.Label4
             StatusLabel.Text = Global.Resources.ExecuteFormStrings.Label6
@@ -79,7 +79,7 @@ Public Class frmpingnet
 
         For Each ip In ipEntry.AddressList
 
-            ' Takes the first IPv4 address only, shows it in NestedIpBox and stops. IPv6 entries
+            ' Takes the first IPv4 address only, shows it in LocalIpBox and stops. IPv6 entries
             ' are skipped.
             If ip.AddressFamily = AddressFamily.InterNetwork Then
 
@@ -87,7 +87,7 @@ Public Class frmpingnet
 
                 strIPAddress = strDesc
 
-                NestedIpBox.Text = strIPAddress
+                LocalIpBox.Text = strIPAddress
 
                 Exit For
 
@@ -272,7 +272,7 @@ Public Class frmpingnet
     Private Sub FifthActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FifthActionButton.Click
         ' Copies the local IPv4 address found by GetIpV4 into the target box, so it can be pinged
         ' directly.
-        IpTextBox.Text = NestedIpBox.Text
+        IpTextBox.Text = LocalIpBox.Text
     End Sub
 
     Private Sub FourthActionButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FourthActionButton.Click
