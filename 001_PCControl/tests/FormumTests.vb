@@ -187,7 +187,7 @@ Public Class FormumTests
         adapter.Insert("Encerrar", due.Hour.ToString("00"), due.Minute.ToString("00"), Today, Nothing)
         FillAgenda()
         ' The start's blank row (HandleFormLoad) is there as well.
-        CType(Ctl("SecondBindingSource"), BindingSource).AddNew()
+        CType(Ctl("AgendaEntriesBindingSource"), BindingSource).AddNew()
         Dim input As TextBox = Ctl("InputTextBox")
         Dim bar As ProgressBar = Ctl("LoadProgressBar")
         Dim clock As Timer = Ctl("ClockTimer")
@@ -313,7 +313,7 @@ Public Class FormumTests
         adapter.Insert("Bloquear", "10", "00", Now.Date.AddDays(1), Nothing)
         FillAgenda()
         ' The start adds a blank row (HandleFormLoad); "+" moves onto it and to a new one.
-        CType(Ctl("SecondBindingSource"), BindingSource).AddNew()
+        CType(Ctl("AgendaEntriesBindingSource"), BindingSource).AddNew()
         CType(Ctl("BrowseButton"), Button).PerformClick()
         Assert.Equal(_form.MaximumSize, _form.Size)
         Assert.Equal(Now.Date, CType(Ctl("DatePicker"), DateTimePicker).Value.Date)

@@ -16,7 +16,7 @@ Partial Public Class Formum
         ' With no entry loaded, the position moves to the last record and the ID is cleared before
         ' any database access.
         If CurrentIdTextBox.Text = "" Or CurrentIdTextBox.Text = "" Then
-            SecondBindingSource.MoveLast()
+            AgendaEntriesBindingSource.MoveLast()
             IdTextBox.Text = ""
             Exit Sub
         End If
@@ -65,14 +65,14 @@ Partial Public Class Formum
 
                 ' A future date starts no countdown. A new row is added and the ID cleared
                 ' instead.
-                SecondBindingSource.AddNew()
+                AgendaEntriesBindingSource.AddNew()
                 IdTextBox.Text = ""
 
             ElseIf data.Date = _lastDate And checkhora > _currentHour Then
 1:
                 ' The entry due is selected and the form repainted so it is shown before the
                 ' countdown starts.
-                SecondBindingSource.Position = SecondBindingSource.Find("id", CInt(serie))
+                AgendaEntriesBindingSource.Position = AgendaEntriesBindingSource.Find("id", CInt(serie))
                 Me.Refresh()
 
                 ' The countdown is counted in minutes: hours times 60 plus the minute difference.
@@ -146,11 +146,11 @@ Partial Public Class Formum
                     FirstButton.Enabled = False
                     Exit Sub
                 ElseIf ModeComboBox.Text = "Bloquear" Or ModeComboBox.Text = "kunci" Then
-                    If RowHeaderGrid.Rows.Count > 1 Then
+                    If AgendaGrid.Rows.Count > 1 Then
                         ' The next entry is read by moving the binding source forward and taking
                         ' its ID from CurrentIdTextBox. This only runs when the grid has more than one
                         ' row.
-                        SecondBindingSource.MoveNext()
+                        AgendaEntriesBindingSource.MoveNext()
 
                         Dim posiii As Integer
                         posiii = CurrentIdTextBox.Text
@@ -187,7 +187,7 @@ Partial Public Class Formum
 
                         ' Moving back restores the current entry, so the countdown below runs for
                         ' the entry that is due, not the one just read.
-                        SecondBindingSource.MovePrevious()
+                        AgendaEntriesBindingSource.MovePrevious()
                     End If
                     tempolivre()
                     ClockTimer.Enabled = True
@@ -207,8 +207,8 @@ Partial Public Class Formum
                     FirstButton.Enabled = False
                     Exit Sub
                 ElseIf ModeComboBox.Text = "Informação" Or ModeComboBox.Text = "info" Then
-                    If RowHeaderGrid.Rows.Count > 1 Then
-                        SecondBindingSource.MoveNext()
+                    If AgendaGrid.Rows.Count > 1 Then
+                        AgendaEntriesBindingSource.MoveNext()
 
                         Dim posiii As Integer
                         posiii = CurrentIdTextBox.Text
@@ -241,7 +241,7 @@ Partial Public Class Formum
 
                         End If
 
-                        SecondBindingSource.MovePrevious()
+                        AgendaEntriesBindingSource.MovePrevious()
                     End If
                     tempolivre()
                     ClockTimer.Enabled = True

@@ -8,9 +8,9 @@ Partial Public Class Formum
     ''' </summary>
     Friend WithEvents SuggestionsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents RowHeaderGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents AgendaGrid As System.Windows.Forms.DataGridView
     Friend WithEvents AgendaDataSet As PC_Control.pccontrolDataSet
-    Friend WithEvents MainBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents NavigatorBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DatePicker As System.Windows.Forms.DateTimePicker
     ''' <summary>
     ''' A BindingNavigator moves only the BindingSource it is assigned to. Changing that assignment
@@ -51,9 +51,9 @@ Partial Public Class Formum
     Friend WithEvents MinuteTextBox As System.Windows.Forms.TextBox
     ''' <summary>
     ''' Each BindingSource keeps its own current position. Moving this one does not move
-    ''' MainBindingSource, and the reverse also holds.
+    ''' NavigatorBindingSource, and the reverse also holds.
     ''' </summary>
-    Friend WithEvents SecondBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents AgendaEntriesBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents AttachmentTextBox As System.Windows.Forms.TextBox
     Friend WithEvents FirstButton As System.Windows.Forms.Button
     Friend WithEvents FileOpenDialog As System.Windows.Forms.OpenFileDialog

@@ -17,11 +17,11 @@ Partial Class Formum
         Me.HourLabel = New System.Windows.Forms.Label
         Me.MinuteLabel = New System.Windows.Forms.Label
         Me.ModeComboBox = New System.Windows.Forms.ComboBox
-        Me.SecondBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.AgendaEntriesBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.AgendaDataSet = New PC_Control.pccontrolDataSet
         Me.ApplyButton = New System.Windows.Forms.Button
         Me.EnableCheckBox = New System.Windows.Forms.CheckBox
-        Me.StatusLabel3 = New System.Windows.Forms.Label
+        Me.ModeLabel = New System.Windows.Forms.Label
         Me.CancelButton = New System.Windows.Forms.Button
         Me.SettingsGroupBox = New System.Windows.Forms.GroupBox
         Me.FourthRadioButton = New System.Windows.Forms.RadioButton
@@ -61,7 +61,7 @@ Partial Class Formum
         Me.TrayContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
         Me.TrayShowMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TrayVoiceProgramMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.TrayHelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TrayAboutMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.TrayHideMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OpenMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -79,7 +79,7 @@ Partial Class Formum
         Me.SaveAgendaButton = New System.Windows.Forms.Button
         Me.TitleLabel = New System.Windows.Forms.Label
         Me.CloseButton = New System.Windows.Forms.Button
-        Me.RowHeaderGrid = New System.Windows.Forms.DataGridView
+        Me.AgendaGrid = New System.Windows.Forms.DataGridView
         Me.TaskColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.HourColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -87,7 +87,7 @@ Partial Class Formum
         Me.DatePicker = New System.Windows.Forms.DateTimePicker
         Me.RecordNavigator = New System.Windows.Forms.BindingNavigator(Me._components)
         Me.FirstToolButton = New System.Windows.Forms.ToolStripButton
-        Me.MainBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.NavigatorBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.ToolLabel = New System.Windows.Forms.ToolStripLabel
         Me.ActionToolButton = New System.Windows.Forms.ToolStripButton
         Me.ThirdToolButton = New System.Windows.Forms.ToolStripButton
@@ -124,7 +124,7 @@ Partial Class Formum
         Me.PasswordTextBox = New System.Windows.Forms.TextBox
         Me.SearchTextBox = New System.Windows.Forms.TextBox
         Me.ScheduleBindingSource = New System.Windows.Forms.BindingSource(Me._components)
-        Me.NameTextBox = New System.Windows.Forms.TextBox
+        Me.TaskTextBox = New System.Windows.Forms.TextBox
         Me.ClockTimer = New System.Windows.Forms.Timer(Me._components)
         Me.RefreshTimer = New System.Windows.Forms.Timer(Me._components)
         Me.AlertTimer = New System.Windows.Forms.Timer(Me._components)
@@ -138,15 +138,15 @@ Partial Class Formum
         Dim Label1 As System.Windows.Forms.Label
         Dim Label7 As System.Windows.Forms.Label = New System.Windows.Forms.Label
         Label1 = New System.Windows.Forms.Label
-        CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AgendaEntriesBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.AgendaDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SettingsGroupBox.SuspendLayout()
         Me.MainMenu.SuspendLayout()
         Me.TrayContextMenu.SuspendLayout()
-        CType(Me.RowHeaderGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.AgendaGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.RecordNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.RecordNavigator.SuspendLayout()
-        CType(Me.MainBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.NavigatorBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PasswordPanel.SuspendLayout()
         CType(Me.ScheduleBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -203,7 +203,7 @@ Partial Class Formum
         'ModeComboBox
         '
         Me.ModeComboBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.ModeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "tarefa", True))
+        Me.ModeComboBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaEntriesBindingSource, "tarefa", True))
         Me.ModeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ModeComboBox.FormattingEnabled = True
         Me.ModeComboBox.Items.AddRange(New Object() {"Encerrar", "Suspender", "Reiniciar", "Bloquear", "Informação", "probagama", "Programa", "Shutdown", "Hibernar", "Opcao10", "Opcao11"})
@@ -212,10 +212,10 @@ Partial Class Formum
         Me.ModeComboBox.Size = New System.Drawing.Size(200, 21)
         Me.ModeComboBox.TabIndex = 1
         '
-        'SecondBindingSource
+        'AgendaEntriesBindingSource
         '
-        Me.SecondBindingSource.DataMember = "agenda"
-        Me.SecondBindingSource.DataSource = Me.AgendaDataSet
+        Me.AgendaEntriesBindingSource.DataMember = "agenda"
+        Me.AgendaEntriesBindingSource.DataSource = Me.AgendaDataSet
         '
         'AgendaDataSet
         '
@@ -243,15 +243,15 @@ Partial Class Formum
         Me.EnableCheckBox.Text = "Monitor Travado"
         Me.EnableCheckBox.UseVisualStyleBackColor = True
         '
-        'StatusLabel3
+        'ModeLabel
         '
-        Me.StatusLabel3.AutoSize = True
-        Me.StatusLabel3.Image = Global.Resources.Resources2.FileIconImage
-        Me.StatusLabel3.Location = New System.Drawing.Point(9, 28)
-        Me.StatusLabel3.Name = "StatusLabel3"
-        Me.StatusLabel3.Size = New System.Drawing.Size(102, 13)
-        Me.StatusLabel3.TabIndex = 3
-        Me.StatusLabel3.Text = "Laboratório/Aula"
+        Me.ModeLabel.AutoSize = True
+        Me.ModeLabel.Image = Global.Resources.Resources2.FileIconImage
+        Me.ModeLabel.Location = New System.Drawing.Point(9, 28)
+        Me.ModeLabel.Name = "ModeLabel"
+        Me.ModeLabel.Size = New System.Drawing.Size(102, 13)
+        Me.ModeLabel.TabIndex = 3
+        Me.ModeLabel.Text = "Laboratório/Aula"
         '
         'CancelButton
         '
@@ -586,7 +586,7 @@ Partial Class Formum
         '
         Me.TrayContextMenu.AccessibleDescription = Global.Resources.MainFormStrings.cbum_Items10
         Me.TrayContextMenu.AccessibleName = Global.Resources.MainFormStrings.cbum_Items10
-        Me.TrayContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrayShowMenuItem, Me.TrayVoiceProgramMenuItem, Me.HelpMenuItem2, Me.TrayAboutMenuItem, Me.TrayHideMenuItem, Me.OpenMenuItem})
+        Me.TrayContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TrayShowMenuItem, Me.TrayVoiceProgramMenuItem, Me.TrayHelpMenuItem, Me.TrayAboutMenuItem, Me.TrayHideMenuItem, Me.OpenMenuItem})
         Me.TrayContextMenu.Name = "TrayContextMenu"
         Me.TrayContextMenu.Size = New System.Drawing.Size(266, 136)
         Me.TrayContextMenu.Text = "TrayIcon"
@@ -608,14 +608,14 @@ Partial Class Formum
         Me.TrayVoiceProgramMenuItem.Size = New System.Drawing.Size(265, 22)
         Me.TrayVoiceProgramMenuItem.Text = "Controle de Áudio"
         '
-        'HelpMenuItem2
+        'TrayHelpMenuItem
         '
-        Me.HelpMenuItem2.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.HelpMenuItem2.Image = CType(resources.GetObject("HelpMenuItem2.Image"), System.Drawing.Image)
-        Me.HelpMenuItem2.Name = "HelpMenuItem2"
-        Me.HelpMenuItem2.ShortcutKeys = System.Windows.Forms.Keys.F1
-        Me.HelpMenuItem2.Size = New System.Drawing.Size(265, 22)
-        Me.HelpMenuItem2.Text = "Ajuda"
+        Me.TrayHelpMenuItem.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.TrayHelpMenuItem.Image = CType(resources.GetObject("TrayHelpMenuItem.Image"), System.Drawing.Image)
+        Me.TrayHelpMenuItem.Name = "TrayHelpMenuItem"
+        Me.TrayHelpMenuItem.ShortcutKeys = System.Windows.Forms.Keys.F1
+        Me.TrayHelpMenuItem.Size = New System.Drawing.Size(265, 22)
+        Me.TrayHelpMenuItem.Text = "Ajuda"
         '
         'TrayAboutMenuItem
         '
@@ -762,24 +762,24 @@ Partial Class Formum
         Me.CloseButton.Text = "Editar Detalhes"
         Me.CloseButton.UseVisualStyleBackColor = True
         '
-        'RowHeaderGrid
+        'AgendaGrid
         '
-        Me.RowHeaderGrid.AllowUserToAddRows = False
-        Me.RowHeaderGrid.AllowUserToDeleteRows = False
-        Me.RowHeaderGrid.AllowUserToResizeColumns = False
-        Me.RowHeaderGrid.AllowUserToResizeRows = False
-        Me.RowHeaderGrid.AutoGenerateColumns = False
-        Me.RowHeaderGrid.BackgroundColor = System.Drawing.Color.AliceBlue
-        Me.RowHeaderGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.RowHeaderGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TaskColumn, Me.DateColumn, Me.HourColumn, Me.MinuteColumn})
-        Me.RowHeaderGrid.DataSource = Me.SecondBindingSource
-        Me.RowHeaderGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.RowHeaderGrid.Location = New System.Drawing.Point(237, 149)
-        Me.RowHeaderGrid.MultiSelect = False
-        Me.RowHeaderGrid.Name = "RowHeaderGrid"
-        Me.RowHeaderGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
-        Me.RowHeaderGrid.Size = New System.Drawing.Size(255, 167)
-        Me.RowHeaderGrid.TabIndex = 16
+        Me.AgendaGrid.AllowUserToAddRows = False
+        Me.AgendaGrid.AllowUserToDeleteRows = False
+        Me.AgendaGrid.AllowUserToResizeColumns = False
+        Me.AgendaGrid.AllowUserToResizeRows = False
+        Me.AgendaGrid.AutoGenerateColumns = False
+        Me.AgendaGrid.BackgroundColor = System.Drawing.Color.AliceBlue
+        Me.AgendaGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.AgendaGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TaskColumn, Me.DateColumn, Me.HourColumn, Me.MinuteColumn})
+        Me.AgendaGrid.DataSource = Me.AgendaEntriesBindingSource
+        Me.AgendaGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.AgendaGrid.Location = New System.Drawing.Point(237, 149)
+        Me.AgendaGrid.MultiSelect = False
+        Me.AgendaGrid.Name = "AgendaGrid"
+        Me.AgendaGrid.RowHeadersWidthSizeMode = System.Windows.Forms.DataGridViewRowHeadersWidthSizeMode.DisableResizing
+        Me.AgendaGrid.Size = New System.Drawing.Size(255, 167)
+        Me.AgendaGrid.TabIndex = 16
         '
         'TaskColumn
         '
@@ -833,7 +833,7 @@ Partial Class Formum
         '
         Me.DatePicker.CalendarMonthBackground = System.Drawing.Color.AliceBlue
         Me.DatePicker.Checked = False
-        Me.DatePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.SecondBindingSource, "data", True))
+        Me.DatePicker.DataBindings.Add(New System.Windows.Forms.Binding("Value", Me.AgendaEntriesBindingSource, "data", True))
         Me.DatePicker.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DatePicker.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.DatePicker.Location = New System.Drawing.Point(341, 46)
@@ -846,7 +846,7 @@ Partial Class Formum
         'RecordNavigator
         '
         Me.RecordNavigator.AddNewItem = Me.FirstToolButton
-        Me.RecordNavigator.BindingSource = Me.MainBindingSource
+        Me.RecordNavigator.BindingSource = Me.NavigatorBindingSource
         Me.RecordNavigator.CountItem = Me.ToolLabel
         Me.RecordNavigator.DeleteItem = Me.ActionToolButton
         Me.RecordNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ThirdToolButton, Me.FourthToolButton, Me.FirstToolSeparator, Me.ToolTextBox, Me.ToolLabel, Me.SecondToolSeparator, Me.FifthToolButton, Me.SixthToolButton, Me.ThirdToolSeparator, Me.FirstToolButton, Me.ActionToolButton, Me.SeventhToolButton, Me.EighthToolButton, Me.NinthToolButton, Me.TenthToolButton, Me.FourthToolSeparator, Me.EleventhToolButton, Me.TwelfthToolButton, Me.ThirteenthToolButton, Me.FifthToolSeparator, Me.FourteenthToolButton})
@@ -871,10 +871,10 @@ Partial Class Formum
         Me.FirstToolButton.Size = New System.Drawing.Size(23, 22)
         Me.FirstToolButton.Text = "Add new"
         '
-        'MainBindingSource
+        'NavigatorBindingSource
         '
-        Me.MainBindingSource.DataMember = "agendaconagenda"
-        Me.MainBindingSource.DataSource = Me.AgendaDataSet
+        Me.NavigatorBindingSource.DataMember = "agendaconagenda"
+        Me.NavigatorBindingSource.DataSource = Me.AgendaDataSet
         '
         'ToolLabel
         '
@@ -1036,7 +1036,7 @@ Partial Class Formum
         '
         'CurrentIdTextBox
         '
-        Me.CurrentIdTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "id", True))
+        Me.CurrentIdTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaEntriesBindingSource, "id", True))
         Me.CurrentIdTextBox.Enabled = False
         Me.CurrentIdTextBox.Location = New System.Drawing.Point(245, 265)
         Me.CurrentIdTextBox.MaxLength = 3
@@ -1075,7 +1075,7 @@ Partial Class Formum
         'HourMaskedTextBox
         '
         Me.HourMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.HourMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "hora", True))
+        Me.HourMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaEntriesBindingSource, "hora", True))
         Me.HourMaskedTextBox.Location = New System.Drawing.Point(370, 72)
         Me.HourMaskedTextBox.Mask = "00:00"
         Me.HourMaskedTextBox.Name = "HourMaskedTextBox"
@@ -1086,7 +1086,7 @@ Partial Class Formum
         'MinuteMaskedTextBox
         '
         Me.MinuteMaskedTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.MinuteMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "minuto", True))
+        Me.MinuteMaskedTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaEntriesBindingSource, "minuto", True))
         Me.MinuteMaskedTextBox.Location = New System.Drawing.Point(454, 72)
         Me.MinuteMaskedTextBox.Mask = "00:00"
         Me.MinuteMaskedTextBox.Name = "MinuteMaskedTextBox"
@@ -1106,7 +1106,7 @@ Partial Class Formum
         'AttachmentTextBox
         '
         Me.AttachmentTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.AttachmentTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "anexo", True))
+        Me.AttachmentTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaEntriesBindingSource, "anexo", True))
         Me.AttachmentTextBox.Enabled = False
         Me.AttachmentTextBox.Location = New System.Drawing.Point(11, 297)
         Me.AttachmentTextBox.MaxLength = 200
@@ -1193,13 +1193,13 @@ Partial Class Formum
         Me.ScheduleBindingSource.DataMember = "conagenda"
         Me.ScheduleBindingSource.DataSource = Me.AgendaDataSet
         '
-        'NameTextBox
+        'TaskTextBox
         '
-        Me.NameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SecondBindingSource, "tarefa", True))
-        Me.NameTextBox.Location = New System.Drawing.Point(290, 237)
-        Me.NameTextBox.Name = "NameTextBox"
-        Me.NameTextBox.Size = New System.Drawing.Size(100, 20)
-        Me.NameTextBox.TabIndex = 77
+        Me.TaskTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.AgendaEntriesBindingSource, "tarefa", True))
+        Me.TaskTextBox.Location = New System.Drawing.Point(290, 237)
+        Me.TaskTextBox.Name = "TaskTextBox"
+        Me.TaskTextBox.Size = New System.Drawing.Size(100, 20)
+        Me.TaskTextBox.TabIndex = 77
         '
         'ClockTimer
         '
@@ -1259,7 +1259,7 @@ Partial Class Formum
         Me.BackgroundImage = Global.Resources.Resources2.FileIconImage
         Me.ClientSize = New System.Drawing.Size(499, 326)
         Me.Controls.Add(Me.DatePicker)
-        Me.Controls.Add(Me.RowHeaderGrid)
+        Me.Controls.Add(Me.AgendaGrid)
         Me.Controls.Add(Me.AttachmentTextBox)
         Me.Controls.Add(Me.FirstButton)
         Me.Controls.Add(Me.MinuteTextBox)
@@ -1286,7 +1286,7 @@ Partial Class Formum
         Me.Controls.Add(Me.SaveChangesButton)
         Me.Controls.Add(Me.AutoStartCheckBox)
         Me.Controls.Add(Me.SettingsGroupBox)
-        Me.Controls.Add(Me.StatusLabel3)
+        Me.Controls.Add(Me.ModeLabel)
         Me.Controls.Add(Me.CancelButton)
         Me.Controls.Add(Me.EnableCheckBox)
         Me.Controls.Add(Me.ModeComboBox)
@@ -1295,7 +1295,7 @@ Partial Class Formum
         Me.Controls.Add(Label7)
         Me.Controls.Add(Me.SearchTextBox)
         Me.Controls.Add(Label1)
-        Me.Controls.Add(Me.NameTextBox)
+        Me.Controls.Add(Me.TaskTextBox)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MainMenu
@@ -1306,18 +1306,18 @@ Partial Class Formum
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Pc Control"
         Me.WindowState = System.Windows.Forms.FormWindowState.Minimized
-        CType(Me.SecondBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AgendaEntriesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.AgendaDataSet, System.ComponentModel.ISupportInitialize).EndInit()
         Me.SettingsGroupBox.ResumeLayout(False)
         Me.SettingsGroupBox.PerformLayout()
         Me.MainMenu.ResumeLayout(False)
         Me.MainMenu.PerformLayout()
         Me.TrayContextMenu.ResumeLayout(False)
-        CType(Me.RowHeaderGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.AgendaGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.RecordNavigator, System.ComponentModel.ISupportInitialize).EndInit()
         Me.RecordNavigator.ResumeLayout(False)
         Me.RecordNavigator.PerformLayout()
-        CType(Me.MainBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.NavigatorBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PasswordPanel.ResumeLayout(False)
         Me.PasswordPanel.PerformLayout()
         CType(Me.ScheduleBindingSource, System.ComponentModel.ISupportInitialize).EndInit()

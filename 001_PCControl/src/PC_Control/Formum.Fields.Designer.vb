@@ -5,7 +5,7 @@ Partial Class Formum
     Friend WithEvents ModeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents ApplyButton As System.Windows.Forms.Button
     Friend WithEvents EnableCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents StatusLabel3 As System.Windows.Forms.Label
+    Friend WithEvents ModeLabel As System.Windows.Forms.Label
     Friend WithEvents CancelButton As System.Windows.Forms.Button
     Friend WithEvents SettingsGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents AutoStartCheckBox As System.Windows.Forms.CheckBox

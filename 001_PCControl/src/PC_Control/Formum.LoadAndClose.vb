@@ -12,8 +12,8 @@ Partial Public Class Formum
     Friend WithEvents MinuteColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents OpenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TrayHelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TaskTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RestartAgendaMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ClockTimer As System.Windows.Forms.Timer
     Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
@@ -118,7 +118,7 @@ Partial Public Class Formum
             EliminarPassados()
             ' IdTextBox is cleared after the new row is added, so the test after ExecutarAgenda
             ' sees only a value set from here on.
-            SecondBindingSource.AddNew()
+            AgendaEntriesBindingSource.AddNew()
             IdTextBox.Text = ""
             ExecutarAgenda()
             ' Application.Restart reruns this whole load sequence, including the administrator

@@ -39,14 +39,14 @@ Partial Public Class Formum
                         ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
 
                         'Cria uma linha vazia no final
-                        SecondBindingSource.AddNew()
+                        AgendaEntriesBindingSource.AddNew()
                         ' Clearing the Id makes a second click take the empty-Id branch instead of
                         ' deleting again.
                         IdTextBox.Text = ""
                         FecharBD()
 
                         'Desativação do botão apagar na Agenda
-                        If RowHeaderGrid.RowCount < 2 Then
+                        If AgendaGrid.RowCount < 2 Then
                             RestartAgendaMenuItem.Enabled = False
                         End If
 
@@ -76,12 +76,12 @@ Partial Public Class Formum
                         ConagendaTableAdapter.Fill(AgendaDataSet.conagenda)
 
                         'Cria uma linha vazia no final
-                        SecondBindingSource.AddNew()
+                        AgendaEntriesBindingSource.AddNew()
                         IdTextBox.Text = ""
                         FecharBD()
 
                         'Desativação do botão apagar na Agenda
-                        If RowHeaderGrid.RowCount < 2 Then
+                        If AgendaGrid.RowCount < 2 Then
                             RestartAgendaMenuItem.Enabled = False
                         End If
 
@@ -114,7 +114,7 @@ Partial Public Class Formum
         SaveAgendaButton.Enabled = False
 
         'Agenda
-        SecondBindingSource.MoveLast()
+        AgendaEntriesBindingSource.MoveLast()
         DatePicker.Value = Now
         ' Assigning Value can mark the picker as checked, so Checked is cleared again after it.
         DatePicker.Checked = False
@@ -122,12 +122,12 @@ Partial Public Class Formum
         AutoStartCheckBox.Enabled = False
 
         If CurrentIdTextBox.Text = "" Then
-            SecondBindingSource.AddNew()
+            AgendaEntriesBindingSource.AddNew()
         End If
 
         ' Running the agenda stays enabled only while at least one entry exists besides the blank
         ' row.
-        If RowHeaderGrid.Rows.Count > 1 Then
+        If AgendaGrid.Rows.Count > 1 Then
             RestartAgendaMenuItem.Enabled = True
         End If
     End Sub
@@ -191,7 +191,7 @@ Partial Public Class Formum
         Me.WindowState = FormWindowState.Maximized
         Me.Show()
         Me.WindowState = FormWindowState.Normal
-        Me.HelpMenuItem2.Visible = True
+        Me.TrayHelpMenuItem.Visible = True
         Me.TrayAboutMenuItem.Visible = True
         Me.TrayHideMenuItem.Visible = True
 
@@ -339,7 +339,7 @@ Partial Public Class Formum
         End Try
     End Sub
 
-    Private Sub OpenHelpPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpMenuItem2.Click
+    Private Sub OpenHelpPage(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrayHelpMenuItem.Click
         Try
             System.Diagnostics.Process.Start(_baseDirectory + "Help\Index.html")
         Catch ex As Exception
@@ -349,7 +349,7 @@ Partial Public Class Formum
 
     Private Sub RestartAgenda(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RestartAgendaMenuItem.Click
         ' Past entries are removed before ExecutarAgenda runs the remaining ones.
-        If RowHeaderGrid.RowCount > 1 Then
+        If AgendaGrid.RowCount > 1 Then
             EliminarPassados()
             Me.Size = MinimumSize
             BrowseButton.Visible = False

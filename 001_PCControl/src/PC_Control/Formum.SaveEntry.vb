@@ -211,7 +211,7 @@ Partial Public Class Formum
                         ' The list is reloaded so it shows the stored entry. AddNew then moves the
                         ' form to a fresh blank row, and the Id box is cleared.
                         Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
-                        Me.SecondBindingSource.AddNew()
+                        Me.AgendaEntriesBindingSource.AddNew()
                         IdTextBox.Text = ""
 
                         ' With _currentState equal to string 8602 or 7131, the next save is
@@ -277,7 +277,7 @@ Partial Public Class Formum
                         ' the fill and calls FecharBD after it. The update path does neither.
                         ConagendaTableAdapter.Connection = _dbConnection
                         Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
-                        Me.SecondBindingSource.AddNew()
+                        Me.AgendaEntriesBindingSource.AddNew()
                         IdTextBox.Text = ""
                         FecharBD()
                         DatePicker.Checked = False
@@ -288,7 +288,7 @@ Partial Public Class Formum
                                     EliminarPassados()
                                     ' In the insert path, a further blank row is added and the Id
                                     ' is cleared after EliminarPassados and before ExecutarAgenda.
-                                    Me.SecondBindingSource.AddNew()
+                                    Me.AgendaEntriesBindingSource.AddNew()
                                     IdTextBox.Text = ""
                                     ExecutarAgenda()
                                     SwitchToEditMode(sender, e)
@@ -307,7 +307,7 @@ Partial Public Class Formum
 
                                 If MsgBox(Resources.StringTable.GetString(30129), MsgBoxStyle.YesNo + MsgBoxStyle.Information, Resources.StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                                     EliminarPassados()
-                                    Me.SecondBindingSource.AddNew()
+                                    Me.AgendaEntriesBindingSource.AddNew()
                                     IdTextBox.Text = ""
                                     ExecutarAgenda()
                                     SwitchToEditMode(sender, e)
@@ -341,7 +341,7 @@ Partial Public Class Formum
                         MsgBox(Resources.StringTable.GetString(29256), MsgBoxStyle.Information, Resources.StringTable.GetString(5308))
                     End If
                     Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
-                    Me.SecondBindingSource.AddNew()
+                    Me.AgendaEntriesBindingSource.AddNew()
                     IdTextBox.Text = ""
 
                     DatePicker.Checked = False
@@ -397,7 +397,7 @@ Partial Public Class Formum
 
                     ConagendaTableAdapter.Connection = _dbConnection
                     Me.ConagendaTableAdapter.Fill(Me.AgendaDataSet.conagenda)
-                    Me.SecondBindingSource.AddNew()
+                    Me.AgendaEntriesBindingSource.AddNew()
                     IdTextBox.Text = ""
                     FecharBD()
                     DatePicker.Checked = False
@@ -405,7 +405,7 @@ Partial Public Class Formum
                         If _currentState = Resources.StringTable.GetString(7131) Then
                             If MsgBox(Resources.StringTable.GetString(29887), MsgBoxStyle.YesNo + MsgBoxStyle.Information, Resources.StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                                 EliminarPassados()
-                                Me.SecondBindingSource.AddNew()
+                                Me.AgendaEntriesBindingSource.AddNew()
                                 IdTextBox.Text = ""
                                 ExecutarAgenda()
                                 SwitchToEditMode(sender, e)
@@ -424,7 +424,7 @@ Partial Public Class Formum
 
                             If MsgBox(Resources.StringTable.GetString(30129), MsgBoxStyle.YesNo + MsgBoxStyle.Information, Resources.StringTable.GetString(5308)) = MsgBoxResult.Yes Then
                                 EliminarPassados()
-                                Me.SecondBindingSource.AddNew()
+                                Me.AgendaEntriesBindingSource.AddNew()
                                 IdTextBox.Text = ""
                                 ExecutarAgenda()
                                 SwitchToEditMode(sender, e)
@@ -446,9 +446,9 @@ Partial Public Class Formum
 
         Catch eBd As OleDb.OleDbException
             ' A database error shows its message, drops whichever item is current in
-            ' SecondBindingSource and leaves the connection closed.
+            ' AgendaEntriesBindingSource and leaves the connection closed.
             MessageBox.Show(eBd.Message, Resources.StringTable.GetString(30397), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            SecondBindingSource.RemoveCurrent()
+            AgendaEntriesBindingSource.RemoveCurrent()
             If _dbConnection.State = ConnectionState.Open Then
                 _dbConnection.Close()
             End If
@@ -458,7 +458,7 @@ Partial Public Class Formum
             ' Any other failure lands here, including a failed conversion of the picker's text at
             ' the top. The same row removal and connection close apply.
             MessageBox.Show(e1.Message, Resources.StringTable.GetString(30442), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            SecondBindingSource.RemoveCurrent()
+            AgendaEntriesBindingSource.RemoveCurrent()
             If _dbConnection.State = ConnectionState.Open Then
                 _dbConnection.Close()
             End If
