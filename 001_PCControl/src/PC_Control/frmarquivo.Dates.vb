@@ -3,7 +3,7 @@ Partial Public Class frmarquivo
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents ControlData As PC_Control.pccontrolDataSet
-    Friend WithEvents ResultBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ScreenBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents SearchAdapter As PC_Control.pccontrolDataSetTableAdapters.pesquisaTableAdapter
     Friend WithEvents StartDateText As System.Windows.Forms.MaskedTextBox
     Friend WithEvents EndDateText As System.Windows.Forms.MaskedTextBox
@@ -32,7 +32,7 @@ Partial Public Class frmarquivo
 
         ' EndEdit has to come before Update. It moves the pending edit from the bound controls
         ' into the current row; otherwise the save misses the text just set.
-        ResultBindingSource.EndEdit()
+        ScreenBindingSource.EndEdit()
         SearchAdapter.Update(ControlData.pesquisa)
 
     End Sub
@@ -51,7 +51,7 @@ Partial Public Class frmarquivo
             EndDatePicker.Enabled = True
         End If
 
-        ResultBindingSource.EndEdit()
+        ScreenBindingSource.EndEdit()
         SearchAdapter.Update(ControlData.pesquisa)
 
     End Sub
@@ -71,7 +71,7 @@ Partial Public Class frmarquivo
 
         End If
 
-        ResultBindingSource.EndEdit()
+        ScreenBindingSource.EndEdit()
         SearchAdapter.Update(ControlData.pesquisa)
 
     End Sub
@@ -84,7 +84,7 @@ Partial Public Class frmarquivo
             EndDateText.Text = EndDatePicker.Text
         End If
 
-        ResultBindingSource.EndEdit()
+        ScreenBindingSource.EndEdit()
         SearchAdapter.Update(ControlData.pesquisa)
 
     End Sub

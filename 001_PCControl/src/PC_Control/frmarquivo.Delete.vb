@@ -16,19 +16,20 @@ Partial Public Class frmarquivo
     Friend WithEvents ResultsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents TitleTextBox As System.Windows.Forms.TextBox
     Friend WithEvents EndDatePicker As System.Windows.Forms.DateTimePicker
-    Friend WithEvents FirstOptionRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ActiveRadio As System.Windows.Forms.RadioButton
     Friend WithEvents AllRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents CameraRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents OfflineRadio As System.Windows.Forms.RadioButton
     Friend WithEvents ScreenNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents CameraNameTextBox As System.Windows.Forms.TextBox
     Friend WithEvents KeywordTextBox As System.Windows.Forms.TextBox
     Friend WithEvents StartDatePicker As System.Windows.Forms.DateTimePicker
 
     ''' <summary>
-    ''' Shared by the delete button and the delete option. The steps run in this order: refuse on an
-    ''' empty grid, ask for confirmation, pick the filter text, call Apaga, then rerun the search.
+    ''' Shared by the navigator's move-previous button and the delete option. The steps run in this
+    ''' order: refuse on an empty grid, ask for confirmation, pick the filter text, call Apaga, then
+    ''' rerun the search.
     ''' </summary>
-    Private Sub ConfirmAndDelete(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteButton.Click, DeleteMenu.Click
+    Private Sub ConfirmAndDelete(ByVal sender As Object, ByVal e As System.EventArgs) Handles MovePreviousButton.Click, DeleteMenu.Click
         ' Any runtime error from here on jumps to erron, which shows the option warning and calls
         ' FecharBD.
         On Error GoTo erron
@@ -55,7 +56,7 @@ Partial Public Class frmarquivo
             Exit Sub
         End If
 
-        ' The text box is chosen by the checked radio (All, First or Camera), then by whether
+        ' The text box is chosen by the checked radio (All, Active or Offline), then by whether
         ' StartDatePicker and EndDatePicker are checked, giving nine combinations. Each branch must
         ' Exit Sub, or it would fall into erron.
         If AllRadio.Checked = True And StartDatePicker.Checked = False Then
@@ -75,12 +76,12 @@ Partial Public Class frmarquivo
                 ApplySearchFilter(sender, e)
                 Exit Sub
             End If
-        ElseIf FirstOptionRadio.Checked = True And StartDatePicker.Checked = False Then
+        ElseIf ActiveRadio.Checked = True And StartDatePicker.Checked = False Then
             _fileName = ScreenNameTextBox.Text
             Apaga()
             ApplySearchFilter(sender, e)
             Exit Sub
-        ElseIf FirstOptionRadio.Checked = True And StartDatePicker.Checked = True Then
+        ElseIf ActiveRadio.Checked = True And StartDatePicker.Checked = True Then
             If EndDatePicker.Checked = False Then
                 _fileName = AccountSearchTextBox.Text
                 Apaga()
@@ -92,12 +93,12 @@ Partial Public Class frmarquivo
                 ApplySearchFilter(sender, e)
                 Exit Sub
             End If
-        ElseIf CameraRadio.Checked = True And StartDatePicker.Checked = False Then
+        ElseIf OfflineRadio.Checked = True And StartDatePicker.Checked = False Then
             _fileName = CameraNameTextBox.Text
             Apaga()
             ApplySearchFilter(sender, e)
             Exit Sub
-        ElseIf CameraRadio.Checked = True And StartDatePicker.Checked = True Then
+        ElseIf OfflineRadio.Checked = True And StartDatePicker.Checked = True Then
             If EndDatePicker.Checked = False Then
                 _fileName = CameraTextBox.Text
                 Apaga()

@@ -28,21 +28,21 @@ Partial Class frmarquivo
         Dim Label17 As System.Windows.Forms.Label
         Dim Label18 As System.Windows.Forms.Label
         Me.ResultsGrid = New System.Windows.Forms.DataGridView
-        Me.NameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.CodeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.DateColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.PlaceColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.TimeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.StatusColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.ScreenBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.FileColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.SearchBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.ControlData = New PC_Control.pccontrolDataSet
         Me.NavigatorBar = New System.Windows.Forms.BindingNavigator(Me._components)
         Me.CountLabel = New System.Windows.Forms.ToolStripLabel
-        Me.AddButton = New System.Windows.Forms.ToolStripButton
-        Me.DeleteButton = New System.Windows.Forms.ToolStripButton
+        Me.MoveFirstButton = New System.Windows.Forms.ToolStripButton
+        Me.MovePreviousButton = New System.Windows.Forms.ToolStripButton
         Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SearchTextBox = New System.Windows.Forms.ToolStripTextBox
+        Me.PositionTextBox = New System.Windows.Forms.ToolStripTextBox
         Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SaveButton = New System.Windows.Forms.ToolStripButton
+        Me.MoveNextButton = New System.Windows.Forms.ToolStripButton
         Me.MoveLastButton = New System.Windows.Forms.ToolStripButton
         Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.CloseToolButton = New System.Windows.Forms.ToolStripButton
@@ -57,28 +57,28 @@ Partial Class frmarquivo
         Me.PrimaryBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.MenuBar = New System.Windows.Forms.MenuStrip
         Me.FileMenu = New System.Windows.Forms.ToolStripMenuItem
-        Me.ViewMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeleteMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.CloseMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.ToolsMenu = New System.Windows.Forms.ToolStripMenuItem
         Me.SearchMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.EditMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolsPrintMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PreviewMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
         Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.EndDatePicker = New System.Windows.Forms.DateTimePicker
         Me.OptionsGroupBox = New System.Windows.Forms.GroupBox
         Me.StartDatePicker = New System.Windows.Forms.DateTimePicker
         Me.SearchButton = New System.Windows.Forms.Button
-        Me.ExitButton = New System.Windows.Forms.Button
-        Me.CameraRadio = New System.Windows.Forms.RadioButton
-        Me.FirstOptionRadio = New System.Windows.Forms.RadioButton
+        Me.ShowAllButton = New System.Windows.Forms.Button
+        Me.OfflineRadio = New System.Windows.Forms.RadioButton
+        Me.ActiveRadio = New System.Windows.Forms.RadioButton
         Me.AllRadio = New System.Windows.Forms.RadioButton
         Me.ScreenNameTextBox = New System.Windows.Forms.TextBox
         Me.CameraNameTextBox = New System.Windows.Forms.TextBox
         Me.CameraBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.SearchQueryTextBox = New System.Windows.Forms.TextBox
-        Me.ResultBindingSource = New System.Windows.Forms.BindingSource(Me._components)
+        Me.ScreenBindingSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.KeywordTextBox = New System.Windows.Forms.TextBox
         Me.SearchResultsSource = New System.Windows.Forms.BindingSource(Me._components)
         Me.StartDateText = New System.Windows.Forms.MaskedTextBox
@@ -134,7 +134,7 @@ Partial Class frmarquivo
         Label17 = New System.Windows.Forms.Label
         Label18 = New System.Windows.Forms.Label
         CType(Me.ResultsGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ScreenBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SearchBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ControlData, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.NavigatorBar, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.NavigatorBar.SuspendLayout()
@@ -142,7 +142,7 @@ Partial Class frmarquivo
         Me.MenuBar.SuspendLayout()
         Me.OptionsGroupBox.SuspendLayout()
         CType(Me.CameraBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ResultBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ScreenBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.SearchResultsSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ImagesBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.PageBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -293,8 +293,8 @@ Partial Class frmarquivo
         Me.ResultsGrid.AutoGenerateColumns = False
         Me.ResultsGrid.BackgroundColor = System.Drawing.Color.AliceBlue
         Me.ResultsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.ResultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.NameColumn, Me.CodeColumn, Me.DateColumn, Me.TimeColumn, Me.StatusColumn})
-        Me.ResultsGrid.DataSource = Me.ScreenBindingSource
+        Me.ResultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DateColumn, Me.PlaceColumn, Me.TimeColumn, Me.StatusColumn, Me.FileColumn})
+        Me.ResultsGrid.DataSource = Me.SearchBindingSource
         Me.ResultsGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.ResultsGrid.Location = New System.Drawing.Point(12, 52)
         Me.ResultsGrid.MultiSelect = False
@@ -303,67 +303,67 @@ Partial Class frmarquivo
         Me.ResultsGrid.Size = New System.Drawing.Size(504, 288)
         Me.ResultsGrid.TabIndex = 0
         '
-        'NameColumn
-        '
-        Me.NameColumn.DataPropertyName = "Data"
-        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle1.BackColor = System.Drawing.Color.AliceBlue
-        Me.NameColumn.DefaultCellStyle = DataGridViewCellStyle1
-        Me.NameColumn.HeaderText = "Data"
-        Me.NameColumn.Name = "Data"
-        Me.NameColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.NameColumn.Width = 125
-        '
-        'CodeColumn
-        '
-        Me.CodeColumn.DataPropertyName = "Local"
-        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle2.BackColor = System.Drawing.Color.AliceBlue
-        Me.CodeColumn.DefaultCellStyle = DataGridViewCellStyle2
-        Me.CodeColumn.HeaderText = "Local"
-        Me.CodeColumn.Name = "Local"
-        Me.CodeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.CodeColumn.Width = 153
-        '
         'DateColumn
         '
-        Me.DateColumn.DataPropertyName = "Hora"
-        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle3.BackColor = System.Drawing.Color.AliceBlue
-        Me.DateColumn.DefaultCellStyle = DataGridViewCellStyle3
-        Me.DateColumn.HeaderText = "Hora"
-        Me.DateColumn.Name = "Hora"
+        Me.DateColumn.DataPropertyName = "Data"
+        DataGridViewCellStyle1.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.AliceBlue
+        Me.DateColumn.DefaultCellStyle = DataGridViewCellStyle1
+        Me.DateColumn.HeaderText = "Data"
+        Me.DateColumn.Name = "Data"
         Me.DateColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.DateColumn.Width = 70
+        Me.DateColumn.Width = 125
+        '
+        'PlaceColumn
+        '
+        Me.PlaceColumn.DataPropertyName = "Local"
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle2.BackColor = System.Drawing.Color.AliceBlue
+        Me.PlaceColumn.DefaultCellStyle = DataGridViewCellStyle2
+        Me.PlaceColumn.HeaderText = "Local"
+        Me.PlaceColumn.Name = "Local"
+        Me.PlaceColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.PlaceColumn.Width = 153
         '
         'TimeColumn
         '
-        Me.TimeColumn.DataPropertyName = "Status"
+        Me.TimeColumn.DataPropertyName = "Hora"
+        DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle3.BackColor = System.Drawing.Color.AliceBlue
+        Me.TimeColumn.DefaultCellStyle = DataGridViewCellStyle3
+        Me.TimeColumn.HeaderText = "Hora"
+        Me.TimeColumn.Name = "Hora"
+        Me.TimeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.TimeColumn.Width = 70
+        '
+        'StatusColumn
+        '
+        Me.StatusColumn.DataPropertyName = "Status"
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.AliceBlue
         DataGridViewCellStyle4.Format = "N0"
         DataGridViewCellStyle4.NullValue = Nothing
-        Me.TimeColumn.DefaultCellStyle = DataGridViewCellStyle4
-        Me.TimeColumn.HeaderText = "Stat."
-        Me.TimeColumn.Name = "Status"
-        Me.TimeColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.TimeColumn.Width = 45
+        Me.StatusColumn.DefaultCellStyle = DataGridViewCellStyle4
+        Me.StatusColumn.HeaderText = "Stat."
+        Me.StatusColumn.Name = "Status"
+        Me.StatusColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.StatusColumn.Width = 45
         '
-        'StatusColumn
+        'FileColumn
         '
-        Me.StatusColumn.DataPropertyName = "Arquivo"
+        Me.FileColumn.DataPropertyName = "Arquivo"
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle5.BackColor = System.Drawing.Color.AliceBlue
-        Me.StatusColumn.DefaultCellStyle = DataGridViewCellStyle5
-        Me.StatusColumn.HeaderText = "Arq."
-        Me.StatusColumn.Name = "Arquivo"
-        Me.StatusColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
-        Me.StatusColumn.Width = 50
+        Me.FileColumn.DefaultCellStyle = DataGridViewCellStyle5
+        Me.FileColumn.HeaderText = "Arq."
+        Me.FileColumn.Name = "Arquivo"
+        Me.FileColumn.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Programmatic
+        Me.FileColumn.Width = 50
         '
-        'ScreenBindingSource
+        'SearchBindingSource
         '
-        Me.ScreenBindingSource.DataMember = "Pesquisa"
-        Me.ScreenBindingSource.DataSource = Me.ControlData
+        Me.SearchBindingSource.DataMember = "Pesquisa"
+        Me.SearchBindingSource.DataSource = Me.ControlData
         '
         'ControlData
         '
@@ -376,14 +376,14 @@ Partial Class frmarquivo
         Me.NavigatorBar.BackgroundImage = Global.Resources.Resources2.FileIconImage
         Me.NavigatorBar.CountItem = Me.CountLabel
         Me.NavigatorBar.DeleteItem = Nothing
-        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddButton, Me.DeleteButton, Me.FirstSeparator, Me.SearchTextBox, Me.CountLabel, Me.SecondSeparator, Me.SaveButton, Me.MoveLastButton, Me.ThirdSeparator, Me.CloseToolButton, Me.PrintToolButton, Me.FourthSeparator, Me.ToolbarCountLabel, Me.ToolbarFilterBox, Me.HeightLabel, Me.ToolbarSearchBox, Me.SearchToolButton})
+        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MoveFirstButton, Me.MovePreviousButton, Me.FirstSeparator, Me.PositionTextBox, Me.CountLabel, Me.SecondSeparator, Me.MoveNextButton, Me.MoveLastButton, Me.ThirdSeparator, Me.CloseToolButton, Me.PrintToolButton, Me.FourthSeparator, Me.ToolbarCountLabel, Me.ToolbarFilterBox, Me.HeightLabel, Me.ToolbarSearchBox, Me.SearchToolButton})
         Me.NavigatorBar.Location = New System.Drawing.Point(0, 24)
-        Me.NavigatorBar.MoveFirstItem = Me.AddButton
+        Me.NavigatorBar.MoveFirstItem = Me.MoveFirstButton
         Me.NavigatorBar.MoveLastItem = Me.MoveLastButton
-        Me.NavigatorBar.MoveNextItem = Me.SaveButton
-        Me.NavigatorBar.MovePreviousItem = Me.DeleteButton
+        Me.NavigatorBar.MoveNextItem = Me.MoveNextButton
+        Me.NavigatorBar.MovePreviousItem = Me.MovePreviousButton
         Me.NavigatorBar.Name = "BindingNavigator1"
-        Me.NavigatorBar.PositionItem = Me.SearchTextBox
+        Me.NavigatorBar.PositionItem = Me.PositionTextBox
         Me.NavigatorBar.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.NavigatorBar.Size = New System.Drawing.Size(947, 25)
         Me.NavigatorBar.TabIndex = 1
@@ -396,52 +396,52 @@ Partial Class frmarquivo
         Me.CountLabel.Text = "de {0}"
         Me.CountLabel.ToolTipText = "Número total de itens"
         '
-        'AddButton
+        'MoveFirstButton
         '
-        Me.AddButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.AddButton.Image = CType(resources.GetObject("BindingNavigatorMoveFirstItem.Image"), System.Drawing.Image)
-        Me.AddButton.Name = "BindingNavigatorMoveFirstItem"
-        Me.AddButton.RightToLeftAutoMirrorImage = True
-        Me.AddButton.Size = New System.Drawing.Size(23, 22)
-        Me.AddButton.Text = "Mover para o primeiro"
+        Me.MoveFirstButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MoveFirstButton.Image = CType(resources.GetObject("BindingNavigatorMoveFirstItem.Image"), System.Drawing.Image)
+        Me.MoveFirstButton.Name = "BindingNavigatorMoveFirstItem"
+        Me.MoveFirstButton.RightToLeftAutoMirrorImage = True
+        Me.MoveFirstButton.Size = New System.Drawing.Size(23, 22)
+        Me.MoveFirstButton.Text = "Mover para o primeiro"
         '
-        'DeleteButton
+        'MovePreviousButton
         '
-        Me.DeleteButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.DeleteButton.Image = CType(resources.GetObject("BindingNavigatorMovePreviousItem.Image"), System.Drawing.Image)
-        Me.DeleteButton.Name = "BindingNavigatorMovePreviousItem"
-        Me.DeleteButton.RightToLeftAutoMirrorImage = True
-        Me.DeleteButton.Size = New System.Drawing.Size(23, 22)
-        Me.DeleteButton.Text = "Mover para o anterior"
+        Me.MovePreviousButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MovePreviousButton.Image = CType(resources.GetObject("BindingNavigatorMovePreviousItem.Image"), System.Drawing.Image)
+        Me.MovePreviousButton.Name = "BindingNavigatorMovePreviousItem"
+        Me.MovePreviousButton.RightToLeftAutoMirrorImage = True
+        Me.MovePreviousButton.Size = New System.Drawing.Size(23, 22)
+        Me.MovePreviousButton.Text = "Mover para o anterior"
         '
         'FirstSeparator
         '
         Me.FirstSeparator.Name = "BindingNavigatorSeparator"
         Me.FirstSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'SearchTextBox
+        'PositionTextBox
         '
-        Me.SearchTextBox.AccessibleName = "Posição"
-        Me.SearchTextBox.AutoSize = False
-        Me.SearchTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.SearchTextBox.Name = "BindingNavigatorPositionItem"
-        Me.SearchTextBox.Size = New System.Drawing.Size(50, 23)
-        Me.SearchTextBox.Text = "0"
-        Me.SearchTextBox.ToolTipText = "Posição atual"
+        Me.PositionTextBox.AccessibleName = "Posição"
+        Me.PositionTextBox.AutoSize = False
+        Me.PositionTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.PositionTextBox.Name = "BindingNavigatorPositionItem"
+        Me.PositionTextBox.Size = New System.Drawing.Size(50, 23)
+        Me.PositionTextBox.Text = "0"
+        Me.PositionTextBox.ToolTipText = "Posição atual"
         '
         'SecondSeparator
         '
         Me.SecondSeparator.Name = "BindingNavigatorSeparator1"
         Me.SecondSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'SaveButton
+        'MoveNextButton
         '
-        Me.SaveButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.SaveButton.Image = CType(resources.GetObject("BindingNavigatorMoveNextItem.Image"), System.Drawing.Image)
-        Me.SaveButton.Name = "BindingNavigatorMoveNextItem"
-        Me.SaveButton.RightToLeftAutoMirrorImage = True
-        Me.SaveButton.Size = New System.Drawing.Size(23, 22)
-        Me.SaveButton.Text = "Mover para o próximo"
+        Me.MoveNextButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MoveNextButton.Image = CType(resources.GetObject("BindingNavigatorMoveNextItem.Image"), System.Drawing.Image)
+        Me.MoveNextButton.Name = "BindingNavigatorMoveNextItem"
+        Me.MoveNextButton.RightToLeftAutoMirrorImage = True
+        Me.MoveNextButton.Size = New System.Drawing.Size(23, 22)
+        Me.MoveNextButton.Text = "Mover para o próximo"
         '
         'MoveLastButton
         '
@@ -547,19 +547,19 @@ Partial Class frmarquivo
         '
         'FileMenu
         '
-        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ViewMenuItem, Me.DeleteMenu, Me.CloseMenu})
+        Me.FileMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrintMenuItem, Me.DeleteMenu, Me.CloseMenu})
         Me.FileMenu.Name = "ArquivoToolStripMenuItem"
         Me.FileMenu.Size = New System.Drawing.Size(61, 20)
         Me.FileMenu.Text = "Arquivo"
         '
-        'ViewMenuItem
+        'PrintMenuItem
         '
-        Me.ViewMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.ViewMenuItem.Image = CType(resources.GetObject("ImprimirToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.ViewMenuItem.Name = "ImprimirToolStripMenuItem"
-        Me.ViewMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.ViewMenuItem.Size = New System.Drawing.Size(230, 22)
-        Me.ViewMenuItem.Text = "Imprimir"
+        Me.PrintMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.PrintMenuItem.Image = CType(resources.GetObject("ImprimirToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.PrintMenuItem.Name = "ImprimirToolStripMenuItem"
+        Me.PrintMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.PrintMenuItem.Size = New System.Drawing.Size(230, 22)
+        Me.PrintMenuItem.Text = "Imprimir"
         '
         'DeleteMenu
         '
@@ -582,7 +582,7 @@ Partial Class frmarquivo
         'ToolsMenu
         '
         Me.ToolsMenu.BackColor = System.Drawing.SystemColors.Control
-        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SearchMenuItem, Me.EditMenuItem, Me.FileMenuItem})
+        Me.ToolsMenu.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SearchMenuItem, Me.ToolsPrintMenuItem, Me.PreviewMenuItem})
         Me.ToolsMenu.Name = "PesquisaToolStripMenuItem"
         Me.ToolsMenu.Size = New System.Drawing.Size(84, 20)
         Me.ToolsMenu.Text = "Ferramentas"
@@ -596,23 +596,23 @@ Partial Class frmarquivo
         Me.SearchMenuItem.Size = New System.Drawing.Size(169, 22)
         Me.SearchMenuItem.Text = "Pesquisar"
         '
-        'EditMenuItem
+        'ToolsPrintMenuItem
         '
-        Me.EditMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.EditMenuItem.Image = CType(resources.GetObject("AjudaToolStripMenuItem1.Image"), System.Drawing.Image)
-        Me.EditMenuItem.Name = "AjudaToolStripMenuItem1"
-        Me.EditMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
-        Me.EditMenuItem.Size = New System.Drawing.Size(169, 22)
-        Me.EditMenuItem.Text = "Imprimir"
+        Me.ToolsPrintMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.ToolsPrintMenuItem.Image = CType(resources.GetObject("AjudaToolStripMenuItem1.Image"), System.Drawing.Image)
+        Me.ToolsPrintMenuItem.Name = "AjudaToolStripMenuItem1"
+        Me.ToolsPrintMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.ToolsPrintMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.ToolsPrintMenuItem.Text = "Imprimir"
         '
-        'FileMenuItem
+        'PreviewMenuItem
         '
-        Me.FileMenuItem.BackColor = System.Drawing.Color.AliceBlue
-        Me.FileMenuItem.Image = CType(resources.GetObject("AjudaToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.FileMenuItem.Name = "AjudaToolStripMenuItem"
-        Me.FileMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
-        Me.FileMenuItem.Size = New System.Drawing.Size(169, 22)
-        Me.FileMenuItem.Text = "Visualização"
+        Me.PreviewMenuItem.BackColor = System.Drawing.Color.AliceBlue
+        Me.PreviewMenuItem.Image = CType(resources.GetObject("AjudaToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.PreviewMenuItem.Name = "AjudaToolStripMenuItem"
+        Me.PreviewMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.V), System.Windows.Forms.Keys)
+        Me.PreviewMenuItem.Size = New System.Drawing.Size(169, 22)
+        Me.PreviewMenuItem.Text = "Visualização"
         '
         'HelpMenuItem2
         '
@@ -650,10 +650,10 @@ Partial Class frmarquivo
         Me.OptionsGroupBox.Controls.Add(Label4)
         Me.OptionsGroupBox.Controls.Add(Me.StartDatePicker)
         Me.OptionsGroupBox.Controls.Add(Me.SearchButton)
-        Me.OptionsGroupBox.Controls.Add(Me.ExitButton)
+        Me.OptionsGroupBox.Controls.Add(Me.ShowAllButton)
         Me.OptionsGroupBox.Controls.Add(Me.EndDatePicker)
-        Me.OptionsGroupBox.Controls.Add(Me.CameraRadio)
-        Me.OptionsGroupBox.Controls.Add(Me.FirstOptionRadio)
+        Me.OptionsGroupBox.Controls.Add(Me.OfflineRadio)
+        Me.OptionsGroupBox.Controls.Add(Me.ActiveRadio)
         Me.OptionsGroupBox.Controls.Add(Me.AllRadio)
         Me.OptionsGroupBox.ForeColor = System.Drawing.SystemColors.HotTrack
         Me.OptionsGroupBox.Location = New System.Drawing.Point(12, 346)
@@ -687,41 +687,41 @@ Partial Class frmarquivo
         Me.SearchButton.Text = "Pesquisar"
         Me.SearchButton.UseVisualStyleBackColor = False
         '
-        'ExitButton
+        'ShowAllButton
         '
-        Me.ExitButton.BackColor = System.Drawing.Color.AliceBlue
-        Me.ExitButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.ExitButton.ForeColor = System.Drawing.Color.Red
-        Me.ExitButton.Location = New System.Drawing.Point(430, 37)
-        Me.ExitButton.Name = "Button3"
-        Me.ExitButton.Size = New System.Drawing.Size(68, 23)
-        Me.ExitButton.TabIndex = 11
-        Me.ExitButton.Text = "Todos"
-        Me.ExitButton.UseVisualStyleBackColor = False
+        Me.ShowAllButton.BackColor = System.Drawing.Color.AliceBlue
+        Me.ShowAllButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.ShowAllButton.ForeColor = System.Drawing.Color.Red
+        Me.ShowAllButton.Location = New System.Drawing.Point(430, 37)
+        Me.ShowAllButton.Name = "Button3"
+        Me.ShowAllButton.Size = New System.Drawing.Size(68, 23)
+        Me.ShowAllButton.TabIndex = 11
+        Me.ShowAllButton.Text = "Todos"
+        Me.ShowAllButton.UseVisualStyleBackColor = False
         '
-        'CameraRadio
+        'OfflineRadio
         '
-        Me.CameraRadio.AutoSize = True
-        Me.CameraRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.CameraRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CameraRadio.Location = New System.Drawing.Point(122, 29)
-        Me.CameraRadio.Name = "rbna"
-        Me.CameraRadio.Size = New System.Drawing.Size(61, 17)
-        Me.CameraRadio.TabIndex = 2
-        Me.CameraRadio.Text = "Offline"
-        Me.CameraRadio.UseVisualStyleBackColor = True
+        Me.OfflineRadio.AutoSize = True
+        Me.OfflineRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.OfflineRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.OfflineRadio.Location = New System.Drawing.Point(122, 29)
+        Me.OfflineRadio.Name = "rbna"
+        Me.OfflineRadio.Size = New System.Drawing.Size(61, 17)
+        Me.OfflineRadio.TabIndex = 2
+        Me.OfflineRadio.Text = "Offline"
+        Me.OfflineRadio.UseVisualStyleBackColor = True
         '
-        'FirstOptionRadio
+        'ActiveRadio
         '
-        Me.FirstOptionRadio.AutoSize = True
-        Me.FirstOptionRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
-        Me.FirstOptionRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FirstOptionRadio.Location = New System.Drawing.Point(67, 29)
-        Me.FirstOptionRadio.Name = "rbvalid"
-        Me.FirstOptionRadio.Size = New System.Drawing.Size(46, 17)
-        Me.FirstOptionRadio.TabIndex = 1
-        Me.FirstOptionRadio.Text = "Ativo"
-        Me.FirstOptionRadio.UseVisualStyleBackColor = True
+        Me.ActiveRadio.AutoSize = True
+        Me.ActiveRadio.BackgroundImage = Global.Resources.Resources2.FileIconImage
+        Me.ActiveRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ActiveRadio.Location = New System.Drawing.Point(67, 29)
+        Me.ActiveRadio.Name = "rbvalid"
+        Me.ActiveRadio.Size = New System.Drawing.Size(46, 17)
+        Me.ActiveRadio.TabIndex = 1
+        Me.ActiveRadio.Text = "Ativo"
+        Me.ActiveRadio.UseVisualStyleBackColor = True
         '
         'AllRadio
         '
@@ -739,7 +739,7 @@ Partial Class frmarquivo
         '
         'ScreenNameTextBox
         '
-        Me.ScreenNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ScreenBindingSource, "Hora", True))
+        Me.ScreenNameTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.SearchBindingSource, "Hora", True))
         Me.ScreenNameTextBox.Location = New System.Drawing.Point(209, 194)
         Me.ScreenNameTextBox.Name = "TextBox2"
         Me.ScreenNameTextBox.Size = New System.Drawing.Size(48, 20)
@@ -760,16 +760,16 @@ Partial Class frmarquivo
         '
         'SearchQueryTextBox
         '
-        Me.SearchQueryTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Campo3", True))
+        Me.SearchQueryTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ScreenBindingSource, "Campo3", True))
         Me.SearchQueryTextBox.Location = New System.Drawing.Point(451, 194)
         Me.SearchQueryTextBox.Name = "TextBox8"
         Me.SearchQueryTextBox.Size = New System.Drawing.Size(49, 20)
         Me.SearchQueryTextBox.TabIndex = 14
         '
-        'ResultBindingSource
+        'ScreenBindingSource
         '
-        Me.ResultBindingSource.DataMember = "tela"
-        Me.ResultBindingSource.DataSource = Me.ControlData
+        Me.ScreenBindingSource.DataMember = "tela"
+        Me.ScreenBindingSource.DataSource = Me.ControlData
         '
         'KeywordTextBox
         '
@@ -786,7 +786,7 @@ Partial Class frmarquivo
         '
         'StartDateText
         '
-        Me.StartDateText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Data", True))
+        Me.StartDateText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ScreenBindingSource, "Data", True))
         Me.StartDateText.Location = New System.Drawing.Point(275, 223)
         Me.StartDateText.Mask = "00/00/00"
         Me.StartDateText.Name = "TextBox11"
@@ -796,7 +796,7 @@ Partial Class frmarquivo
         '
         'EndDateText
         '
-        Me.EndDateText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ResultBindingSource, "Hora", True))
+        Me.EndDateText.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ScreenBindingSource, "Hora", True))
         Me.EndDateText.Location = New System.Drawing.Point(369, 223)
         Me.EndDateText.Mask = "00/00/00"
         Me.EndDateText.Name = "TextBox12"
@@ -974,7 +974,7 @@ Partial Class frmarquivo
         'FirstPreviewBox
         '
         Me.FirstPreviewBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.FirstPreviewBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.ScreenBindingSource, "Arquivo", True))
+        Me.FirstPreviewBox.DataBindings.Add(New System.Windows.Forms.Binding("Image", Me.SearchBindingSource, "Arquivo", True))
         Me.FirstPreviewBox.Location = New System.Drawing.Point(522, 52)
         Me.FirstPreviewBox.Name = "PictureBox9"
         Me.FirstPreviewBox.Size = New System.Drawing.Size(416, 360)
@@ -1127,7 +1127,7 @@ Partial Class frmarquivo
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Arquivo"
         CType(Me.ResultsGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ScreenBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SearchBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ControlData, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NavigatorBar, System.ComponentModel.ISupportInitialize).EndInit()
         Me.NavigatorBar.ResumeLayout(False)
@@ -1138,7 +1138,7 @@ Partial Class frmarquivo
         Me.OptionsGroupBox.ResumeLayout(False)
         Me.OptionsGroupBox.PerformLayout()
         CType(Me.CameraBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ResultBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ScreenBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SearchResultsSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ImagesBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PageBindingSource, System.ComponentModel.ISupportInitialize).EndInit()

@@ -3,15 +3,15 @@ Partial Public Class frmarquivo
     Inherits System.Windows.Forms.Form
 
     Private _components As System.ComponentModel.IContainer
-    Friend WithEvents ScreenBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SearchBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents NavigatorBar As System.Windows.Forms.BindingNavigator
     Friend WithEvents CountLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents AddButton As System.Windows.Forms.ToolStripButton
-    Friend WithEvents DeleteButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MoveFirstButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MovePreviousButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SearchTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents PositionTextBox As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents SaveButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MoveNextButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents MoveLastButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents ThirdSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents PrintToolButton As System.Windows.Forms.ToolStripButton
@@ -66,10 +66,10 @@ Partial Public Class frmarquivo
         If StartDatePicker.Checked Then
             Dim inicio As Date = StartDatePicker.Value.Date
             Dim fim As Date = If(EndDatePicker.Checked, EndDatePicker.Value.Date, inicio)
-            ScreenBindingSource.Filter = String.Format(System.Globalization.CultureInfo.InvariantCulture, _
+            SearchBindingSource.Filter = String.Format(System.Globalization.CultureInfo.InvariantCulture, _
                 "pesqdatainicial >= #{0:MM/dd/yyyy}# AND pesqdatainicial < #{1:MM/dd/yyyy}#", inicio, fim.AddDays(1))
         Else
-            ScreenBindingSource.RemoveFilter()
+            SearchBindingSource.RemoveFilter()
         End If
     End Sub
 
@@ -77,7 +77,7 @@ Partial Public Class frmarquivo
     ''' Deletes the record selected in the archive and saves.
     ''' </summary>
     Private Sub Apaga()
-        ScreenBindingSource.RemoveCurrent()
+        SearchBindingSource.RemoveCurrent()
         SearchAdapter.Update(ControlData.pesquisa)
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class frmarquivo
     ''' Shows the print preview of the archive list and of the picture double-clicked (or of the
     ''' one the archive shows); with nothing to print, a warning.
     ''' </summary>
-    Private Sub ValidatePrintAndPreview(ByVal sender As Object, ByVal e As System.EventArgs) Handles ViewMenuItem.Click, PrintToolButton.Click, EditMenuItem.Click, FileMenuItem.Click
+    Private Sub ValidatePrintAndPreview(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrintMenuItem.Click, PrintToolButton.Click, ToolsPrintMenuItem.Click, PreviewMenuItem.Click
         Dim imagem As PictureBox = TryCast(sender, PictureBox)
         If imagem Is Nothing Then imagem = LogoPictureBox2
         If ResultsGrid.Rows.Count = 0 And imagem.Image Is Nothing Then

@@ -26,8 +26,8 @@ Partial Class frmarquivo
     Friend WithEvents PreviewPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents LogoPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents EmptyPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PreviewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolsPrintMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents BannerPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents ReportDocument As System.Drawing.Printing.PrintDocument
     Friend WithEvents ReportPreviewDialog As System.Windows.Forms.PrintPreviewDialog
@@ -35,21 +35,21 @@ Partial Class frmarquivo
     Friend WithEvents HeightLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolbarFilterBox As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolbarCountLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents ViewMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ReportBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents ImageTableAdapter As PC_Control.pccontrolDataSetTableAdapters.imagensTableAdapter
     Friend WithEvents ImageTextBox As System.Windows.Forms.TextBox
     Friend WithEvents DeleteMenu As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseToolButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents HelpTooltip As System.Windows.Forms.ToolTip
-    Friend WithEvents ExitButton As System.Windows.Forms.Button
+    Friend WithEvents ShowAllButton As System.Windows.Forms.Button
     Friend WithEvents HelpMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents NameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CodeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DateColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PlaceColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TimeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents StatusColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FileColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 
     ''' <summary>
     ''' This runs on every close request and never sets e.Cancel, so this handler itself never stops
