@@ -42,31 +42,31 @@ Partial Class PcControlForm
         Me.LoggingCheckBox = New System.Windows.Forms.CheckBox
         Me.AutoStartCheckBox2 = New System.Windows.Forms.CheckBox
         Me.DeviceGroupBox = New System.Windows.Forms.GroupBox
-        Me.CameraDestinationLabel = New System.Windows.Forms.Label
+        Me.SourceFolderLabel = New System.Windows.Forms.Label
         Me.CameraCycleLabel = New System.Windows.Forms.Label
         Me.SourceFolderButton = New System.Windows.Forms.Button
-        Me.PeriodTextBox = New System.Windows.Forms.TextBox
+        Me.SourceFolderTextBox = New System.Windows.Forms.TextBox
         Me.ImagesCheckBox = New System.Windows.Forms.CheckBox
         Me.AgendaTextBox = New System.Windows.Forms.TextBox
         Me.NetworkGroupBox = New System.Windows.Forms.GroupBox
-        Me.ScreenDestinationLabel = New System.Windows.Forms.Label
+        Me.DestinationFolderLabel = New System.Windows.Forms.Label
         Me.ScreenCycleLabel = New System.Windows.Forms.Label
         Me.DestinationFolderButton = New System.Windows.Forms.Button
         Me.AgendaCheckBox = New System.Windows.Forms.CheckBox
-        Me.PathTextBox = New System.Windows.Forms.TextBox
+        Me.DestinationFolderTextBox = New System.Windows.Forms.TextBox
         Me.HostTextBox = New System.Windows.Forms.TextBox
         Me.ConfirmExitCheckBox = New System.Windows.Forms.CheckBox
         Me.NavigatorBar = New System.Windows.Forms.BindingNavigator(Me._components)
         Me.AddButton = New System.Windows.Forms.ToolStripButton
         Me.RecordLabel = New System.Windows.Forms.ToolStripLabel
         Me.DeleteButton = New System.Windows.Forms.ToolStripButton
-        Me.EditButton = New System.Windows.Forms.ToolStripButton
-        Me.RefreshButton = New System.Windows.Forms.ToolStripButton
+        Me.MoveFirstButton = New System.Windows.Forms.ToolStripButton
+        Me.MovePreviousButton = New System.Windows.Forms.ToolStripButton
         Me.FirstSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.SearchTextBox = New System.Windows.Forms.ToolStripTextBox
+        Me.PositionTextBox = New System.Windows.Forms.ToolStripTextBox
         Me.SecondSeparator = New System.Windows.Forms.ToolStripSeparator
-        Me.PrintButton = New System.Windows.Forms.ToolStripButton
-        Me.ExportButton = New System.Windows.Forms.ToolStripButton
+        Me.MoveNextButton = New System.Windows.Forms.ToolStripButton
+        Me.MoveLastButton = New System.Windows.Forms.ToolStripButton
         Me.ThirdSeparator = New System.Windows.Forms.ToolStripSeparator
         Me.HelpButton = New System.Windows.Forms.ToolStripButton
         Me.MainMenuStrip = New System.Windows.Forms.MenuStrip
@@ -420,10 +420,10 @@ Partial Class PcControlForm
         'DeviceGroupBox
         '
         Me.DeviceGroupBox.BackgroundImage = Global.Resources.Resources2.bribelor
-        Me.DeviceGroupBox.Controls.Add(Me.CameraDestinationLabel)
+        Me.DeviceGroupBox.Controls.Add(Me.SourceFolderLabel)
         Me.DeviceGroupBox.Controls.Add(Me.CameraCycleLabel)
         Me.DeviceGroupBox.Controls.Add(Me.SourceFolderButton)
-        Me.DeviceGroupBox.Controls.Add(Me.PeriodTextBox)
+        Me.DeviceGroupBox.Controls.Add(Me.SourceFolderTextBox)
         Me.DeviceGroupBox.Controls.Add(Me.ImagesCheckBox)
         Me.DeviceGroupBox.Controls.Add(Me.AgendaTextBox)
         Me.DeviceGroupBox.ForeColor = System.Drawing.SystemColors.HotTrack
@@ -434,17 +434,17 @@ Partial Class PcControlForm
         Me.DeviceGroupBox.TabStop = False
         Me.DeviceGroupBox.Text = "Activar"
         '
-        'CameraDestinationLabel
+        'SourceFolderLabel
         '
-        Me.CameraDestinationLabel.AutoSize = True
-        Me.CameraDestinationLabel.BackColor = System.Drawing.Color.Transparent
-        Me.CameraDestinationLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CameraDestinationLabel.Image = Global.Resources.Resources2.bribelor
-        Me.CameraDestinationLabel.Location = New System.Drawing.Point(9, 72)
-        Me.CameraDestinationLabel.Name = "Label14"
-        Me.CameraDestinationLabel.Size = New System.Drawing.Size(244, 13)
-        Me.CameraDestinationLabel.TabIndex = 50
-        Me.CameraDestinationLabel.Text = "Pasta Origem:"
+        Me.SourceFolderLabel.AutoSize = True
+        Me.SourceFolderLabel.BackColor = System.Drawing.Color.Transparent
+        Me.SourceFolderLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.SourceFolderLabel.Image = Global.Resources.Resources2.bribelor
+        Me.SourceFolderLabel.Location = New System.Drawing.Point(9, 72)
+        Me.SourceFolderLabel.Name = "Label14"
+        Me.SourceFolderLabel.Size = New System.Drawing.Size(244, 13)
+        Me.SourceFolderLabel.TabIndex = 50
+        Me.SourceFolderLabel.Text = "Pasta Origem:"
         '
         'CameraCycleLabel
         '
@@ -469,15 +469,15 @@ Partial Class PcControlForm
         Me.HintToolTip.SetToolTip(Me.SourceFolderButton, Global.Resources.StringTable.GetString(47949))
         Me.SourceFolderButton.UseVisualStyleBackColor = True
         '
-        'PeriodTextBox
+        'SourceFolderTextBox
         '
-        Me.PeriodTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.PeriodTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_rv", True))
-        Me.PeriodTextBox.Enabled = False
-        Me.PeriodTextBox.Location = New System.Drawing.Point(9, 88)
-        Me.PeriodTextBox.Name = "txtend_rv"
-        Me.PeriodTextBox.Size = New System.Drawing.Size(206, 20)
-        Me.PeriodTextBox.TabIndex = 4
+        Me.SourceFolderTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.SourceFolderTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_rv", True))
+        Me.SourceFolderTextBox.Enabled = False
+        Me.SourceFolderTextBox.Location = New System.Drawing.Point(9, 88)
+        Me.SourceFolderTextBox.Name = "txtend_rv"
+        Me.SourceFolderTextBox.Size = New System.Drawing.Size(206, 20)
+        Me.SourceFolderTextBox.TabIndex = 4
         '
         'ImagesCheckBox
         '
@@ -503,11 +503,11 @@ Partial Class PcControlForm
         'NetworkGroupBox
         '
         Me.NetworkGroupBox.BackgroundImage = Global.Resources.Resources2.bribelor
-        Me.NetworkGroupBox.Controls.Add(Me.ScreenDestinationLabel)
+        Me.NetworkGroupBox.Controls.Add(Me.DestinationFolderLabel)
         Me.NetworkGroupBox.Controls.Add(Me.ScreenCycleLabel)
         Me.NetworkGroupBox.Controls.Add(Me.DestinationFolderButton)
         Me.NetworkGroupBox.Controls.Add(Me.AgendaCheckBox)
-        Me.NetworkGroupBox.Controls.Add(Me.PathTextBox)
+        Me.NetworkGroupBox.Controls.Add(Me.DestinationFolderTextBox)
         Me.NetworkGroupBox.Controls.Add(Me.HostTextBox)
         Me.NetworkGroupBox.ForeColor = System.Drawing.SystemColors.HotTrack
         Me.NetworkGroupBox.Location = New System.Drawing.Point(7, 133)
@@ -517,17 +517,17 @@ Partial Class PcControlForm
         Me.NetworkGroupBox.TabStop = False
         Me.NetworkGroupBox.Text = "Planilha"
         '
-        'ScreenDestinationLabel
+        'DestinationFolderLabel
         '
-        Me.ScreenDestinationLabel.AutoSize = True
-        Me.ScreenDestinationLabel.BackColor = System.Drawing.Color.Transparent
-        Me.ScreenDestinationLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ScreenDestinationLabel.Image = Global.Resources.Resources2.bribelor
-        Me.ScreenDestinationLabel.Location = New System.Drawing.Point(9, 72)
-        Me.ScreenDestinationLabel.Name = "Label15"
-        Me.ScreenDestinationLabel.Size = New System.Drawing.Size(226, 13)
-        Me.ScreenDestinationLabel.TabIndex = 49
-        Me.ScreenDestinationLabel.Text = "Pasta Destino:"
+        Me.DestinationFolderLabel.AutoSize = True
+        Me.DestinationFolderLabel.BackColor = System.Drawing.Color.Transparent
+        Me.DestinationFolderLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.DestinationFolderLabel.Image = Global.Resources.Resources2.bribelor
+        Me.DestinationFolderLabel.Location = New System.Drawing.Point(9, 72)
+        Me.DestinationFolderLabel.Name = "Label15"
+        Me.DestinationFolderLabel.Size = New System.Drawing.Size(226, 13)
+        Me.DestinationFolderLabel.TabIndex = 49
+        Me.DestinationFolderLabel.Text = "Pasta Destino:"
         '
         'ScreenCycleLabel
         '
@@ -563,15 +563,15 @@ Partial Class PcControlForm
         Me.AgendaCheckBox.TabIndex = 5
         Me.AgendaCheckBox.Text = Global.Resources.StringTable.GetString(48334)
         '
-        'PathTextBox
+        'DestinationFolderTextBox
         '
-        Me.PathTextBox.BackColor = System.Drawing.Color.AliceBlue
-        Me.PathTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_plan", True))
-        Me.PathTextBox.Enabled = False
-        Me.PathTextBox.Location = New System.Drawing.Point(9, 88)
-        Me.PathTextBox.Name = "txtend_plan"
-        Me.PathTextBox.Size = New System.Drawing.Size(206, 20)
-        Me.PathTextBox.TabIndex = 3
+        Me.DestinationFolderTextBox.BackColor = System.Drawing.Color.AliceBlue
+        Me.DestinationFolderTextBox.DataBindings.Add(New System.Windows.Forms.Binding("Text", Me.ConfigBindingSource, "end_plan", True))
+        Me.DestinationFolderTextBox.Enabled = False
+        Me.DestinationFolderTextBox.Location = New System.Drawing.Point(9, 88)
+        Me.DestinationFolderTextBox.Name = "txtend_plan"
+        Me.DestinationFolderTextBox.Size = New System.Drawing.Size(206, 20)
+        Me.DestinationFolderTextBox.TabIndex = 3
         '
         'HostTextBox
         '
@@ -600,14 +600,14 @@ Partial Class PcControlForm
         Me.NavigatorBar.BindingSource = Me.ConfigBindingSource
         Me.NavigatorBar.CountItem = Me.RecordLabel
         Me.NavigatorBar.DeleteItem = Me.DeleteButton
-        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EditButton, Me.RefreshButton, Me.FirstSeparator, Me.SearchTextBox, Me.RecordLabel, Me.SecondSeparator, Me.PrintButton, Me.ExportButton, Me.ThirdSeparator, Me.AddButton, Me.HelpButton, Me.DeleteButton})
+        Me.NavigatorBar.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MoveFirstButton, Me.MovePreviousButton, Me.FirstSeparator, Me.PositionTextBox, Me.RecordLabel, Me.SecondSeparator, Me.MoveNextButton, Me.MoveLastButton, Me.ThirdSeparator, Me.AddButton, Me.HelpButton, Me.DeleteButton})
         Me.NavigatorBar.Location = New System.Drawing.Point(0, 24)
-        Me.NavigatorBar.MoveFirstItem = Me.EditButton
-        Me.NavigatorBar.MoveLastItem = Me.ExportButton
-        Me.NavigatorBar.MoveNextItem = Me.PrintButton
-        Me.NavigatorBar.MovePreviousItem = Me.RefreshButton
+        Me.NavigatorBar.MoveFirstItem = Me.MoveFirstButton
+        Me.NavigatorBar.MoveLastItem = Me.MoveLastButton
+        Me.NavigatorBar.MoveNextItem = Me.MoveNextButton
+        Me.NavigatorBar.MovePreviousItem = Me.MovePreviousButton
         Me.NavigatorBar.Name = Global.Resources.StringTable.GetString(48928)
-        Me.NavigatorBar.PositionItem = Me.SearchTextBox
+        Me.NavigatorBar.PositionItem = Me.PositionTextBox
         Me.NavigatorBar.Size = New System.Drawing.Size(554, 25)
         Me.NavigatorBar.TabIndex = 34
         Me.NavigatorBar.Text = Global.Resources.StringTable.GetString(2851)
@@ -638,60 +638,60 @@ Partial Class PcControlForm
         Me.DeleteButton.Size = New System.Drawing.Size(23, 22)
         Me.DeleteButton.Text = Global.Resources.StringTable.GetString(3988)
         '
-        'EditButton
+        'MoveFirstButton
         '
-        Me.EditButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.EditButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(2993)), System.Drawing.Image)
-        Me.EditButton.Name = Global.Resources.StringTable.GetString(3064)
-        Me.EditButton.RightToLeftAutoMirrorImage = True
-        Me.EditButton.Size = New System.Drawing.Size(23, 22)
-        Me.EditButton.Text = Global.Resources.StringTable.GetString(3123)
+        Me.MoveFirstButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MoveFirstButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(2993)), System.Drawing.Image)
+        Me.MoveFirstButton.Name = Global.Resources.StringTable.GetString(3064)
+        Me.MoveFirstButton.RightToLeftAutoMirrorImage = True
+        Me.MoveFirstButton.Size = New System.Drawing.Size(23, 22)
+        Me.MoveFirstButton.Text = Global.Resources.StringTable.GetString(3123)
         '
-        'RefreshButton
+        'MovePreviousButton
         '
-        Me.RefreshButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RefreshButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(3144)), System.Drawing.Image)
-        Me.RefreshButton.Name = Global.Resources.StringTable.GetString(3221)
-        Me.RefreshButton.RightToLeftAutoMirrorImage = True
-        Me.RefreshButton.Size = New System.Drawing.Size(23, 22)
-        Me.RefreshButton.Text = Global.Resources.StringTable.GetString(3286)
+        Me.MovePreviousButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MovePreviousButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(3144)), System.Drawing.Image)
+        Me.MovePreviousButton.Name = Global.Resources.StringTable.GetString(3221)
+        Me.MovePreviousButton.RightToLeftAutoMirrorImage = True
+        Me.MovePreviousButton.Size = New System.Drawing.Size(23, 22)
+        Me.MovePreviousButton.Text = Global.Resources.StringTable.GetString(3286)
         '
         'FirstSeparator
         '
         Me.FirstSeparator.Name = Global.Resources.StringTable.GetString(3313)
         Me.FirstSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'SearchTextBox
+        'PositionTextBox
         '
-        Me.SearchTextBox.AccessibleName = Global.Resources.StringTable.GetString(3364)
-        Me.SearchTextBox.AutoSize = False
-        Me.SearchTextBox.Name = Global.Resources.StringTable.GetString(3381)
-        Me.SearchTextBox.Size = New System.Drawing.Size(50, 23)
-        Me.SearchTextBox.Text = Global.Resources.StringTable.GetString(3438)
-        Me.SearchTextBox.ToolTipText = Global.Resources.StringTable.GetString(3441)
+        Me.PositionTextBox.AccessibleName = Global.Resources.StringTable.GetString(3364)
+        Me.PositionTextBox.AutoSize = False
+        Me.PositionTextBox.Name = Global.Resources.StringTable.GetString(3381)
+        Me.PositionTextBox.Size = New System.Drawing.Size(50, 23)
+        Me.PositionTextBox.Text = Global.Resources.StringTable.GetString(3438)
+        Me.PositionTextBox.ToolTipText = Global.Resources.StringTable.GetString(3441)
         '
         'SecondSeparator
         '
         Me.SecondSeparator.Name = Global.Resources.StringTable.GetString(3474)
         Me.SecondSeparator.Size = New System.Drawing.Size(6, 25)
         '
-        'PrintButton
+        'MoveNextButton
         '
-        Me.PrintButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.PrintButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(3527)), System.Drawing.Image)
-        Me.PrintButton.Name = Global.Resources.StringTable.GetString(3596)
-        Me.PrintButton.RightToLeftAutoMirrorImage = True
-        Me.PrintButton.Size = New System.Drawing.Size(23, 22)
-        Me.PrintButton.Text = Global.Resources.StringTable.GetString(3653)
+        Me.MoveNextButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MoveNextButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(3527)), System.Drawing.Image)
+        Me.MoveNextButton.Name = Global.Resources.StringTable.GetString(3596)
+        Me.MoveNextButton.RightToLeftAutoMirrorImage = True
+        Me.MoveNextButton.Size = New System.Drawing.Size(23, 22)
+        Me.MoveNextButton.Text = Global.Resources.StringTable.GetString(3653)
         '
-        'ExportButton
+        'MoveLastButton
         '
-        Me.ExportButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ExportButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(3672)), System.Drawing.Image)
-        Me.ExportButton.Name = Global.Resources.StringTable.GetString(3741)
-        Me.ExportButton.RightToLeftAutoMirrorImage = True
-        Me.ExportButton.Size = New System.Drawing.Size(23, 22)
-        Me.ExportButton.Text = Global.Resources.StringTable.GetString(3798)
+        Me.MoveLastButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.MoveLastButton.Image = CType(resources.GetObject(Global.Resources.StringTable.GetString(3672)), System.Drawing.Image)
+        Me.MoveLastButton.Name = Global.Resources.StringTable.GetString(3741)
+        Me.MoveLastButton.RightToLeftAutoMirrorImage = True
+        Me.MoveLastButton.Size = New System.Drawing.Size(23, 22)
+        Me.MoveLastButton.Text = Global.Resources.StringTable.GetString(3798)
         '
         'ThirdSeparator
         '

@@ -5,7 +5,7 @@ Partial Class PcControlForm
     Friend WithEvents AgendaCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ImagesCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents AgendaTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents PeriodTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SourceFolderTextBox As System.Windows.Forms.TextBox
     Friend WithEvents StatusLabel2 As System.Windows.Forms.Label
     Friend WithEvents HelpLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents ToolsMenuItem2 As System.Windows.Forms.ToolStripMenuItem

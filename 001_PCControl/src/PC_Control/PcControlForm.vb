@@ -10,7 +10,7 @@ Partial Class PcControlForm
     Friend WithEvents AutoStartCheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents BrowseButton As System.Windows.Forms.Button
     Friend WithEvents CameraCycleLabel As System.Windows.Forms.Label
-    Friend WithEvents CameraDestinationLabel As System.Windows.Forms.Label
+    Friend WithEvents SourceFolderLabel As System.Windows.Forms.Label
     Friend WithEvents CancelButton2 As System.Windows.Forms.Button
     Friend WithEvents ConfigDataSet As PC_Control.pccontrolDataSet
     Friend WithEvents ConfigTableAdapter As PC_Control.pccontrolDataSetTableAdapters.configuraTableAdapter
@@ -19,10 +19,10 @@ Partial Class PcControlForm
     Friend WithEvents DeleteButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents DeviceGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents DownloadProgressBar As System.Windows.Forms.ProgressBar
-    Friend WithEvents EditButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MoveFirstButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents EditMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LogsMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExportButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MoveLastButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents FirstSeparator As System.Windows.Forms.ToolStripSeparator
     Friend Shadows WithEvents HelpButton As System.Windows.Forms.ToolStripButton
@@ -37,17 +37,17 @@ Partial Class PcControlForm
     Friend WithEvents NavigatorBar As System.Windows.Forms.BindingNavigator
     Friend WithEvents NetworkGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents OptionsGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents PathTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents DestinationFolderTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PollTimer As System.Windows.Forms.Timer
     Friend WithEvents PreviewPictureBox As System.Windows.Forms.PictureBox
-    Friend WithEvents PrintButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MoveNextButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents RecordLabel As System.Windows.Forms.ToolStripLabel
-    Friend WithEvents RefreshButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents MovePreviousButton As System.Windows.Forms.ToolStripButton
     Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
     Friend WithEvents SaveDialog As System.Windows.Forms.SaveFileDialog
     Friend WithEvents ScreenCycleLabel As System.Windows.Forms.Label
-    Friend WithEvents ScreenDestinationLabel As System.Windows.Forms.Label
-    Friend WithEvents SearchTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents DestinationFolderLabel As System.Windows.Forms.Label
+    Friend WithEvents PositionTextBox As System.Windows.Forms.ToolStripTextBox
     Friend WithEvents SecondSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents StartButton As System.Windows.Forms.Button
     Friend WithEvents StartWithWindowsMenuItem As System.Windows.Forms.ToolStripMenuItem
