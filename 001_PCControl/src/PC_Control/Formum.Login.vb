@@ -5,7 +5,7 @@ Namespace PC_Control
 Partial Public Class Formum
     Inherits System.Windows.Forms.Form
 
-    Private Sub OnLoginClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loginButton.Click
+    Private Sub OnLoginClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginButton.Click
 
         On Error GoTo Vacilou
 
